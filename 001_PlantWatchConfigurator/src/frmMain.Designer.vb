@@ -1,0 +1,97 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents treeView As System.Windows.Forms.TreeView
+    Friend WithEvents treeImages As System.Windows.Forms.ImageList
+    Friend WithEvents PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents UclBCPrinterEditor As PlantWatchConfigurator.uclBCPrinterEditor
+    Friend WithEvents UclNetworkPrinterEditor As PlantWatchConfigurator.uclNetworkPrinterEditor
+    Friend WithEvents UclCompanyEditor As PlantWatchConfigurator.uclCompanyEditor
+    Friend WithEvents UclCpyRenReorderLCharts As PlantWatchConfigurator.uclCpyRenReorderLCharts
+    Friend WithEvents UclDatabaseEditor As PlantWatchConfigurator.uclDatabaseEditor
+    Friend WithEvents UclDebugLoggingSetupEditor As PlantWatchConfigurator.uclDebugLoggingSetupEditor
+    Friend WithEvents UclDevCOMPortEditor As PlantWatchConfigurator.uclDevCOMPortEditor
+    Friend WithEvents UclDevIntervalEditor As PlantWatchConfigurator.uclDevIntervalEditor
+    Friend WithEvents UclDevReadFromFileEditor As PlantWatchConfigurator.uclDevReadFromFileEditor
+    Friend WithEvents UclDevSocketEditor As PlantWatchConfigurator.uclDevSocketEditor
+    Friend WithEvents UclDevVariableEditor As PlantWatchConfigurator.UclDevVariableEditor
+    Friend WithEvents UclImportVariable As PlantWatchConfigurator.uclImportVariable
+    Friend WithEvents UclIOAssignment As PlantWatchConfigurator.uclIOAssignment
+    Friend WithEvents UclLevelsEditor As PlantWatchConfigurator.uclLevelsEditor
+    Friend WithEvents UclNetworkClientEditor As PlantWatchConfigurator.uclNetworkClientEditor
+    Friend WithEvents UclNewLogicChart As PlantWatchConfigurator.uclNewLogicChart
+    Friend WithEvents UclOPCGroupEditor As PlantWatchConfigurator.uclOPCGroupEditor
+    Friend WithEvents UclPLCGroupEditor As PlantWatchConfigurator.UclPLCGroupEditor
+    Friend WithEvents UclOPCGroupVarEditor As PlantWatchConfigurator.uclOPCGroupVarEditor
+    Friend WithEvents UclPLCGroupVarEditor As PlantWatchConfigurator.uclPLCGroupVarEditor
+    Friend WithEvents UclOPCServerEditor As PlantWatchConfigurator.uclOPCServerEditor
+    Friend WithEvents UclPLCDeviceEditor As PlantWatchConfigurator.UclPLCDeviceEditor
+    Friend WithEvents UclRackEditor As PlantWatchConfigurator.uclRackEditor
+    Friend WithEvents UclScreenDefaultsEditor As PlantWatchConfigurator.uclScreenDefaultsEditor
+    Friend WithEvents UclTraceDBEditor As PlantWatchConfigurator.uclTraceDBEditor
+    Friend WithEvents UclUsersEditor As PlantWatchConfigurator.uclUsersEditor
+    Friend WithEvents UclVariableEditor As PlantWatchConfigurator.uclVariableEditor
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip As ContextMenuStrip
+    Friend WithEvents NewVariableToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShowArrayMembersToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DoNotSortVAriablesAlphabeticallyToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SortVAriablesAlphabeticallyToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ImportVariablesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents WhereReferencedToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents HideArrayMembersToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewOPCServerToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewOPCGroupToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewUserToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewLevelToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewScreenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CreateLogicChartForDeviceToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteCopyRenameMoveOrReorderLogicChartToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewBarcodePrinterToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EnableOPCToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DisableOPCToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EnableTraceabilityToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DisableTraceabilityToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EditTraceabilityDBConnectionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewDatabaseBrowserDatabaseConnectionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CancelToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EnableNetworkClientsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DisableNetworkClientsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents dbstrTreeEditOrNewMode As Label
+    Friend WithEvents dbstrClickedNodeTag As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents dbstrClickedNodeParentType As Label
+    Friend WithEvents dbstrClickedNodeParentTag As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents editorPanel As GroupBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents NewLocalPrinterToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NewNetworkPrinterToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents dbstrClickedNodeType As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents NewPLCToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents IntervalToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents COMPortToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SocketToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents VariableToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ReadFromFileToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuNewIntervalDevice As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As ToolStripMenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmDebug
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,13 @@
+Option Strict On
+Option Explicit On
+Module modStartup
+    ''' <summary>
+    ''' One shared instance of each form, created when this module is first used.
+    ''' </summary>
+    Public FormDebug As New frmDebug
+    Public FormMain As New frmMain
+    Public FormLogicDebug As New frmLogicDebug
+    Public FormLiveMonitor As New frmLiveMonitor
+    Public Sub main()
+    End Sub
+End Module
