@@ -101,6 +101,36 @@ Friend Class dlgDBBrowserChildrenCell
 		End If
 	End Sub
 	
+	''' <summary>
+	''' Shows the stored rows k + ScrollDown_Offset of the cell's child set in the ten screen rows;
+	''' the inverse of SaveDisplayedChildData. A cell without a child set shows empty rows.
+	''' </summary>
+	Public Sub LoadData()
+		Dim j, k As Short
+		j = 0
+		If strLogicCell_DBBrowser_ChildIndex(intCurrentLogicIndex, intCurrentLogicCellIndex) <> "" Then
+			j = CShort(strLogicCell_DBBrowser_ChildIndex(intCurrentLogicIndex, intCurrentLogicCellIndex))
+		End If
+		For k = 1 To 10
+			lblRowIndex(k).Text = CStr(k + ScrollDown_Offset)
+			If j = 0 Then
+				cboVariable(k).Text = ""
+				txtColumn(k).Text = ""
+				cboColumnType(k).Text = ""
+				txtColumnLength(k).Text = ""
+				cboOperator(k).Text = ""
+				txtCondition(k).Text = ""
+			Else
+				cboVariable(k).Text = strLogicCell_DBBrowserChild_Variable(j, k + ScrollDown_Offset)
+				txtColumn(k).Text = strLogicCell_DBBrowserChild_Column(j, k + ScrollDown_Offset)
+				cboColumnType(k).Text = strLogicCell_DBBrowserChild_ColumnType(j, k + ScrollDown_Offset)
+				txtColumnLength(k).Text = strLogicCell_DBBrowserChild_ColumnLength(j, k + ScrollDown_Offset)
+				cboOperator(k).Text = strLogicCell_DBBrowserChild_Operator(j, k + ScrollDown_Offset)
+				txtCondition(k).Text = strLogicCell_DBBrowserChild_Condition(j, k + ScrollDown_Offset)
+			End If
+		Next k
+	End Sub
+
 	Public Sub SaveDisplayedChildData()
 
 		' Only the first save in Create mode allocates a new slot. Switching to Edit makes later

@@ -126,14 +126,14 @@ Public Class frmCrossRef
         Return str
     End Function
 
-    Private Sub Form_Load()
+    Private Sub Form_Load() Handles MyBase.Load
         Me.Text = "DALVOTO - PlantWatch - Cross Reference Map (" + Application.ProductVersion.ToString() + ")"
         Dim Cancel As Integer
         Cancel = Cancel
         btnDeleteSelected.Visible = False
     End Sub
 
-    Private Sub Form_Unload(Cancel As Integer)
+    Private Sub Form_Unload() Handles MyBase.FormClosed
         xrFlexGrid.Rows.Clear()
         btnDeleteSelected.Visible = False
     End Sub
@@ -194,6 +194,8 @@ Public Class frmCrossRef
             f = dlgWriteToOPCCell
         ElseIf typ = "ActionWriteToPLC" Then
             f = dlgWriteToPLCCell
+        ElseIf typ = "ActionWriteToIO" Then
+            f = dlgWriteToIOCell
         ElseIf typ = "ActionWriteToFile" Then
             f = dlgWriteToFileCell
         ElseIf typ = "ActionReadFromFile" Then

@@ -353,7 +353,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub NewRackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewRackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         Dim lngLocation As Point
 
         editorPanel.Text = "Editor - New Rack"

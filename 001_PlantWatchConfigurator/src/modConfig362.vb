@@ -1367,11 +1367,11 @@ Partial Module modConfig362
 
 
             If strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "" Then
+                strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "NativeSQL"
             End If
             'fall through for backlevel systems
 
 
-            strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "NativeSQL"
             line = file.ReadLine
         Loop
 

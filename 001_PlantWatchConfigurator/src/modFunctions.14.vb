@@ -284,6 +284,10 @@ Partial Module modFunctions
 
         For x = intCurrentRackIndex To (intCurrentNumberOfRacks - 1)
             strIORackNumber(x) = strIORackNumber(x + 1)
+            strIORackDisabled(x) = strIORackDisabled(x + 1)
+            strIORackIP(x) = strIORackIP(x + 1)
+            strIORackReadInputsPollRate(x) = strIORackReadInputsPollRate(x + 1)
+            strIORackCommunicationTimeout(x) = strIORackCommunicationTimeout(x + 1)
             strIORackReadStartingAddress(x) = strIORackReadStartingAddress(x + 1)
             strIORackReadLength(x) = strIORackReadLength(x + 1)
             strIORackWriteStartingAddress(x) = strIORackWriteStartingAddress(x + 1)
@@ -391,6 +395,15 @@ Partial Module modFunctions
             strDBB_Database_Description(k) = strDBB_Database_Description(k + 1)
             strDBB_Database_ConnectionString(k) = strDBB_Database_ConnectionString(k + 1)
             strDBB_Database_Timeout(k) = strDBB_Database_Timeout(k + 1)
+            strDBB_Database_SQLorODBCType(k) = strDBB_Database_SQLorODBCType(k + 1)
+            strDBB_Database_ConnectionTestQuery(k) = strDBB_Database_ConnectionTestQuery(k + 1)
+            strDBB_Database_ConnectionTestQuery_Period(k) = strDBB_Database_ConnectionTestQuery_Period(k + 1)
+            strDBB_Database_Disabled(k) = strDBB_Database_Disabled(k + 1)
+            strDBB_Database_UseCommandAndStatusVariables(k) = strDBB_Database_UseCommandAndStatusVariables(k + 1)
+            strDBB_Database_StartCommandVariable(k) = strDBB_Database_StartCommandVariable(k + 1)
+            strDBB_Database_StopCommandVariable(k) = strDBB_Database_StopCommandVariable(k + 1)
+            strDBB_Database_StatusVariable(k) = strDBB_Database_StatusVariable(k + 1)
+            strDBB_Database_LastErrorMsgVariable(k) = strDBB_Database_LastErrorMsgVariable(k + 1)
         Next
         intCurrentNumberOfDBBDatabases = intCurrentNumberOfDBBDatabases - 1
     End Sub
@@ -420,6 +433,7 @@ Partial Module modFunctions
             strDevice_Socket_StatusVariable(k) = strDevice_Socket_StatusVariable(k + 1)
             strDevice_Socket_LastErrorMsgVariable(k) = strDevice_Socket_LastErrorMsgVariable(k + 1)
             strDevice_Variable_AssociatedVariable(k) = strDevice_Variable_AssociatedVariable(k + 1)
+            strDevice_Variable_TriggerOnChangetoZero(k) = strDevice_Variable_TriggerOnChangetoZero(k + 1)
 
             strDevice_COMPort_PortID(k) = strDevice_COMPort_PortID(k + 1)
             strDevice_COMPort_PortSettings(k) = strDevice_COMPort_PortSettings(k + 1)

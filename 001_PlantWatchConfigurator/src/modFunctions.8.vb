@@ -26,11 +26,11 @@ Partial Module modFunctions
         Dim strFileReadingLine As String
         Dim c, b, a As Integer
         Dim fileexists As String
-        Dim strentityname As String
-        Dim strlocationname As String
-        Dim strplantname As String
-        Dim strlinename As String
-        Dim strstationname As String
+        Dim strSelectedEntityName As String
+        Dim strSelectedLocationName As String
+        Dim strSelectedPlantName As String
+        Dim strSelectedLineName As String
+        Dim strSelectedStationName As String
 
         strFileSpec = "c:\PlantWatchConfig\pwEntity.txt"
         ' Set before the file is opened, so that an exception while opening or reading names this
@@ -120,35 +120,35 @@ Partial Module modFunctions
         station_reader.Close()
 
         For c = 0 To intCurrentNumberOfEntitys
-            If strEntityName(c) = strentityname Then
+            If strEntityName(c) = strSelectedEntityName Then
                 intCurrentEntityIndex = c
                 Exit For
             End If
         Next
 
         For c = 0 To intCurrentNumberOfLocations
-            If strLocationName(c) = strlocationname Then
+            If strLocationName(c) = strSelectedLocationName Then
                 intCurrentLocationIndex = c
                 Exit For
             End If
         Next
 
         For c = 0 To intCurrentNumberOfPlants
-            If strPlantName(c) = strplantname Then
+            If strPlantName(c) = strSelectedPlantName Then
                 intCurrentPlantIndex = c
                 Exit For
             End If
         Next
 
         For c = 0 To intCurrentNumberOfLines
-            If strLineName(c) = strlinename Then
+            If strLineName(c) = strSelectedLineName Then
                 intCurrentLineIndex = c
                 Exit For
             End If
         Next
 
         For c = 0 To intCurrentNumberOfStations
-            If strStationName(c) = strstationname Then
+            If strStationName(c) = strSelectedStationName Then
                 intCurrentStationIndex = c
                 Exit For
             End If

@@ -93,9 +93,13 @@ Module modLogicDataCheck
             End If
         End If
         '==================================================================
-        If strLogicCellType(ChartIndex, cellIndex) = "SubString" Or
-           strLogicCellType(ChartIndex, cellIndex) = "SubString" Then
+        If strLogicCellType(ChartIndex, cellIndex) = "SubString" Then
             If LogicDataCheck_SubString(ChartIndex, cellIndex) = False Then
+                Return False
+            End If
+        End If
+        If strLogicCellType(ChartIndex, cellIndex) = "List" Then
+            If LogicDataCheck_List(ChartIndex, cellIndex) = False Then
                 Return False
             End If
         End If
@@ -696,7 +700,7 @@ Module modLogicDataCheck
         End If
         '===========================================================
         'WRITE TO VARIABLE
-        intVariableIndex = GetVariableIndex(strLogicCell_List_DefaultValue(ChartIndex, cellIndex))
+        intVariableIndex = GetVariableIndex(strLogicCell_List_OutputVariable(ChartIndex, cellIndex))
         If intVariableIndex < 1 Then
             bolResult = False
         End If

@@ -300,7 +300,7 @@ Module modXrefLogic
                                 cellfound = xrfAdd("Logic", strLogicAssociatedDeviceName(r), RtnDeviceType(strLogicAssociatedDeviceName(r)), strLogicName(r), strLogicCellName(r, c), strLogicCellType(r, c), RtnCellNo(r, c), VariableName)
                             End If
                         End If
-                        If strLogicCellType(r, c) = "ActionComsumeMaterial" Then
+                        If strLogicCellType(r, c) = "ActionConsumeMaterial" Then
                             If strLogicCell_Consume_ConsumedMaterial_PartNumber_Type(r, c) = "Variable" Then
                                 If strLogicCell_Consume_ConsumedMaterial_PartNumber(r, c) = VariableName Then
                                     cellfound = xrfAdd("Logic", strLogicAssociatedDeviceName(r), RtnDeviceType(strLogicAssociatedDeviceName(r)), strLogicName(r), strLogicCellName(r, c), strLogicCellType(r, c), RtnCellNo(r, c), VariableName)
@@ -636,7 +636,7 @@ Module modXrefLogic
                         End If
                         If strLogicCellType(r, c) = "ActionWriteToDevice" Then
                             If strLogicCell_WriteToDevice_Prefix_Type(r, c) = "Variable" Then
-                                If strLogicCell_WriteToDevice_Prefix_Type(r, c) = VariableName Then
+                                If strLogicCell_WriteToDevice_Prefix(r, c) = VariableName Then
                                     cellfound = xrfAdd("Logic", strLogicAssociatedDeviceName(r), RtnDeviceType(strLogicAssociatedDeviceName(r)), strLogicName(r), strLogicCellName(r, c), strLogicCellType(r, c), RtnCellNo(r, c), VariableName)
                                 End If
                             End If
@@ -750,7 +750,7 @@ Module modXrefLogic
                                 End If
                             End If
                         End If
-                        If strLogicCellType(r, c) = "ActionTrigggerExe" Then
+                        If strLogicCellType(r, c) = "ActionTriggerExe" Then
                             If strLogicCell_TriggerExe_Path_Type(r, c) = "Variable" Then
                                 If strLogicCell_TriggerExe_Path(r, c) = VariableName Then
                                     cellfound = xrfAdd("Logic", strLogicAssociatedDeviceName(r), RtnDeviceType(strLogicAssociatedDeviceName(r)), strLogicName(r), strLogicCellName(r, c), strLogicCellType(r, c), RtnCellNo(r, c), VariableName)

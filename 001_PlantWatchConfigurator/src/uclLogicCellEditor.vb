@@ -345,6 +345,8 @@ Public Class uclLogicCellEditor
                 frm = dlgWriteToOPCCell
             Case "ActionWriteToPLC"
                 frm = dlgWriteToPLCCell
+            Case "ActionWriteToIO"
+                frm = dlgWriteToIOCell
             Case "ActionWriteToFile"
                 frm = dlgWriteToFileCell
             Case "ActionReadFromFile"

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class frmDebug
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmDebug_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmDebug_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim intTemp As Integer
 
         myFormLibrary.frmDebug = Me

@@ -217,15 +217,15 @@ Module modGeneralFunctions
         '-----------------------------------------------------------
         intFontSize = CInt(strGUISmallFontSize)
         If strGUISmallFontBold = "yes" Then intFontBold = 1 Else intFontBold = 0
-        FontSmall = New Font(strGUISmallFontName, intFontSize, FontStyle.Bold)
+        FontSmall = New Font(strGUISmallFontName, intFontSize, CType(intFontBold, FontStyle))
 
         intFontSize = CInt(strGUIMediumFontSize)
         If strGUIMediumFontBold = "yes" Then intFontBold = 1 Else intFontBold = 0
-        FontMedium = New Font(strGUIMediumFontName, intFontSize, FontStyle.Bold)
+        FontMedium = New Font(strGUIMediumFontName, intFontSize, CType(intFontBold, FontStyle))
 
         intFontSize = CInt(strGUILargeFontSize)
         If strGUILargeFontBold = "yes" Then intFontBold = 1 Else intFontBold = 0
-        FontLarge = New Font(strGUILargeFontName, intFontSize, FontStyle.Bold)
+        FontLarge = New Font(strGUILargeFontName, intFontSize, CType(intFontBold, FontStyle))
 
         If strGUIMainFormBGColor = "" Then strGUIMainFormBGColor = "Gray"
         If strGUIMainFormFGColor = "" Then strGUIMainFormFGColor = "White"
@@ -2932,7 +2932,7 @@ Module modGeneralFunctions
     Public Sub UDPListen()
 
         Dim udpClient As System.Net.Sockets.UdpClient
-        Dim groupEP As New System.Net.IPEndPoint(Net.IPAddress.Any, 0)
+        Dim groupEP As New System.Net.IPEndPoint(System.Net.IPAddress.Any, 0)
         Dim ListeningPort As Integer
         Dim bytes() As Byte
         Dim msg As String

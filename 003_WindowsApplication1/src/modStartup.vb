@@ -9,5 +9,7 @@ Module modStartup
     Public FormLogicDebug As New frmLogicDebug
     Public FormLiveMonitor As New frmLiveMonitor
     Public Sub main()
+        Application.EnableVisualStyles()
+        Application.Run(My.Forms.frmMain)
     End Sub
 End Module

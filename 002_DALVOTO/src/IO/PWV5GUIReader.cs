@@ -1,7 +1,6 @@
 using System;
 using DALVOTO.UI;
 using System.Windows.Forms;
-using DALVOTO.IO.Json;
 using System.Drawing;
 
 namespace DALVOTO.IO 

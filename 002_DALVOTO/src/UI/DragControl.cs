@@ -52,8 +52,10 @@ namespace DALVOTO.UI
         {
             if (mouseIsDown)
             {
-                // DoDragDrop blocks until the drop ends; the flag is cleared after it returns, so
-                // later moves without a new press do nothing.
+                // The flag is cleared before DoDragDrop, which blocks until the drop ends: moves
+                // during the drag (Mono still delivers them) and later moves without a new press
+                // start no second drag.
+                mouseIsDown = false;
                 this.DoDragDrop(this, DragDropEffects.All);
             }
             mouseIsDown = false;

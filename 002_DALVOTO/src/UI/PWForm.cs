@@ -8,7 +8,7 @@ namespace DALVOTO.UI
     {
         public string Description;
         public string Name;
-        public string BackgroundColor = "Grey";
+        public string BackgroundColor = "Gray";
 
         public Dictionary<string, PWControl> PWControls = new Dictionary<string, PWControl>();
         public readonly List<PWControl> PWControlsInOrder = new List<PWControl>();
@@ -22,6 +22,7 @@ namespace DALVOTO.UI
         }
 
         private SelectedControlsList _selectedControls;
+        internal SelectedControlsList Selection => _selectedControls;
 
         public void InitSelectionList(Panel editorPanel)
         {

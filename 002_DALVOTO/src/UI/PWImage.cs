@@ -74,7 +74,7 @@ namespace DALVOTO.UI
                 p.BorderStyle = BorderStyle.FixedSingle;}
         }
 
-        [Editor(typeof(PWFileNameEditor), typeof(System.Drawing.Design.UITypeEditor))]
+        [Editor(typeof(PWExecuteLogicButton.PWFileNameEditor), typeof(System.Drawing.Design.UITypeEditor))]
         [Category("Plant Watch")]
         [Description("Path to image to be displayed")]
         public string FixedImage {

@@ -51,7 +51,7 @@ namespace DALVOTO.UI
         [Description("Variable that will Hide the Animation")]
         public string HideVariable { get; set; }
 
-        [Editor(typeof(PWFileNameEditor), typeof(System.Drawing.Design.UITypeEditor))]
+        [Editor(typeof(PWExecuteLogicButton.PWFileNameEditor), typeof(System.Drawing.Design.UITypeEditor))]
         [Category("Visual")]
         [Description("Background Image File Path")]
         [DisplayName("BackGround Image")]

@@ -1,0 +1,114 @@
+Public Class uclDevReadFromFileEditor
+
+    ''' <summary>
+    ''' Prepares Create mode for a new ReadFromFile device. The new device takes the slot after the
+    ''' last device, whose station the caller may have set already (dlgNewDeviceType does).
+    ''' </summary>
+    Public Sub InitData()
+        TreeEditOrNewMode = "Create"
+        LoadStations()
+        txtName.Text = ""
+        txtName.Enabled = True
+        txtDescription.Text = ""
+        txtType.Text = "ReadFromFile"
+        cboStation.Text = strDeviceStation(intCurrentNumberOfDevices + 1)
+        If cboStation.Text = "" Then cboStation.Text = strStationName(intCurrentStationIndex)
+        chkDisabled.Checked = False
+        txtFileSpec.Text = ""
+        cboSearchMethod.SelectedIndex = cboSearchMethod.Items.IndexOf("IsNotNull")
+        txtCompareToValue.Text = ""
+        cboScanRate.SelectedIndex = cboScanRate.Items.IndexOf("1")
+        chkDeleteFileAfterRead.Checked = False
+        cmdDelete.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Shows the device at intCurrentDeviceIndex. The name is locked, because the logic charts
+    ''' find their device by name.
+    ''' </summary>
+    Public Sub LoadData()
+        TreeEditOrNewMode = "Edit"
+        LoadStations()
+        txtName.Text = strDeviceName(intCurrentDeviceIndex)
+        txtName.Enabled = False
+        txtDescription.Text = strDeviceDescription(intCurrentDeviceIndex)
+        txtType.Text = strDeviceType(intCurrentDeviceIndex)
+        cboStation.Text = strDeviceStation(intCurrentDeviceIndex)
+        chkDisabled.Checked = (strDeviceDisabled(intCurrentDeviceIndex) = "Yes")
+        txtFileSpec.Text = strDevice_ReadFromFile_FileSpec(intCurrentDeviceIndex)
+        cboSearchMethod.SelectedIndex = cboSearchMethod.Items.IndexOf(strDevice_ReadFromFile_SearchMethod(intCurrentDeviceIndex))
+        txtCompareToValue.Text = strDevice_ReadFromFile_CompareToValue(intCurrentDeviceIndex)
+        cboScanRate.SelectedIndex = cboScanRate.Items.IndexOf(strDevice_ReadFromFile_ScanRate(intCurrentDeviceIndex))
+        chkDeleteFileAfterRead.Checked = (strDevice_ReadFromFile_DeleteFileAfterRead(intCurrentDeviceIndex) = "Yes")
+        cmdDelete.Visible = True
+    End Sub
+
+    Private Sub LoadStations()
+        cboStation.Items.Clear()
+        For i As Integer = 1 To intCurrentNumberOfStations
+            cboStation.Items.Add(strStationName(i))
+        Next i
+    End Sub
+
+    Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        frmMain.UclDevReadFromFileEditor.Visible = False
+        frmMain.editorPanel.Text = "Editor"
+    End Sub
+
+    Private Sub cmdDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
+        ' A device that a chart's cells read from stays.
+        If Not OkayToDeleteDevice(strDeviceName(intCurrentDeviceIndex)) Then
+            MsgBox("The device is used by these logic charts:" & vbCrLf & ReturnNamesOfLogicsUsingDevice(strDeviceName(intCurrentDeviceIndex)))
+            Exit Sub
+        End If
+        DeviceDeleteCurrent()
+        frmMain.UclDevReadFromFileEditor.Visible = False
+        frmMain.ResetEditorPanel()
+        frmMain.RefreshTreeData()
+    End Sub
+
+    Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+        Dim strMsg As String
+
+        ' As in the other editors, the name and data checks gate Create mode only; Edit writes
+        ' back to the current index.
+        If TreeEditOrNewMode = "Create" Then
+            If CheckForDuplicateDevice(txtName.Text) Or CheckForDuplicateLogicChart(txtName.Text) Or CheckForDuplicateOPCServer(txtName.Text) Or CheckForDuplicatePLCDevices(txtName.Text) Or CheckForDuplicateDatabase(txtName.Text) Or CheckForDuplicateIORack(txtName.Text) Then
+                MsgBox("You must use a unique name for the device")
+                Exit Sub
+            End If
+            strMsg = CheckForValidData()
+            If strMsg <> "" Then
+                MsgBox(strMsg)
+                Exit Sub
+            End If
+            intCurrentNumberOfDevices = intCurrentNumberOfDevices + 1
+            intCurrentDeviceIndex = intCurrentNumberOfDevices
+        End If
+
+        strDeviceName(intCurrentDeviceIndex) = txtName.Text
+        strDeviceDescription(intCurrentDeviceIndex) = txtDescription.Text
+        strDeviceType(intCurrentDeviceIndex) = "ReadFromFile"
+        strDeviceStation(intCurrentDeviceIndex) = cboStation.Text
+        strDeviceDisabled(intCurrentDeviceIndex) = IIf(chkDisabled.Checked, "Yes", "No")
+        strDevice_ReadFromFile_FileSpec(intCurrentDeviceIndex) = txtFileSpec.Text
+        strDevice_ReadFromFile_SearchMethod(intCurrentDeviceIndex) = cboSearchMethod.Text
+        strDevice_ReadFromFile_CompareToValue(intCurrentDeviceIndex) = txtCompareToValue.Text
+        strDevice_ReadFromFile_ScanRate(intCurrentDeviceIndex) = cboScanRate.Text
+        strDevice_ReadFromFile_DeleteFileAfterRead(intCurrentDeviceIndex) = IIf(chkDeleteFileAfterRead.Checked, "Yes", "No")
+
+        frmMain.UclDevReadFromFileEditor.Visible = False
+        frmMain.ResetEditorPanel()
+        frmMain.RefreshTreeData()
+    End Sub
+
+    Private Function CheckForValidData() As String
+        Dim strMessage As String = ""
+        If txtName.Text = "" Then strMessage = "You must have a name for a device"
+        If IsNumeric(txtName.Text) Then strMessage = "The name for the device must contain 1 alphanumeric character"
+        If txtFileSpec.Text = "" Then strMessage = "You must have a file spec"
+        If cboSearchMethod.Text = "" Then strMessage = "You must select a search method"
+        If cboScanRate.Text = "" Then strMessage = "You must select a scan rate"
+        Return strMessage
+    End Function
+End Class

@@ -1,0 +1,20 @@
+#!/usr/bin/env bash
+# Builds and starts one of the three programs under Mono, from the working folder run/work, in which
+# the paths the code names (c:\PlantWatchConfig, c:\plantwatchconfig, C:\PlantWatchConfig,
+# c:\PlantWatchTemp) lead to one copy of the sample configuration (made when run/work is missing).
+# Usage: ./start.sh configurator|editor|runtime      (rm -rf run/work for a fresh copy)
+set -e
+root=$(cd "$(dirname "$0")" && pwd)
+case "${1:-}" in
+  configurator) proj=001_PlantWatchConfigurator/src/PlantWatchConfigurator.vbproj; exe=PlantWatchConfigurator.exe ;;
+  editor) proj=002_DALVOTO/src/DALVOTO.csproj; exe=PWUIEditorApplication.exe ;;
+  runtime) proj=003_WindowsApplication1/src/WindowsApplication1.vbproj; exe=WindowsApplication1.exe ;;
+  *) echo "usage: $0 configurator|editor|runtime"; exit 2 ;;
+esac
+dotnet build "$root/$proj" -nologo -v q -o "$root/run/bin/$1"
+work=$root/run/work
+[ -d "$work" ] || "$root/sample/layout.sh" "$work"
+cd "$work"
+export MONO_IOMAP=all
+if [ -n "${DISPLAY:-}" ]; then exec mono "$root/run/bin/$1/$exe"; fi
+exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$root/run/bin/$1/$exe"

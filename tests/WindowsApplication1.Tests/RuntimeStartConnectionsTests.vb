@@ -1,0 +1,66 @@
+Imports System.Net
+Imports System.Net.Sockets
+
+''' <summary>
+''' Issue 6 jobs 3, 4 and 9 from the runtime's start (RuntimeStartApp's configuration): the chart
+''' WriteOut writes the PLC and the OPC server through their stand-ins and the variables follow the
+''' tag and the item; a remote client on loopback is served over UDP.
+''' </summary>
+<Collection("Runtime globals")>
+Public Class RuntimeStartConnectionsTests
+    Implements IDisposable
+
+    Public Sub New()
+        Begin()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RuntimeStartApp.End()
+    End Sub
+
+    <Fact>
+    Public Sub Plc_TheWriteCellWritesTheTagAndThePlcTagVariableFollowsIt()
+        Assert.True(WaitFor(Function() VarValue("PLCCounter") = "7", 5))
+        Assert.Contains(modASCommFunctions.Log, Function(m) m IsNot Nothing AndAlso m.EndsWith("PLC Changed value-tag PLCCounter=7"))
+    End Sub
+
+    <Fact>
+    Public Sub Opc_TheWriteCellWritesTheItemAndTheOpcVariableFollowsIt()
+        Assert.Equal("OPC_STATUS_RUNNING", strOPC_Server_Status(1))
+        Assert.True(WaitFor(Function() VarValue("OPCSetpoint") = "42.5", 5))
+    End Sub
+
+    <Fact>
+    Public Sub RemoteClient_GetsTheUpdatesAndItsCommandsAct()
+        Using client As New UdpClient(New IPEndPoint(IPAddress.Loopback, SendPort))
+            client.Client.ReceiveTimeout = 5000
+            Dim sendToRuntime = Sub(message As String) client.Send(Text.Encoding.ASCII.GetBytes(message), message.Length, New IPEndPoint(IPAddress.Loopback, ListenPort))
+            Dim receiveUntil = Function(prefix As String) As String
+                                   Dim from As New IPEndPoint(IPAddress.Any, 0)
+                                   Do
+                                       Dim message As String = Text.Encoding.ASCII.GetString(client.Receive(from))
+                                       If message.StartsWith(prefix) Then Return message
+                                   Loop
+                               End Function
+
+            sendToRuntime("@ClientAnounce-127.0.0.1-End")
+            Assert.Equal("@ConnectionAccepted-127.0.0.1", receiveUntil("@ConnectionAccepted"))
+            Assert.Contains("Hello PlantWatch", receiveUntil("@InitialConnectionUpdate--InitialC"))
+
+            sendToRuntime("@Input-127.0.0.1-1-1-55-End")
+            Assert.True(WaitFor(Function() VarValue("Setpoint") = "55", 5))
+            Dim update As String = receiveUntil("@UpdateVariables--")
+            Do Until update.Contains(GetVariableIndex("Setpoint").ToString("0000") & "000255")
+                update = receiveUntil("@UpdateVariables--")
+            Loop
+
+            Ui(Sub() strDeviceDisabled(1) = "Yes")   ' Tick1s would set Greeting again
+            Try
+                sendToRuntime("@SetVariable-127.0.0.1-1-1-End")
+                Assert.True(WaitFor(Function() VarValue("Greeting") = "Pressed", 5))
+            Finally
+                Ui(Sub() strDeviceDisabled(1) = "No")
+            End Try
+        End Using
+    End Sub
+End Class

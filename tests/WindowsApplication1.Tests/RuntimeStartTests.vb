@@ -1,0 +1,235 @@
+Imports System.Reflection
+
+''' <summary>
+''' The runtime's jobs (issue 4), each through frmMain as the program joins it, on the sample
+''' configuration, plus the rules they rest on.
+''' </summary>
+<Collection("Runtime globals")>
+Public Class RuntimeStartTests
+    Implements IDisposable
+
+    Public Sub New()
+        Begin()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RuntimeStartApp.End()
+    End Sub
+
+    Private Shared Sub ClickLabel(ByVal lbl As Label)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lbl, New Object() {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub EnterPassword(ByVal request As Button, ByVal password As String)
+        Ui(Sub()
+               request.PerformClick()
+               MainForm.txtPassword.Text = password
+               MainForm.cmdProcessPWRequest.PerformClick()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job1_StartReadsConfigAndTheIntervalDeviceRunsTheChart()
+        Dim frm = MainForm
+        Assert.True(bolSystemIsInitialized)
+        Assert.True(Ui(Function() frm.tmrMainLoop.Enabled))
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("Greeting"), "0", 0, 0))
+        Assert.True(WaitFor(Function() VarValue("Greeting") = "Hello PlantWatch", 5))
+    End Sub
+
+    <Fact>
+    Public Sub Job2_ShutdownNeedsThePasswordAndTheDelayTimerShutsDown()
+        Dim frm = MainForm
+        Ui(Sub() frm.tmrMainLoop.Enabled = False)   ' the next MainLoop would end the process
+        Try
+            EnterPassword(frm.cmdShutdownRequest, "wrong")
+            Assert.False(ShutDownAll)
+            Assert.Contains("Incorrect password for Shutdown", Ui(Function() frm.lblFlashMessage.Text))
+
+            EnterPassword(frm.cmdShutdownRequest, strPassword)
+            Assert.True(ShutDownAll)
+
+            ShutDownAll = False
+            Ui(Sub()
+                   frm.tmrShutDownDelay.Interval = 100
+                   frm.tmrShutDownDelay.Enabled = True
+               End Sub)
+            Assert.True(WaitFor(Function() ShutDownAll, 5))
+            Assert.False(Ui(Function() frm.tmrShutDownDelay.Enabled))
+        Finally
+            ShutDownAll = False
+            Ui(Sub() frm.tmrMainLoop.Enabled = True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Job3_DebugWindowsOpenThroughThePasswordFrame()
+        Dim frm = MainForm
+        EnterPassword(frm.cmdDebugRequest, "wrong")
+        Assert.Null(OpenForm(Of frmDebug)())
+
+        EnterPassword(frm.cmdDebugRequest, strPassword)
+        Dim dbg = OpenForm(Of frmDebug)()
+        Assert.NotNull(dbg)
+        Assert.Equal(intCurrentNumberOfVars + intCurrentNumberOfSystemVars, Ui(Function() dbg.cboWatchTagList.Items.Count))
+
+        Ui(Sub() dbg.btnShowPLCComm.PerformClick())
+        Assert.NotNull(OpenForm(Of frmASCComm)())
+        Ui(Sub() dbg.cmdOpenFormLiveMonitor.PerformClick())
+        Assert.NotNull(OpenForm(Of frmLiveMonitor)())
+        Ui(Sub() frm.cmdLogicDebug.PerformClick())
+        Assert.NotNull(OpenForm(Of frmLogicDebug)())
+
+        Ui(Sub()
+               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x IsNot frm).ToArray()
+                   f.Close()
+               Next
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job4_LoginWithAUserAndAutoLogoutAfterItsTimeout()
+        Dim frm = MainForm
+        Ui(Sub() frm.cmdOpenLoginScreen.PerformClick())
+        Dim login = OpenForm(Of frmLogin)()
+        Ui(Sub()
+               login.cboUsers.Text = "admin"
+               login.txtPassword.Text = "admin"
+               login.cmdLoginNow.PerformClick()
+           End Sub)
+        Assert.True(GraphicsSecurity_UserLoggedIn)
+        Assert.Equal("admin", ScreenSecurity_User_Name(GraphicsSecurity_CurrentUserIndex))
+        Assert.Equal(10, GraphicsSecurity_TimeoutMinutesRemaining)
+        Assert.True(Ui(Function() frm.tmrAutoLogout.Enabled))
+
+        Ui(Sub() frm.tmrAutoLogout.Interval = 20)   ' a minute per tick, shortened
+        Assert.True(WaitFor(Function() Not GraphicsSecurity_UserLoggedIn, 10))
+        Assert.Equal(0, GraphicsSecurity_CurrentUserIndex)
+        Assert.False(Ui(Function() frm.tmrAutoLogout.Enabled))
+        Ui(Sub() frm.tmrAutoLogout.Interval = 60000)
+    End Sub
+
+    <Fact>
+    Public Sub Job5_NumpadOnOffAndATypedValueReachesTheInput()
+        Dim frm = MainForm
+        Dim wasOn As Boolean = bolNumpad_Enabled
+        Ui(Sub() frm.cmdEnableNumpad.PerformClick())
+        Assert.NotEqual(wasOn, bolNumpad_Enabled)
+        Ui(Sub() frm.cmdEnableNumpad.PerformClick())
+        Assert.Equal(wasOn, bolNumpad_Enabled)
+
+        Ui(Sub() Numpad_Display(1))
+        Dim pad = OpenForm(Of frmNumpad)()
+        Ui(Sub()
+               pad.cmdNumber4.PerformClick()
+               pad.cmdNumber2.PerformClick()
+               pad.cmdEnter.PerformClick()
+           End Sub)
+        Assert.Equal("42", VarValue("Setpoint"))
+
+        Ui(Sub() Numpad_Display(1))
+        pad = OpenForm(Of frmNumpad)()
+        Ui(Sub()
+               pad.cmdNumber7.PerformClick()
+               pad.cmdCancel.PerformClick()
+           End Sub)
+        Assert.Equal("42", VarValue("Setpoint"))
+    End Sub
+
+    <Fact>
+    Public Sub Job6_FlashMessageIsClearedAndTheSidePanelCollapsesAndExpands()
+        Dim frm = MainForm
+        Ui(Sub() LogRecord("Error", "RuntimeStartTests", "flash me"))
+        Assert.EndsWith("flash me", Ui(Function() frm.lblFlashMessage.Text))
+        Assert.EndsWith("flash me", Ui(Function() CStr(frm.lstSysLog.Items(0))))
+        Ui(Sub() frm.cmdClearlblFlashMessage.PerformClick())
+        Assert.Equal("", Ui(Function() frm.lblFlashMessage.Text))
+        Assert.Equal(0, Ui(Function() frm.lstSysLog.Items.Count))
+
+        Dim expanded As System.Drawing.Rectangle = Ui(Function() frm.CtrlPanel.Bounds)
+        Ui(Sub() ClickLabel(frm.lblExpandCollapseSySTab))
+        Dim collapsed As System.Drawing.Rectangle = Ui(Function() frm.CtrlPanel.Bounds)
+        Assert.Equal(expanded.Right, collapsed.Right)
+        Assert.Equal(expanded.Width - 140, collapsed.Width)
+        Ui(Sub() ClickLabel(frm.lblExpandCollapseSySTab))
+        Assert.Equal(expanded, Ui(Function() frm.CtrlPanel.Bounds))
+    End Sub
+
+    <Fact>
+    Public Sub Job7_LogsGoToTheLogFolderAsTheLoggingSetupSays()
+        Dim frm = MainForm
+        Dim log As String = Path.Combine("c:", "PlantWatchTemp", "SystemLog_DOY" & Now.DayOfYear.ToString & ".Log")
+        Assert.True(bolLogFile_Logic_Enabled)
+        Assert.False(bolLogFile_Stack_Enabled)
+        Assert.True(WaitFor(Function() File.ReadAllText(log).Contains("-Logic-Function = Math:ChartName = SetGreeting"), 5))
+        Dim text As String = File.ReadAllText(log)
+        Assert.Contains("***************System Startup********", text)
+        Assert.DoesNotContain("-Stack-", text)
+    End Sub
+
+    <Fact>
+    Public Sub ReadInConfig_ReadsEachFileOfTheSample()
+        Dim frm = MainForm
+        Assert.Equal("secret", strPassword)
+        Assert.Equal("363", strConfigurationFilesVersion)
+        Assert.Equal("yes", strRemoteClientEnabled)
+        Assert.True(bolLogFile_Enabled And bolLogFile_Client_Enabled And Not bolLogFile_KeepLogOpen)
+        Assert.Equal(1, intCurrentNumberOfUsers)
+        Assert.Equal("admin", ScreenSecurity_User_Password(1))
+        Assert.Equal("Supervisor", ScreenSecurity_User_AssignedLevels(1, 2))
+        Assert.Equal("Interval", strDeviceType(1))
+        Assert.Equal(2, intCurrentNumberOfLogics)
+        Assert.Equal(strDeviceName(1), strLogicAssociatedDeviceName(1))
+        Assert.Equal("Math", strLogicCellType(1, 1))
+        Assert.Equal("Tank.Setpoint", strLogicCell_WriteToOPC_ItemAddress(2, 2))
+        Assert.Equal("127.0.0.1", strPLC_IP_Address(1))
+        Assert.Equal("PLC1", strPLC_Group_Device_Name(1))
+        Assert.Equal("Write", strOPC_Group_ReadOrWrite(intOPC_NumberOf_OPCGroups))
+        Assert.Equal(GetVariableIndex("OPCSetpoint"), intOPC_Group_Items_VariableIndex(1, 1))
+        Assert.Equal(SendPort.ToString, PlantwatchServerSendingPort)
+        Assert.Equal("Main", strGUI_Name(intCurrentGUIIndex))
+        Assert.Equal("SetToValue", strGUI_Button_Type(intCurrentGUIIndex, 1))
+        Assert.Equal(1, intGUI_NumberOf_Used_Inputs(intCurrentGUIIndex))
+        Assert.Equal(GetVariableIndex("Setpoint"), CInt(strGUI_Input_Variable(intCurrentGUIIndex, 1)))
+    End Sub
+
+    <Fact>
+    Public Sub Stack_TheOldestEntryLeavesFirst()
+        Dim frm = MainForm
+        Ui(Sub()
+               frm.tmrMainLoop.Enabled = False
+               Dim before As Integer = intStackLenghtCurrent
+               StackAdd(1, "first")
+               StackAdd(1, "second")
+               Assert.Equal(before + 2, intStackLenghtCurrent)
+               intStackPoppedOffHasBeenHandled = True
+               For i As Integer = 0 To before
+                   StackRemove()
+               Next
+               Assert.Equal("first", strStackPoppedCurrentValue)
+               StackRemove()
+               Assert.Equal("second", strStackPoppedCurrentValue)
+               Assert.Equal(0, intStackLenghtCurrent)
+               frm.tmrMainLoop.Enabled = True
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SecurityCheck_NeedsALoggedInUserWithTheLevel()
+        Dim frm = MainForm
+        Ui(Sub()
+               Assert.True(GUI_ScreenSecurityCheck(""))
+               GraphicsSecurity_UserLoggedIn = False
+               Assert.False(GUI_ScreenSecurityCheck("Operator"))
+               GraphicsSecurity_CurrentUserIndex = 1
+               GraphicsSecurity_UserLoggedIn = True
+               Assert.True(GUI_ScreenSecurityCheck("Supervisor"))
+               Assert.False(GUI_ScreenSecurityCheck("Engineer"))
+               GraphicsSecurity_UserLoggedIn = False
+               GraphicsSecurity_CurrentUserIndex = 0
+               For Each f In Application.OpenForms.OfType(Of frmLogin)().ToArray()
+                   f.Close()
+               Next
+           End Sub)
+    End Sub
+End Class
