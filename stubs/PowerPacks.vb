@@ -49,6 +49,8 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Sub
 
         Friend MustOverride Sub Draw(g As Graphics)
+
+        Friend MustOverride Sub Scale(factor As SizeF)
     End Class
 
     Public Class LineShape
@@ -94,6 +96,13 @@ Namespace Microsoft.VisualBasic.PowerPacks
                 Changed()
             End Set
         End Property
+
+        Friend Overrides Sub Scale(factor As SizeF)
+            _x1 = CInt(_x1 * factor.Width)
+            _x2 = CInt(_x2 * factor.Width)
+            _y1 = CInt(_y1 * factor.Height)
+            _y2 = CInt(_y2 * factor.Height)
+        End Sub
 
         Friend Overrides Sub Draw(g As Graphics)
             Using p As New Pen(BorderColor, BorderWidth)
@@ -142,6 +151,15 @@ Namespace Microsoft.VisualBasic.PowerPacks
             If _painted IsNot Nothing Then RemoveHandler _painted.Paint, AddressOf PaintShapes
             _painted = Parent
             If _painted IsNot Nothing Then AddHandler _painted.Paint, AddressOf PaintShapes
+            InvalidateOwner()
+        End Sub
+
+        ''' <summary>The shapes follow the scaling of the control that holds them.</summary>
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            For Each s In Shapes.Items
+                s.Scale(factor)
+            Next
             InvalidateOwner()
         End Sub
 

@@ -223,7 +223,7 @@ Friend Class dlgChangeCellType
         txtDescription.Text = strLogicCellDescription(intCurrentLogicCellRowIndex, intCurrentLogicCellColIndex)
         txtName.Text = publictxtname
         txtDescription.Text = publicdescription
-        pbIconImage.Image = findcelltype(strLogicCellType(intCurrentLogicCellRowIndex, intCurrentLogicCellColIndex))
+        pbIconImage.Image = findcelltype(strLogicCellType(intCurrentLogicIndex, intCurrentLogicCellIndex))
     End Sub
 
     Private Sub FillDropdowns()

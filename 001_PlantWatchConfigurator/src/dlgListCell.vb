@@ -16,11 +16,11 @@ Friend Class dlgListCell
         Dim StrError As String = ""
         Dim OK_To_Save As Boolean = True
 
-        If optSourceTypeVariable.Checked = True And GetVariableIndex(cboSourceVariable.Text) < 1 Then
+        If optSourceTypeVariable.Checked = True AndAlso GetVariableIndex(cboSourceVariable.Text) < 1 Then
             StrError = "You must enter a valid Variable Name for the Source"
             OK_To_Save = False
         End If
-        If optDefaultValueTypeVariable.Checked = True And GetVariableIndex(cboDefaultValueVariable.Text) < 1 Then
+        If optDefaultValueTypeVariable.Checked = True AndAlso GetVariableIndex(cboDefaultValueVariable.Text) < 1 Then
             StrError = "You must enter a valid Variable Name for the Default Value"
             OK_To_Save = False
         End If

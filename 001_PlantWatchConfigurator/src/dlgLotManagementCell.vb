@@ -17,24 +17,24 @@ Friend Class dlgLotManagementCell
         Dim StrError As String = ""
         Dim OK_To_Save As Boolean = True
 
-        If optPartNumberTypeVariable.Checked = True And GetVariableIndex(cboPartNumberVariable.Text) < 1 Then
+        If optPartNumberTypeVariable.Checked = True AndAlso GetVariableIndex(cboPartNumberVariable.Text) < 1 Then
             StrError = "You must enter a valid Variable Name for the Part Number"
             OK_To_Save = False
         End If
-        If optPartProducerTypeVariable.Checked = True And GetVariableIndex(cboPartProducerVariable.Text) < 1 Then
+        If optPartProducerTypeVariable.Checked = True AndAlso GetVariableIndex(cboPartProducerVariable.Text) < 1 Then
             StrError = "You must enter a valid Variable Name for the Part Producer"
             OK_To_Save = False
         End If
-        If optPartSerialNumberTypeVariable.Checked = True And GetVariableIndex(cboPartSerialNumberVariable.Text) < 1 Then
+        If optPartSerialNumberTypeVariable.Checked = True AndAlso GetVariableIndex(cboPartSerialNumberVariable.Text) < 1 Then
             StrError = "You must enter a valid Variable Name for the Serial Number"
             OK_To_Save = False
         End If
-        If optLotQuantityTypeVariable.Checked = True And GetVariableIndex(cboLotQuantityVariable.Text) < 1 Then
+        If optLotQuantityTypeVariable.Checked = True AndAlso GetVariableIndex(cboLotQuantityVariable.Text) < 1 Then
             StrError = "You must enter a valid Variable Name for the Lot Quantity"
             OK_To_Save = False
         End If
         ' The runtime converts a constant quantity with CInt.
-        If optLotQuantityTypeConstant.Checked = True And Not IsNumeric(txtLotQuantityConstant.Text) Then
+        If optLotQuantityTypeConstant.Checked = True AndAlso Not IsNumeric(txtLotQuantityConstant.Text) Then
             StrError = "The Lot Quantity must be numeric"
             OK_To_Save = False
         End If

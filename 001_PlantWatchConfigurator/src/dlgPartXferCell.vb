@@ -17,11 +17,11 @@ Friend Class dlgPartXferCell
         Dim StrError As String = ""
         Dim OK_To_Save As Boolean = True
 
-        If optPartNumberTypeVariable.Checked = True And GetVariableIndex(cboPartNumberVariable.Text) < 1 Then
+        If optPartNumberTypeVariable.Checked = True AndAlso GetVariableIndex(cboPartNumberVariable.Text) < 1 Then
             StrError = "You must enter a valid Variable Name for the Part Number"
             OK_To_Save = False
         End If
-        If optPartSerialNumberTypeVariable.Checked = True And GetVariableIndex(cboPartSerialNumberVariable.Text) < 1 Then
+        If optPartSerialNumberTypeVariable.Checked = True AndAlso GetVariableIndex(cboPartSerialNumberVariable.Text) < 1 Then
             StrError = "You must enter a valid Variable Name for the Serial Number"
             OK_To_Save = False
         End If

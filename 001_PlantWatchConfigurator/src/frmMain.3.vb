@@ -148,7 +148,7 @@ Partial Public Class frmMain
             intCurrentLogicIndex = intClickedNodeTypeIndex
             TreeEditOrNewMode = "Edit"
             UclNewLogicChart.LoadData()
-
+            UclNewLogicChart.Location = New Point(editorPanel.Location.X + 10, editorPanel.Location.Y + 20)
             UclNewLogicChart.Visible = True
             UclNewLogicChart.BringToFront()
 

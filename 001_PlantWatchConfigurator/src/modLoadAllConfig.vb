@@ -12,7 +12,7 @@ Module modLoadAllConfig
     Public Sub LoadAllConfig()
         Dim systemFile As String = "c:\PlantWatchConfig\pwsystem.txt"
 
-        If Dir(systemFile) = "" Then
+        If Not System.IO.File.Exists(systemFile) Then
             AddDefaultConfiguration()
             Exit Sub
         End If

@@ -91,8 +91,7 @@ Partial Class uclLogicEditor
         '
         'uclLogicEditor
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit
         Me.AutoScroll = True
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.Name = "uclLogicEditor"

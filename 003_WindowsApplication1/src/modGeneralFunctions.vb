@@ -1044,7 +1044,7 @@ Module modGeneralFunctions
         Dim i As Integer
         Dim k As Integer
 
-        MbusWriteArrayLen = UBound(WriteData) - LBound(WriteData) + 1
+        MbusWriteArrayLen = UBound(WriteData) - LBound(WriteData)
         intStarAddressLSB = StartAddress Mod 256
         intStarAddressMSB = StartAddress \ 256
         intValueLSB = MbusWriteArrayLen Mod 256
@@ -1056,7 +1056,7 @@ Module modGeneralFunctions
         command(2) = CByte(0)    'Protocol ID MSB, fixed to 00
         command(3) = CByte(0)    'Protocol ID LSB, fixed to 00
         command(4) = CByte(0)    'Message Length MSB, fixed to 00
-        command(5) = CByte(5 + 2 * MbusWriteArrayLen)    'Subsequent Bytes (Dependent on command)
+        command(5) = CByte(7 + 2 * MbusWriteArrayLen)    'Subsequent Bytes (Dependent on command)
         command(6) = CByte(1)   'Unit ID = 1, Rack IP address as server
         command(7) = CByte(16)   'Function Code, Write = 16
         command(8) = CByte(intStarAddressMSB)    'Starting address of register to be written, MSB

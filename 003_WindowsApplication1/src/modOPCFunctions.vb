@@ -178,9 +178,9 @@ Module modOPCFunctions
                 strOPC_OPCNewValue_Timestamp = Date.Now
                 TempItemID = ReadItemData.OpcIDef.ItemID
                 ' The scan does not stop at the first match, so every table entry with this
-                ' address updates its variable.
+                ' address updates its variable. Write-group entries (variable index -1) have none.
                 For m = 1 To intOPC_NumberOf_Read_Items
-                    If strOPC_Runtime_Read_Item_Address(m) = TempItemID Then
+                    If strOPC_Runtime_Read_Item_Address(m) = TempItemID And CInt(strOPC_Runtime_Read_Item_VariableIndex(m)) > 0 Then
                         SetVarRunTimeValue(CInt(strOPC_Runtime_Read_Item_VariableIndex(m)), TempValue.ToString, 0, 0, "DataChangeHandler for OPC")
                         'Log the OPC value change for timestamp reasons.
                         LogRecord("OPC", "DataChangeHandler", "OPC Changed value-tag " & strVarName(CInt(strOPC_Runtime_Read_Item_VariableIndex(m))) & "=" & TempValue.ToString)

@@ -16,4 +16,31 @@ Public Class CoreLoadSaveTests
         Assert.Equal("SetGreeting", strLogicName(1))
     End Sub
 
+    <Fact>
+    Public Sub SaveAllConfig363_WritesFilesThatLoadBackUnchanged()
+        UseSampleConfig()
+        LoadAllConfig()
+        Dim first As String = SaveIntoNewFolder()
+        LoadAllConfig()
+        Assert.Equal("secret", strPWPassword)
+        Assert.Equal("SetGreeting", strLogicName(1))
+        Dim second As String = SaveIntoNewFolder()
+
+        Assert.Equal(Directory.GetFiles(first).Length, Directory.GetFiles(second).Length)
+        For Each f In Directory.GetFiles(first)
+            Assert.Equal(File.ReadAllText(f), File.ReadAllText(Path.Combine(second, Path.GetFileName(f))))
+        Next
+    End Sub
+
+    ''' <summary>Saves into a new working folder whose configuration folder is emptied first.</summary>
+    Private Function SaveIntoNewFolder() As String
+        Dim cfg As String = UseSampleConfig()
+        For Each f In Directory.GetFiles(cfg)
+            File.Delete(f)
+        Next
+        SaveAllConfig363()
+        Assert.True(File.Exists(Path.Combine(cfg, "pwsystem.txt")))
+        Return cfg
+    End Function
+
 End Class

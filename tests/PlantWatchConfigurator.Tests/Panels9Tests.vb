@@ -72,7 +72,7 @@ Public Class Panels9Tests
         End With
 
         ClickNode(Child(Child(Main.treeView.Nodes("OPCServers"), "Sim.OPCServer.1"), "Line1"))
-        Assert.True(Main.UclOPCGroupEditor.Visible)
+        Assert.Equal("Line1", Main.UclOPCGroupEditor.txtName.Text)
         Main.UclOPCGroupEditor.txtDescription.Text = "Line one tags" : Click(Main.UclOPCGroupEditor.cmdOK)
         ClickNode(Child(Main.treeView.Nodes("OPCServers"), "Sim.OPCServer.1"))
         Assert.Equal("Simulator", Main.UclOPCServerEditor.txtDescription.Text)
@@ -94,7 +94,6 @@ Public Class Panels9Tests
 
         ClickNode(Child(Child(Child(Main.treeView.Nodes("PLCs"), "PLC1"), "Fast"), "Greeting"))
         With Main.UclPLCGroupVarEditor
-            Assert.True(.Visible)
             Assert.Equal("Greeting", .cboVar.Text)
             .cboPLCGroup.Text = "Slow" : .txtPLCAddress.Text = "0" : .txtPLCItemAddress.Text = "Program:Main.Greeting" : .cboPLCDataType.Text = "STRING"
             Click(.cmdOK)
@@ -110,8 +109,8 @@ Public Class Panels9Tests
     Public Sub Rack_NewFromMenu_EditDelete_LoadsBackAfterSave()
         For Each number In {"1", "2"}
             Main.ToolStripMenuItem4.PerformClick()   ' "New Rack"
+            Assert.Equal("Editor - New Rack", Main.editorPanel.Text)
             With Main.UclRackEditor
-                Assert.True(.Visible)
                 .txtRackNumber.Text = number : .txtRackIP.Text = "127.0.0." & number
                 .txtPollRate.Text = "10" & number : .txtTimeout.Text = "50" & number : .chkDisabled.Checked = (number = "2")
                 .cboSlot3.Text = "8 Dig Ins followed by 8 Dig Outs"

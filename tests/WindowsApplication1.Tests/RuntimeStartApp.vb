@@ -8,7 +8,7 @@ Imports System.Threading
 ''' adds what the jobs need. The modules reach the default frmMain of the thread they run on, so
 ''' every test step that calls them runs on that thread (Ui). Other test classes of the collection
 ''' "Runtime globals" read their configuration into the same globals: Begin reads this one back
-''' in, and the main loop runs only during these tests.
+''' in and initializes again as the start does, and the main loop runs only during these tests.
 ''' </summary>
 Public Module RuntimeStartApp
     Private ReadOnly Started As New ManualResetEventSlim(False)
@@ -30,8 +30,10 @@ Public Module RuntimeStartApp
         ElseIf Environment.CurrentDirectory <> _workFolder Then
             Environment.CurrentDirectory = _workFolder
             Ui(Sub()
-                   ReadInServerIPandPort()
+                   strRemoteClientEnabled = "no"   ' the UDP listener of the first start keeps running
                    ReadInConfig()
+                   InitializeAll()
+                   ReadInServerIPandPort()
                    _form.ShowScreen()
                End Sub)
         End If
@@ -57,7 +59,7 @@ Public Module RuntimeStartApp
     End Sub
 
     ''' <summary>
-    ''' The sample plus: an input on the new variable Setpoint; a PLC (PLC1 at loopback, group Group1)
+    ''' The sample plus: an auto-logout after 2 minutes for admin; an input on the new variable Setpoint; a PLC (PLC1 at loopback, group Group1)
     ''' with the "PLC Tag" variable PLCCounter on tag Counter_Tag; an OPC group on the server
     ''' Sim.OPCServer.1 with the OPC variable OPCSetpoint on item Tank.Setpoint; a chart WriteOut,
     ''' run by Tick1s, whose cells write 7 to Counter_Tag and 42.5 to Tank.Setpoint; remote clients on.
@@ -67,17 +69,14 @@ Public Module RuntimeStartApp
         ListenPort = FreeUdpPort()
         SendPort = FreeUdpPort()
         Lines(cfg, "pwServerConnections.txt", False, "yes", "127.0.0.1", ListenPort.ToString, SendPort.ToString)
-        ' Under Mono, File.Exists does not map "c:\plantwatchconfig\..." as file reads do: it looks
-        ' for a file of that literal name in the working folder.
-        Using ln = Process.Start(New ProcessStartInfo("ln", "-s c:/PlantWatchConfig/pwServerConnections.txt ""c:\plantwatchconfig\pwServerConnections.txt""") With {.UseShellExecute = False})
-            ln.WaitForExit()
-        End Using
         Dim gui As String = Path.Combine(cfg, "pwGUI.txt")
         File.WriteAllText(gui, File.ReadAllText(gui).Replace("Inputs, count is next line" & vbLf & "0" & vbLf,
             "Inputs, count is next line" & vbLf & "1" & vbLf & String.Join(vbLf, "txtSetpoint", "enters Setpoint", "20", "140", "2400", "30", "Black", "White", "Medium", "Setpoint", "", "", "") & vbLf))
         Lines(cfg, "pwVariable.txt", True, "Setpoint", "entered on the screen", "Local", "0", "", "", "", "", "", "", "", "", "",
                                            "PLCCounter", "follows Counter_Tag", "PLC Tag", "0", "", "", "Group1", "", "Counter_Tag", "DINT", "", "", "",
                                            "OPCSetpoint", "follows Tank.Setpoint", "OPC", "0", "OPCGroup1", "Tank.Setpoint", "", "", "", "", "", "", "")
+        Dim users As String = Path.Combine(cfg, "pwUsers.txt")
+        File.WriteAllText(users, File.ReadAllText(users).Replace("admin" & vbLf & "admin" & vbLf & "10" & vbLf, "admin" & vbLf & "admin" & vbLf & "2" & vbLf))
         Lines(cfg, "pwPLCDevices.txt", False, "yes", "1", "PLC1", "127.0.0.1")
         Lines(cfg, "pwPLCGroups.txt", False, "yes", "1", "Group1", "PLC group", "PLC1", "100")
         Lines(cfg, "pwOPCGroups.txt", False, "yes", "1", "OPCGroup1", "OPC group", "Sim.OPCServer.1", "Simulated server", "500")

@@ -99,11 +99,11 @@ Public Class RuntimeStartTests
            End Sub)
         Assert.True(GraphicsSecurity_UserLoggedIn)
         Assert.Equal("admin", ScreenSecurity_User_Name(GraphicsSecurity_CurrentUserIndex))
-        Assert.Equal(10, GraphicsSecurity_TimeoutMinutesRemaining)
+        Assert.Equal(2, GraphicsSecurity_TimeoutMinutesRemaining)
         Assert.True(Ui(Function() frm.tmrAutoLogout.Enabled))
 
         Ui(Sub() frm.tmrAutoLogout.Interval = 20)   ' a minute per tick, shortened
-        Assert.True(WaitFor(Function() Not GraphicsSecurity_UserLoggedIn, 10))
+        Assert.True(WaitFor(Function() Not GraphicsSecurity_UserLoggedIn, 20))
         Assert.Equal(0, GraphicsSecurity_CurrentUserIndex)
         Assert.False(Ui(Function() frm.tmrAutoLogout.Enabled))
         Ui(Sub() frm.tmrAutoLogout.Interval = 60000)

@@ -8,13 +8,13 @@
 ''' </summary>
 <Collection("Runtime globals")>
 Public Class ScreensTests
+    Implements IDisposable
 
     Private Shared workFolder As String
     Private ReadOnly frm As frmMain
 
     Public Sub New()
-        Begin()
-        RuntimeStartApp.End()
+        If MainForm Is Nothing Then Begin()
         frm = MainForm
         If workFolder Is Nothing Then
             Dim cfg As String = SampleConfig.UseSampleConfig()
@@ -23,12 +23,22 @@ Public Class ScreensTests
             Next
             workFolder = Environment.CurrentDirectory
         End If
+        Dim otherConfig As Boolean = Environment.CurrentDirectory <> workFolder
         Environment.CurrentDirectory = workFolder
         Ui(Sub()
-               ReadInConfig()
+               frm.tmrMainLoop.Enabled = False
+               If otherConfig Then ReadInConfig()
                GraphicsSecurity_UserLoggedIn = False
                ScreenChange(CStr(GetScreenIndex("Main")))
                frm.RefreshScreenObjects()
+           End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui(Sub()
+               GraphicsSecurity_UserLoggedIn = False
+               GraphicsSecurity_CurrentUserIndex = 0
+               ScreenChange(CStr(GetScreenIndex("Main")))
            End Sub)
     End Sub
 
