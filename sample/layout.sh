@@ -6,10 +6,12 @@ set -e
 here=$(cd "$(dirname "$0")" && pwd)
 mkdir -p "$1/c:/PlantWatchTemp"
 cp -r "$here/PlantWatchConfig" "$1/c:/PlantWatchConfig"
+mkdir "$1/c:/PlantWatchConfig/Images" "$1/c:/PlantWatchConfig/Documentation"
 cd "$1"
 ln -s PlantWatchConfig c:/plantwatchconfig
 ln -s c: C:
-# Mono's File.Exists ignores MONO_IOMAP: each file is also a link under the very name the code checks.
+# Mono's File.Exists and Directory.Exists ignore MONO_IOMAP: each file and folder is also a link under
+# the very name the code checks.
 for f in c:/PlantWatchConfig/*; do
   for p in 'c:\PlantWatchConfig\' 'c:\plantwatchconfig\' 'C:\PlantWatchConfig\'; do ln -s "$f" "$p${f##*/}"; done
 done

@@ -29,7 +29,6 @@ Public Class ModbusRack
 
     Public Sub New(ByVal address As String, Optional ByVal port As Integer = 502)
         listener = New TcpListener(IPAddress.Parse(address), port)
-        listener.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
     End Sub
 
     Public Sub Start()

@@ -21,7 +21,7 @@ Friend Class dlgChangeCellType
         okClicked = False
         ' Keeps cancelClicked the opposite of okClicked, as every handler here does.
         cancelClicked = Not okClicked
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Public Sub setCellIndex(ByRef index_ As Short)
@@ -339,7 +339,7 @@ Friend Class dlgChangeCellType
             strLogicCellType(intCurrentLogicIndex, intCurrentLogicCellIndex) = lstType.Text
         End If
         ' Hidden, not closed, so the form and its flags outlive the click.
-        Me.Hide()
+        Me.Close()
         frmScrollForm.uclLogicEditor.RefreshChart(CShort(intCurrentLogicIndex))
 
     End Sub
@@ -381,7 +381,7 @@ Friend Class dlgChangeCellType
         Else
             strLogicCellType(intCurrentLogicIndex, intCurrentLogicCellIndex) = lstType.Text
         End If
-        Me.Hide()
+        Me.Close()
         frmScrollForm.uclLogicEditor.RefreshChart(CShort(intCurrentLogicIndex))
 
     End Sub
@@ -407,7 +407,7 @@ Friend Class dlgChangeCellType
         Else
             strLogicCellType(intCurrentLogicIndex, intCurrentLogicCellIndex) = lstType.Text
         End If
-        Me.Hide()
+        Me.Close()
         frmScrollForm.uclLogicEditor.RefreshChart(CShort(intCurrentLogicIndex))
     End Sub
 End Class

@@ -4,7 +4,7 @@ Imports VB = Microsoft.VisualBasic
 Imports System.String
 ''' <summary>
 ''' Dialog that stores a chosen cell type, name and description into the shared logic-cell tables at
-''' (chartId, cellIndex) and hides itself so the caller can read okClicked or cancelCLicked
+''' (chartId, cellIndex) and closes, which leaves a dialog shown with ShowDialog undisposed, so the caller can read okClicked or cancelCLicked
 ''' afterwards.
 ''' </summary>
 Friend Class dlgNewCell
@@ -25,7 +25,7 @@ Friend Class dlgNewCell
 	Private Sub CancelButton_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CancelButton_Renamed.Click
         okClicked = False
         cancelCLicked = Not okClicked
-        Me.Hide()
+        Me.Close()
     End Sub
     Public Sub setCellIndex(ByRef index_ As Short)
         cellIndex = index_
@@ -258,8 +258,8 @@ Friend Class dlgNewCell
             strLogicCellType(chartId, cellIndex) = lstType.Text
         End If
 
-        ' Hide keeps the form object alive so the caller can still read its public fields.
-        Me.Hide()
+        ' Closing a dialog shown with ShowDialog does not dispose it, so the caller can still read its public fields.
+        Me.Close()
 
 
         Exit Sub
@@ -315,7 +315,7 @@ Friend Class dlgNewCell
         Else
             strLogicCellType(chartId, cellIndex) = lstType.Text
         End If
-        Me.Hide()
+        Me.Close()
 
 
         Exit Sub
@@ -356,7 +356,7 @@ Friend Class dlgNewCell
             strLogicCellType(intCurrentLogicIndex, intCurrentLogicCellIndex) = lstType.Text
         End If
 
-        Me.Hide()
+        Me.Close()
         ' The chart is redrawn here, after the shared tables are updated, so the new type shows
         ' straight away.
         frmScrollForm.uclLogicEditor.RefreshChart(CShort(intCurrentLogicIndex))

@@ -26,6 +26,7 @@ Partial Public Class frmMain
     Public Sub ExposeLogicChartEditor(ByVal chartId As Integer)
         frmScrollForm.RefreshChart(chartId)
         frmScrollForm.ShowDialog()
+        Enabled = True ' Mono leaves this window disabled when the modal editor is hidden rather than closed
     End Sub
 
     Private Sub setupMenuOptions()

@@ -294,6 +294,7 @@ Partial Public Class frmMain
         'OPC group variable
         If strClickedNodeType = "OPCVar" Then
             intCurrentVarIndex = intClickedNodeTypeIndex
+            intCurrentOPCGroupIndex = Int(strClickedNodeParentTag)
 
             editorPanel.Text = "Editor - Edit OPC Group Variable"
             UclOPCGroupVarEditor.LoadData()

@@ -259,7 +259,7 @@ Partial Module modFunctions
             arrayVariableFound = 0
             For y = varIndex To intCurrentNumberOfVars
                 If strVarName(y) = proposedVariableName Then
-                    If y < intCurrentNumberOfVars Then
+                    If y <= intCurrentNumberOfVars Then
                         VarManagement("Delete", y, 0)
                     End If
                     Exit For

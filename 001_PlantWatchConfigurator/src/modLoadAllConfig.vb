@@ -12,7 +12,7 @@ Module modLoadAllConfig
     Public Sub LoadAllConfig()
         Dim systemFile As String = "c:\PlantWatchConfig\pwsystem.txt"
 
-        If Not System.IO.File.Exists(systemFile) Then
+        If Dir(systemFile) = "" Then
             AddDefaultConfiguration()
             Exit Sub
         End If

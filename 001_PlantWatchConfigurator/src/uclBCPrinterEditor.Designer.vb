@@ -88,7 +88,7 @@ Partial Class uclBCPrinterEditor
         Me.lblDescription.Location = New System.Drawing.Point(24, 75)
         Me.lblDescription.Name = "lblDescription"
         Me.lblDescription.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.lblDescription.Size = New System.Drawing.Size(400, 17)
+        Me.lblDescription.Size = New System.Drawing.Size(380, 17)
         Me.lblDescription.TabIndex = 2
         Me.lblDescription.Text = "Description"
         '
@@ -103,7 +103,7 @@ Partial Class uclBCPrinterEditor
         Me.txtDescription.MaxLength = 0
         Me.txtDescription.Name = "txtDescription"
         Me.txtDescription.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.txtDescription.Size = New System.Drawing.Size(400, 23)
+        Me.txtDescription.Size = New System.Drawing.Size(380, 23)
         Me.txtDescription.TabIndex = 3
         '
         'lblType
@@ -218,9 +218,9 @@ Partial Class uclBCPrinterEditor
         Me.grpCOMPort.Controls.Add(Me.lblStopBits)
         Me.grpCOMPort.Controls.Add(Me.cboStopBits)
         Me.grpCOMPort.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.grpCOMPort.Location = New System.Drawing.Point(400, 20)
+        Me.grpCOMPort.Location = New System.Drawing.Point(440, 20)
         Me.grpCOMPort.Name = "grpCOMPort"
-        Me.grpCOMPort.Size = New System.Drawing.Size(360, 310)
+        Me.grpCOMPort.Size = New System.Drawing.Size(330, 310)
         Me.grpCOMPort.TabIndex = 12
         Me.grpCOMPort.Text = "COM Port"
         '

@@ -31,6 +31,16 @@ Public Class uclLogicEditor
         Next
     End Sub
 
+    ''' <summary>
+    ''' The cells keep their designed size (the grid scrolls), so a scaled host form shifts no cell
+    ''' over its neighbour.
+    ''' </summary>
+    Protected Overrides ReadOnly Property ScaleChildren As Boolean
+        Get
+            Return False
+        End Get
+    End Property
+
     Public Shared Function CellIndexOf(ByVal row As Short, ByVal col As Short) As Short
         Return row * Cols + col
     End Function

@@ -164,6 +164,7 @@ Public Class uclVariableEditor
                     ArrayVar_ArrayMembers_AdjustCount_Delete(intCurrentVarIndex, CShort(strVarArrayLength(intCurrentVarIndex)), CShort(txtArrayLength.Text))
                 End If
             End If
+            If TreeEditOrNewMode = "Edit" Then strVarDescription(intCurrentVarIndex) = txtDescription.Text : strVarType(intCurrentVarIndex) = cboType.Text
 
             'Save ArrayLength
             If strVarType(intCurrentVarIndex) = "Array" Then

@@ -740,6 +740,9 @@ Module modGeneralFunctions
                 myDBBrowserODBCConnection(i).Open()
 
                 myDBBrowserODBCCommand(i).Connection = myDBBrowserODBCConnection(i)
+
+                DBBrowseDatabase_ConnectionState(i) = "Connected"
+                DBBrowseDatabase_ConnectedSince(i) = Now.ToString
                 DBBrowseDatabase_ConnectionTest()
 
             Catch ex As Exception

@@ -233,11 +233,12 @@ Partial Module modLogicFunctions
         Dim strQuery As String = "SELECT s.name AS SchemaName, t.name As TableName  From sys.schemas s INNER Join sys.tables t ON s.schema_id = t.schema_id;"
         DBBrowser_Rtn_SchemaName = ""
         Try
-            Using connection As New SqlConnection(strDBBrowseDatabase_ConnectionString(intDBIndex))
+            Using connection As System.Data.Common.DbConnection = If(strDBBrowseDatabase_NativeOrODBCType(intDBIndex) = "ODBC", New System.Data.Odbc.OdbcConnection(strDBBrowseDatabase_ConnectionString(intDBIndex)), CType(New SqlConnection(strDBBrowseDatabase_ConnectionString(intDBIndex)), System.Data.Common.DbConnection))
                 connection.Open()
 
-                Using cmd As New SqlCommand(strQuery, connection)
-                    Using dr As SqlDataReader = cmd.ExecuteReader()
+                Using cmd As System.Data.Common.DbCommand = connection.CreateCommand()
+                    cmd.CommandText = strQuery
+                    Using dr As System.Data.Common.DbDataReader = cmd.ExecuteReader()
                         While dr.Read()
                             DBBrowser_Rtn_SchemaName = dr("SchemaName").ToString()
                         End While

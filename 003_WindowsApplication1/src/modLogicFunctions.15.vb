@@ -275,7 +275,7 @@ Partial Module modLogicFunctions
             bytesToSend = System.Text.Encoding.ASCII.GetBytes(zebraPrintString)
             ' A disabled printer receives nothing. The label is still logged below.
             If strBCPrinter_Disabled(bcPrinterIndex) <> "Yes" Then
-                networkStreamBCprinter(1).Write(bytesToSend, 0, bytesToSend.Length)
+                networkStreamBCprinter(bcPrinterIndex).Write(bytesToSend, 0, bytesToSend.Length)
             Else
                 'In demo mode, stream would be null and we might as well dump the string to the log for debug checking
 

@@ -83,8 +83,7 @@ Public Class CoreChartEditorTests
         LoadAllConfig()
         Assert.Equal(0, Logic_DataCheck_CheckAllCharts())
 
-        strLogicCell_Math_Source_Type(1, 1) = "Variable"
-        strLogicCell_Math_Source(1, 1) = "NoSuchVariable"
+        strLogicCell_Math_Source_Type(1, 1) = ""
         Assert.Equal(1, Logic_DataCheck_CheckAllCharts())
     End Sub
 

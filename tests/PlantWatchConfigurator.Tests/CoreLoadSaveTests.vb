@@ -17,6 +17,30 @@ Public Class CoreLoadSaveTests
     End Sub
 
     <Fact>
+    Public Sub LoadAllConfig_FallsBackWithoutSystemFileAndRefusesUnknownVersions()
+        Dim cfg As String = UseSampleConfig()
+        File.Delete(Path.Combine(cfg, "pwsystem.txt"))
+        intCurrentNumberOfDevices = 0
+        LoadAllConfig()
+        Assert.Equal("DefaultOperator", Security_User_Name(1))
+        Assert.Equal(0, intCurrentNumberOfDevices)
+
+        Assert.False(LoadConfigurationOfVersion("362"))
+        Assert.Equal(0, intCurrentNumberOfDevices)
+        Assert.True(LoadConfigurationOfVersion("363"))
+        Assert.Equal(1, intCurrentNumberOfDevices)
+    End Sub
+
+    <Fact>
+    Public Sub CheckForDuplicateLogicChartOnLoad_ComparesWithTheChartsReadBefore()
+        strLogicName(1) = "Fill"
+        strLogicName(2) = "Empty"
+        Assert.True(CheckForDuplicateLogicChartOnLoad(3, "Fill"))
+        Assert.False(CheckForDuplicateLogicChartOnLoad(3, "Drain"))
+        Assert.False(CheckForDuplicateLogicChartOnLoad(1, "Fill"))
+    End Sub
+
+    <Fact>
     Public Sub SaveAllConfig363_WritesFilesThatLoadBackUnchanged()
         UseSampleConfig()
         LoadAllConfig()

@@ -16,6 +16,7 @@ Public Class ScreensTests
     Public Sub New()
         If MainForm Is Nothing Then Begin()
         frm = MainForm
+        Dim otherConfig As Boolean = Environment.CurrentDirectory <> workFolder
         If workFolder Is Nothing Then
             Dim cfg As String = SampleConfig.UseSampleConfig()
             For Each f In Directory.GetFiles(Path.Combine(RepositoryRoot(), "sample", "PlantWatchScreens"))
@@ -23,7 +24,6 @@ Public Class ScreensTests
             Next
             workFolder = Environment.CurrentDirectory
         End If
-        Dim otherConfig As Boolean = Environment.CurrentDirectory <> workFolder
         Environment.CurrentDirectory = workFolder
         Ui(Sub()
                frm.tmrMainLoop.Enabled = False

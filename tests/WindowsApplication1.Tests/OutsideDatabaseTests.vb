@@ -1,0 +1,124 @@
+Imports System.Data.Odbc
+
+''' <summary>
+''' Issue 6 job 6 in the running program (RuntimeStartApp): the sample plus the DB browser
+''' database PWDB (pwDBBDatabase.txt) over ODBC to the PostgreSQL database plantwatch on loopback
+''' (user and password plantwatch; .ci/run makes them), with the command and status variables
+''' DBStart, DBStop, DBStatus and DBError, and the chart Parts, run by Tick1s, whose DB browser
+''' cells insert a part (PartNo, Qty), update its qty to NewQty, select it into QtyRead and delete it.
+''' </summary>
+<Collection("Runtime globals")>
+Public Class OutsideDatabaseTests
+    Implements IDisposable
+
+    Public Const Odbc As String = "Driver={PostgreSQL Unicode};Server=127.0.0.1;Port=5432;Database=plantwatch;Uid=plantwatch;Pwd=plantwatch"
+    Private ReadOnly cfg As String
+
+    Public Sub New()
+        Begin()
+        RuntimeStartApp.End()
+        ' The table, and the SQL Server catalog views sys.schemas and sys.tables that the DB
+        ' browser asks for the table's schema (DBBrowser_Rtn_SchemaName)
+        Sql("CREATE SCHEMA IF NOT EXISTS sys",
+            "CREATE OR REPLACE VIEW sys.schemas AS SELECT nspname::text AS name, oid::int8 AS schema_id FROM pg_namespace",
+            "CREATE OR REPLACE VIEW sys.tables AS SELECT c.relname::text AS name, c.relnamespace::int8 AS schema_id FROM pg_class c JOIN pg_namespace n ON n.oid = c.relnamespace WHERE c.relkind = 'r' AND n.nspname NOT IN ('pg_catalog', 'information_schema')",
+            "CREATE TABLE IF NOT EXISTS parts (partno varchar(20), qty integer)",
+            "DELETE FROM parts")
+        cfg = SampleConfig.UseSampleConfig()
+        For Each v In {"PartNo", "Qty", "NewQty", "QtyRead", "DBStart", "DBStop", "DBStatus", "DBError"}
+            OutsideConfig.Lines(cfg, "pwVariable.txt", True, v, "", "Local", "0", "", "", "", "", "", "", "", "", "")
+        Next
+        Dim noArrays As String() = {"False", "", "", "", "", "False", ""}
+        Dim whereThePart As String() = {"", "partno", "String", "20", "", "= '%PartNo%'"}
+        OutsideConfig.Chart(cfg, "Parts",
+            Cell("Insert", noArrays, {"PartNo", "partno", "String", "20", "", ""}, {"Qty", "qty", "Numeric", "", "", ""}),
+            Cell("Update", noArrays, {"NewQty", "qty", "Numeric", "", "", ""}, whereThePart),
+            Cell("Select", noArrays, {"QtyRead", "qty", "Numeric", "", "", ""}, whereThePart),
+            Cell("Delete", noArrays, whereThePart))
+    End Sub
+
+    Private Shared Function Cell(ByVal command As String, ByVal noArrays As String(), ByVal ParamArray children As String()()) As String()
+        Dim lines As New List(Of String) From {"DBBrowser", "PWDB", "plantwatch", "parts", command}
+        lines.AddRange(noArrays)
+        lines.Add(children.Length.ToString)
+        For Each c In children
+            lines.AddRange(c)
+        Next
+        Return lines.ToArray()
+    End Function
+
+    Private Sub Start(ByVal connectionString As String)
+        OutsideConfig.Lines(cfg, "pwDBBDatabase.txt", False, "1", "PWDB", "plant database", connectionString, "30", "ODBC", "select 1", "60", "No", "yes", "DBStart", "DBStop", "DBStatus", "DBError")
+        OutsideConfig.StartRuntime()
+    End Sub
+
+    Public Shared Function Sql(ByVal ParamArray statements As String()) As Object
+        Dim result As Object = Nothing
+        Using c As New OdbcConnection(Odbc)
+            c.Open()
+            For Each s In statements
+                Using cmd As New OdbcCommand(s, c)
+                    result = cmd.ExecuteScalar()
+                End Using
+            Next
+        End Using
+        Return result
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        OutsideConfig.StopRuntime()
+    End Sub
+
+    <Fact>
+    Public Sub Job6_TheDbBrowserCellsInsertUpdateSelectAndDelete()
+        Start(Odbc)
+        WaitFor(Function() VarValue("DBStatus") = "Connected", 5)
+        Assert.Equal("Connected", VarValue("DBStatus"))
+        Ui(Sub()
+               SetVarRunTimeValue(GetVariableIndex("PartNo"), "P-1", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Qty"), "5", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("NewQty"), "7", 0, 0)
+           End Sub)
+        WaitFor(Function() VarValue("QtyRead") = "7", 5)
+        Assert.Equal("7", VarValue("QtyRead"))
+        RuntimeStartApp.End()
+        Assert.Equal(0L, CLng(Sql("SELECT count(*) FROM parts")))
+    End Sub
+
+    <Fact>
+    Public Sub RefusedConnection_FailsToConnectAndTheCellsDoNotRun()
+        Start(Odbc.Replace("Port=5432", "Port=1"))
+        WaitFor(Function() VarValue("DBStatus") = "FailedToConnect", 5)
+        Assert.Equal("FailedToConnect", VarValue("DBStatus"))
+        Assert.True(WaitFor(Function() Ui(Function() MainForm.lblFlashMessage.Text).Contains("Database is not connected"), 5))
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("DBStart"), "1", 0, 0))
+        Assert.True(WaitFor(Function() VarValue("DBError").Contains("Connect to ODBC Database for DBBrowser failed"), 5))
+        Assert.Equal("FailedToConnect", VarValue("DBStatus"))
+    End Sub
+
+    <Fact>
+    Public Sub DroppedConnection_TheTestTimerSeesItAndTheCommandVariablesReconnect()
+        Start(Odbc)
+        WaitFor(Function() VarValue("DBStatus") = "Connected", 5)
+        Assert.Equal("Connected", VarValue("DBStatus"))
+        RuntimeStartApp.End()
+        Sql("SELECT count(pg_terminate_backend(pid)) FROM pg_stat_activity WHERE usename = 'plantwatch' AND pid <> pg_backend_pid()")
+        Assert.True(WaitFor(Function() CLng(Sql("SELECT count(*) FROM pg_stat_activity WHERE usename = 'plantwatch' AND pid <> pg_backend_pid()")) = 0, 5))
+        Ui(Sub() MainForm.tmrMainLoop.Enabled = True)
+        ' What the connection test timer's Tick runs (its period is a minute)
+        Assert.True(Ui(Function() MainForm.tmrDBBrowserDatabaseConnectionTest.Enabled))
+        Ui(Sub() DBBrowseDatabase_ConnectionTest())
+        WaitFor(Function() VarValue("DBStatus") = "Disconnected", 5)
+        Assert.Equal("Disconnected", VarValue("DBStatus"))
+
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("DBStop"), "1", 0, 0))
+        WaitFor(Function() VarValue("DBStatus") = "Stopped", 5)
+        Assert.Equal("Stopped", VarValue("DBStatus"))
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("DBStart"), "1", 0, 0))
+        WaitFor(Function() VarValue("DBStatus") = "Connected", 5)
+        Assert.Equal("Connected", VarValue("DBStatus"))
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("NewQty"), "9", 0, 0))
+        WaitFor(Function() VarValue("QtyRead") = "9", 5)
+        Assert.Equal("9", VarValue("QtyRead"))
+    End Sub
+End Class
