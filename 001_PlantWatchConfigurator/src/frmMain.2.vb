@@ -166,6 +166,7 @@ Partial Public Class frmMain
         UclPLCGroupEditor.Visible = False
         UclPLCGroupVarEditor.Visible = False
         UclOPCGroupVarEditor.Visible = False
+        UclImportVariable.Visible = False
 
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click

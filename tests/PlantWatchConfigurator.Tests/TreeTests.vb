@@ -36,6 +36,7 @@ Public Class TreeTests
         strClickedNodeParentType = If(node.Parent Is Nothing, "", node.Parent.Name)
         strClickedNodeParentTag = If(node.Parent Is Nothing, "", node.Parent.Tag)
         If IsNumeric(strClickedNodeTag) Then intClickedNodeTypeIndex = CInt(strClickedNodeTag)
+        Main.treeView.SelectedNode = node
         If rightButton Then Main.GetType().GetMethod("setupMenuOptions", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, Nothing)
         Click(Main.treeView)
     End Sub
@@ -161,7 +162,7 @@ Public Class TreeTests
                   Sub(f)
                       If Descendants(f).OfType(Of ComboBox).Any() Then
                           fileDialogs += 1
-                          Descendants(f).OfType(Of ComboBox).First().Text = file
+                          Descendants(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                           Descendants(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
                       Else
                           messageBoxes += 1

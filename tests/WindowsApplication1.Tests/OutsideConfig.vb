@@ -19,8 +19,10 @@ Public Module OutsideConfig
     Public Sub StartRuntime()
         Ui(Sub()
                strRemoteClientEnabled = "no"   ' the UDP listener of RuntimeStartApp's start keeps running
-               ' ReadInConfig counts these up from what they hold (RuntimeStartApp's PLC and OPC server)
+               ' ReadInConfig counts these up from what they hold (RuntimeStartApp's PLC and OPC server,
+               ' Tick1s of each earlier reading, which would run the charts once more each second)
                intCurrentNumberOfSlots = 0
+               intCurrentNumberOfIntervals = 0
                intCurrentNumberOfPLCDevices = 0
                intOPC_NumberOf_OPCServers = 0
                ReadInConfig()

@@ -81,8 +81,7 @@ Public Class OutsideDatabaseTests
            End Sub)
         WaitFor(Function() VarValue("QtyRead") = "7", 5)
         Assert.Equal("7", VarValue("QtyRead"))
-        RuntimeStartApp.End()
-        Assert.Equal(0L, CLng(Sql("SELECT count(*) FROM parts")))
+        Assert.True(WaitFor(Function() CLng(Sql("SELECT count(*) FROM parts WHERE partno = 'P-1'")) = 0, 5), "deleted")
     End Sub
 
     <Fact>
@@ -105,9 +104,7 @@ Public Class OutsideDatabaseTests
         Sql("SELECT count(pg_terminate_backend(pid)) FROM pg_stat_activity WHERE usename = 'plantwatch' AND pid <> pg_backend_pid()")
         Assert.True(WaitFor(Function() CLng(Sql("SELECT count(*) FROM pg_stat_activity WHERE usename = 'plantwatch' AND pid <> pg_backend_pid()")) = 0, 5))
         Ui(Sub() MainForm.tmrMainLoop.Enabled = True)
-        ' What the connection test timer's Tick runs (its period is a minute)
-        Assert.True(Ui(Function() MainForm.tmrDBBrowserDatabaseConnectionTest.Enabled))
-        Ui(Sub() DBBrowseDatabase_ConnectionTest())
+        Ui(Sub() MainForm.tmrDBBrowserDatabaseConnectionTest.Interval = 200)   ' a minute in the program
         WaitFor(Function() VarValue("DBStatus") = "Disconnected", 5)
         Assert.Equal("Disconnected", VarValue("DBStatus"))
 

@@ -38,20 +38,20 @@ Public Class OutsideModbusTests
     Public Sub Job5_InputsArePolledIntoVariablesAndTheWriteCellSetsTheOutput()
         Assert.True(tcpModbusClient_IsConnected)
         rack.Register(0) = 4   ' input 3 of slot 1 on
-        Assert.True(WaitFor(Function() VarValue("Input3") = "1", 5))
-        Assert.True(WaitFor(Function() rack.Register(OutputWordOfSlot1) = 2, 5))   ' output 10 is the second of 9..16
+        Assert.True(WaitFor(Function() VarValue("Input3") = "1", 5), "input polled")
+        Assert.True(WaitFor(Function() rack.Register(OutputWordOfSlot1) = 2, 5), "output written")   ' output 10 is the second of 9..16
         rack.Register(0) = 0
-        Assert.True(WaitFor(Function() VarValue("Input3") = "0", 5))
+        Assert.True(WaitFor(Function() VarValue("Input3") = "0", 5), "input polled again")
     End Sub
 
     <Fact>
     Public Sub SilentRack_TimesOutAndIsPolledAgain_AStoppedRackNoLongerAnswers()
-        Assert.True(WaitFor(Function() rack.Requests > 2, 5))
+        Assert.True(WaitFor(Function() rack.Requests > 2, 5), "rack polled")
         rack.Silent = True
-        Assert.True(WaitFor(Function() Ui(Function() frm.lblFlashMessage.Text).Contains("No reply from IO rack 1 within 500 ms"), 5))
+        Assert.True(WaitFor(Function() Ui(Function() frm.lblFlashMessage.Text).Contains("No reply from IO rack 1 within 500 ms"), 5), "silent rack timed out")
         rack.Silent = False
         rack.Register(0) = 4
-        Assert.True(WaitFor(Function() VarValue("Input3") = "1", 5))
+        Assert.True(WaitFor(Function() VarValue("Input3") = "1", 5), "polled after the timeout")
 
         ' A stopped rack times out as well. The poll after that would write to the closed
         ' connection and throw inside the poll timer's Tick (no handler in Modbus_Read), so the
@@ -61,7 +61,7 @@ Public Class OutsideModbusTests
                frm.tmrModbusTCPPollRate.Interval = 3000
            End Sub)
         rack.Stop()
-        Assert.True(WaitFor(Function() Ui(Function() frm.lblFlashMessage.Text).Contains("No reply from IO rack 1"), 5))
+        Assert.True(WaitFor(Function() Ui(Function() frm.lblFlashMessage.Text).Contains("No reply from IO rack 1"), 5), "stopped rack timed out")
         Ui(Sub() frm.tmrModbusTCPPollRate.Enabled = False)
         Assert.Equal("1", VarValue("Input3"))
     End Sub

@@ -8,7 +8,7 @@ Imports System.Threading
 ''' adds what the jobs need. The modules reach the default frmMain of the thread they run on, so
 ''' every test step that calls them runs on that thread (Ui). Other test classes of the collection
 ''' "Runtime globals" read their configuration into the same globals: Begin reads this one back
-''' in and initializes again as the start does, and the main loop runs only during these tests.
+''' in and initializes as the start does, and the main loop runs only during these tests.
 ''' </summary>
 Public Module RuntimeStartApp
     Private ReadOnly Started As New ManualResetEventSlim(False)
@@ -40,8 +40,16 @@ Public Module RuntimeStartApp
         Ui(Sub() _form.tmrMainLoop.Enabled = True)
     End Sub
 
+    ''' <summary>
+    ''' Stops the main loop. ReadInConfig counts PLC devices and OPC servers on from what it finds, so
+    ''' the counts are cleared for the next reading (each InitializeAll would connect them again).
+    ''' </summary>
     Public Sub [End]()
-        Ui(Sub() _form.tmrMainLoop.Enabled = False)
+        Ui(Sub()
+               _form.tmrMainLoop.Enabled = False
+               intCurrentNumberOfPLCDevices = 0
+               intOPC_NumberOf_OPCServers = 0
+           End Sub)
     End Sub
 
     Private Sub Start()

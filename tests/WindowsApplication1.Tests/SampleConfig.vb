@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Lays out a fresh working folder with sample/layout.sh (the paths the code names resolve there,
 ''' under MONO_IOMAP=all, to a copy of the sample configuration) and makes it the current directory.

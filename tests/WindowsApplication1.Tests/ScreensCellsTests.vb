@@ -40,7 +40,10 @@ Public Class ScreensCellsTests
         Assert.Equal("go", File.ReadAllText(Path.Combine("c:", "PlantWatchTemp", "cells.txt")))
         Ui(Sub() MainForm.RefreshScreenObjects())
         Assert.Equal("Second", strCurrentGUIName)
-        Ui(Sub() ScreenChange(CStr(GetScreenIndex("Main"))))
+        Ui(Sub()
+               ScreenChange(CStr(GetScreenIndex("Main")))
+               intLastGUIIndex = 0   ' the next refresh builds the screen of the configuration read then
+           End Sub)
     End Sub
 
 End Class

@@ -48,6 +48,7 @@ Public Class ScreensPrintingTests
             Assert.Equal("%!PS label", File.ReadAllText(spooled.Single()))
         Finally
             printer.Stop()
+            Ui(Sub() intLastGUIIndex = 0)   ' the next refresh builds the screen of the configuration read then
         End Try
     End Sub
 

@@ -39,6 +39,7 @@ Public Class ScreensTests
                GraphicsSecurity_UserLoggedIn = False
                GraphicsSecurity_CurrentUserIndex = 0
                ScreenChange(CStr(GetScreenIndex("Main")))
+               intLastGUIIndex = 0   ' the next refresh builds the screen of the configuration read then
            End Sub)
     End Sub
 
