@@ -10,6 +10,9 @@ mkdir "$1/c:/PlantWatchConfig/Images" "$1/c:/PlantWatchConfig/Documentation"
 cd "$1"
 ln -s PlantWatchConfig c:/plantwatchconfig
 ln -s c: C:
+# The runtime writes its detailed logs to c:\plantWatchtemp\LogFiles.
+mkdir c:/PlantWatchTemp/LogFiles
+ln -s PlantWatchTemp c:/plantWatchtemp
 # Mono's File.Exists and Directory.Exists ignore MONO_IOMAP: each file and folder is also a link under
 # the very name the code checks.
 for f in c:/PlantWatchConfig/*; do

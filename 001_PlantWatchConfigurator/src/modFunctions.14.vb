@@ -357,7 +357,7 @@ Partial Module modFunctions
 
         ExistsFlag = 0
         For k = 1 To intCurrentNumberOf_PLC_Devices
-            If strPLC_Group_Name(k) = newName Then
+            If strPLC_Device(k) = newName Then
                 ExistsFlag = 1
             End If
         Next

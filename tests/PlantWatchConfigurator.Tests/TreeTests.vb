@@ -195,6 +195,16 @@ Public Class TreeTests
         With Main.UclPLCDeviceEditor
             .txtPLCLogicalName.Text = "Press1" : .txtPLCIPAddress.Text = "127.0.0.1" : .txtDescription.Text = "Press" : Click(.cmdOK)
         End With
+        ' A second PLC device of the same name is refused.
+        Dim refusals As Integer = 0
+        Main.NewPLCToolStripMenuItem.PerformClick()
+        Main.UclPLCDeviceEditor.txtPLCLogicalName.Text = "Press1"
+        WithModal(Sub() Click(Main.UclPLCDeviceEditor.cmdOK),
+                  Sub(f)
+                      refusals += 1
+                      f.Close()
+                  End Sub)
+        Assert.Equal({1, 1}, {refusals, intCurrentNumberOf_PLC_Devices})
         ClickNode(Node("PLC", "Press1"))
         Assert.Equal({"UclPLCDeviceEditor"}, ShownEditors())
         Main.UclPLCDeviceEditor.txtDescription.Text = "Stamping press" : Click(Main.UclPLCDeviceEditor.cmdOK)

@@ -8,7 +8,7 @@ Imports System.Threading
 ''' adds what the jobs need. The modules reach the default frmMain of the thread they run on, so
 ''' every test step that calls them runs on that thread (Ui). Other test classes of the collection
 ''' "Runtime globals" read their configuration into the same globals: Begin reads this one back
-''' in and initializes as the start does, and the main loop runs only during these tests.
+''' in, and the main loop runs only during these tests.
 ''' </summary>
 Public Module RuntimeStartApp
     Private ReadOnly Started As New ManualResetEventSlim(False)
@@ -30,10 +30,8 @@ Public Module RuntimeStartApp
         ElseIf Environment.CurrentDirectory <> _workFolder Then
             Environment.CurrentDirectory = _workFolder
             Ui(Sub()
-                   strRemoteClientEnabled = "no"   ' the UDP listener of the first start keeps running
-                   ReadInConfig()
-                   InitializeAll()
                    ReadInServerIPandPort()
+                   ReadInConfig()
                    _form.ShowScreen()
                End Sub)
         End If
@@ -42,7 +40,8 @@ Public Module RuntimeStartApp
 
     ''' <summary>
     ''' Stops the main loop. ReadInConfig counts PLC devices and OPC servers on from what it finds, so
-    ''' the counts are cleared for the next reading (each InitializeAll would connect them again).
+    ''' the counts are cleared for the next reading (each InitializeAll of another test class would
+    ''' connect them again, and ASCommInit holds at most 10 channels).
     ''' </summary>
     Public Sub [End]()
         Ui(Sub()
@@ -77,7 +76,7 @@ Public Module RuntimeStartApp
         ListenPort = FreeUdpPort()
         SendPort = FreeUdpPort()
         Lines(cfg, "pwServerConnections.txt", False, "yes", "127.0.0.1", ListenPort.ToString, SendPort.ToString)
-        Dim gui As String = Path.Combine(cfg, "pwGUI.txt")
+        Dim gui As String = Path.Combine(cfg, "pwGui.txt")
         File.WriteAllText(gui, File.ReadAllText(gui).Replace("Inputs, count is next line" & vbLf & "0" & vbLf,
             "Inputs, count is next line" & vbLf & "1" & vbLf & String.Join(vbLf, "txtSetpoint", "enters Setpoint", "20", "140", "2400", "30", "Black", "White", "Medium", "Setpoint", "", "", "") & vbLf))
         Lines(cfg, "pwVariable.txt", True, "Setpoint", "entered on the screen", "Local", "0", "", "", "", "", "", "", "", "", "",

@@ -18,8 +18,26 @@ Public Class RuntimeStartConnectionsTests
         RuntimeStartApp.End()
     End Sub
 
+    ''' <summary>
+    ''' The tag and the item are first set to 0 through the program's own write routines while Tick1s
+    ''' is off, so each test sees the chart's write arrive whatever ran before.
+    ''' </summary>
+    Private Shared Sub FromZero(ByVal variable As String, ByVal writeZero As Action)
+        Ui(Sub()
+               strDeviceDisabled(1) = "Yes"
+               SetVarRunTimeValue(GetVariableIndex(variable), "", 0, 0)
+               writeZero()
+           End Sub)
+        Try
+            Assert.True(WaitFor(Function() VarValue(variable) = "0", 5))
+        Finally
+            Ui(Sub() strDeviceDisabled(1) = "No")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Plc_TheWriteCellWritesTheTagAndThePlcTagVariableFollowsIt()
+        FromZero("PLCCounter", Sub() ASComm_Write_Data_Item("Counter_Tag", "0"))
         Assert.True(WaitFor(Function() VarValue("PLCCounter") = "7", 5))
         Assert.Contains(modASCommFunctions.Log, Function(m) m IsNot Nothing AndAlso m.EndsWith("PLC Changed value-tag PLCCounter=7"))
     End Sub
@@ -27,6 +45,7 @@ Public Class RuntimeStartConnectionsTests
     <Fact>
     Public Sub Opc_TheWriteCellWritesTheItemAndTheOpcVariableFollowsIt()
         Assert.Equal("OPC_STATUS_RUNNING", strOPC_Server_Status(1))
+        FromZero("OPCSetpoint", Sub() OPCWriteToItem("Tank.Setpoint", "0"))
         Assert.True(WaitFor(Function() VarValue("OPCSetpoint") = "42.5", 5))
     End Sub
 
