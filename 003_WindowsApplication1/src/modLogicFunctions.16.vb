@@ -79,10 +79,10 @@ Partial Module modLogicFunctions
             blnStart = False
         End If
 
-        ' When the start text was not numeric, the position is still 0. This check then adds no
-        ' second message.
-        If intStartCharPosition < 0 Then
-            strMsg = "Substring failed on logic chart " & strLogicName(ChartIndex) & ", cell " & CellIndex.ToString & ", The start position was less than 0. Its value was " & intStartCharPosition
+        ' Mid$ counts from 1. When the start text was not numeric, the position is still 0 and
+        ' this check logs a second message.
+        If intStartCharPosition < 1 Then
+            strMsg = "Substring failed on logic chart " & strLogicName(ChartIndex) & ", cell " & CellIndex.ToString & ", The start position was less than 1. Its value was " & intStartCharPosition
             LogRecord("Error", "ExecuteSubstring", strMsg)
             blnStart = False
         End If
@@ -95,7 +95,7 @@ Partial Module modLogicFunctions
             blnLength = False
         End If
 
-        ' As with the start position, a non-numeric length leaves the value at 0, so only one
+        ' A non-numeric length leaves the value at 0, which this check passes, so only one
         ' message is logged.
         If intLengthValue < 0 Then
             strMsg = "Substring failed on logic chart " & strLogicName(ChartIndex) & ", cell " & CellIndex.ToString & ", The Length was less than 0. Its value was " & intLengthValue

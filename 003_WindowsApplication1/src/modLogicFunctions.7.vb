@@ -76,6 +76,7 @@ Partial Module modLogicFunctions
 
         If strLogicCell_WriteToDevice_Source_Type(ChartIndex, CellIndex) = "Constant" Then ValueSource = strLogicCell_WriteToDevice_Source(ChartIndex, CellIndex)
         If strLogicCell_WriteToDevice_Source_Type(ChartIndex, CellIndex) = "Variable" Then ValueSource = GetVarRunTimeValue(CInt(strLogicCell_WriteToDevice_Source(ChartIndex, CellIndex)), ChartIndex, CellIndex, "")
+        If strLogicCell_WriteToDevice_Source_Type(ChartIndex, CellIndex) = "Device" Then ValueSource = DeviceValue
 
         If strLogicCell_WriteToDevice_Suffix_Type(ChartIndex, CellIndex) = "Constant" Then ValueSuffix = strLogicCell_WriteToDevice_Suffix(ChartIndex, CellIndex)
         If strLogicCell_WriteToDevice_Suffix_Type(ChartIndex, CellIndex) = "Variable" Then ValueSuffix = GetVarRunTimeValue(CInt(strLogicCell_WriteToDevice_Suffix(ChartIndex, CellIndex)), ChartIndex, CellIndex, "")

@@ -14,7 +14,7 @@ Partial Module modLogicFunctions
         Dim strResultValue As String = ""
         theData = ""
         Dim SourceString, compareString As String
-        Dim SourceInt, CompareToInt As Integer
+        Dim SourceInt, CompareToInt As Double
         Dim strResultType As String
         Dim Result1, resultstring, resultstring2 As String
         Dim Result1Number, Result2Number As Double

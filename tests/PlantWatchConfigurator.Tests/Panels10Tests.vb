@@ -76,21 +76,20 @@ Public Class Panels10Tests
         ClickNode(Main.treeView.Nodes("Traceability").Nodes("Company"))
         With Main.UclCompanyEditor
             .txtEntityName.Text = "Acme" : .txtEntityCity.Text = "Springfield" : Click(.cmdApply)
-            AddBelowSelected("North")
-            AddBelowSelected("Plant1")
-            AddBelowSelected("Line1")
-            AddBelowSelected("Station1")
-            Dim station = .tvCompany.Nodes(0).Nodes(0).Nodes(0).Nodes(0).Nodes(0)
-            Assert.Equal("Acme\North\Plant1\Line1\Station1", station.FullPath)
+            AddBelowSelected("South")
+            AddBelowSelected("Plant2")
+            AddBelowSelected("Line2")
+            AddBelowSelected("Station2")
+            Assert.Equal("Acme\South\Plant2\Line2\Station2", .tvCompany.SelectedNode.FullPath)
             Click(.cmdOK)
         End With
 
         SaveAndLoad()
         Assert.Equal("Springfield", strEntityCity(1))
-        Assert.Equal(1, intCurrentNumberOfStations)
-        Assert.Equal({"Station1", "Line1"}, {strStationName(1), strStationsAssociatedLine(1)})
-        Assert.Equal({"Line1", "Plant1", "Plant1", "North", "North", "Acme"},
-                     {strLineName(1), strLinesAssociatedPlant(1), strPlantName(1), strPlantsAssociatedLocation(1), strLocationName(1), strLocationsAssociatedCompany(1)})
+        Assert.Equal(2, intCurrentNumberOfStations)
+        Assert.Equal({"Station2", "Line2"}, {strStationName(2), strStationsAssociatedLine(2)})
+        Assert.Equal({"Line2", "Plant2", "Plant2", "South", "South", "Acme"},
+                     {strLineName(2), strLinesAssociatedPlant(2), strPlantName(2), strPlantsAssociatedLocation(2), strLocationName(2), strLocationsAssociatedCompany(2)})
     End Sub
 
     <Fact>
@@ -212,8 +211,6 @@ Public Class Panels10Tests
         Main.EnableTraceabilityToolStripMenuItem.PerformClick()
         ClickNode(Main.treeView.Nodes("Traceability").Nodes("Company"))
         With Main.UclCompanyEditor
-            .txtEntityName.Text = "Acme" : Click(.cmdApply)
-            AddBelowSelected("North")
             .tvCompany.SelectedNode = .tvCompany.Nodes(0)
             Click(.cmdAdd)
             .txtItemName.Text = "NORTH"

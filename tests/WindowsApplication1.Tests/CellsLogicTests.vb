@@ -1,0 +1,117 @@
+''' <summary>
+''' Issue 6 job 1 in the running program (RuntimeStartApp): charts of the cells without outside
+''' needs, each run as a screen button runs it (LogicExecute with a value), on the configuration
+''' of a fresh copy of the sample with the variables and the chart the test adds.
+''' </summary>
+<Collection("Runtime globals")>
+Public Class CellsLogicTests
+
+    ''' <summary>Adds the variables (13 lines each) and a chart of the given cells, each its name, its type and then its lines, and reads the configuration in.</summary>
+    Private Shared Sub ReadChart(ByVal variables As String(), ByVal chartName As String, ByVal ParamArray cells As String()())
+        If MainForm Is Nothing Then Begin()
+        Dim cfg As String = SampleConfig.UseSampleConfig()
+        For Each name In variables
+            File.AppendAllLines(Path.Combine(cfg, "pwVariable.txt"), {name, "", "Local", "0", "", "", "", "", "", "", "", "", ""})
+        Next
+        Dim chart As New List(Of String) From {chartName, "", "Station1", "", "False", "", ""}
+        For i As Integer = 1 To 30
+            Dim n As String = i.ToString
+            Dim cell As String() = cells.FirstOrDefault(Function(c) c(0) = n)
+            If cell Is Nothing Then chart.AddRange({"Cell" & i.ToString, "", "", ""}) Else chart.AddRange({"Cell" & i.ToString}.Concat(cell.Skip(1)))
+        Next
+        File.AppendAllLines(Path.Combine(cfg, "pwLogic.txt"), chart)
+        Ui(Sub()
+               MainForm.tmrMainLoop.Enabled = False
+               ReadInConfig()
+           End Sub)
+    End Sub
+
+    Private Shared Sub Run(ByVal chartName As String, ByVal value As String)
+        Ui(Sub() LogicExecute(GetLogicIndex(chartName, 1, 1), 0, value))
+    End Sub
+
+    <Fact>
+    Public Sub SubStringIfThenAndListCellsWorkOnTheValue()
+        ReadChart({"Part", "Checked", "Queue", "Queue_1", "Queue_2", "Queue_3", "Pushed", "Count", "Above"}, "Text",
+            {"1", "Part", "", "SubString", "Device", "", "Constant", "5", "Constant", "2", "Part"},
+            {"2", "Is42", "", "IfThen", "Variable", "Part", "=", "Constant", "42", "Device", "", "SetToValue", "Checked"},
+            {"3", "Push", "", "List", "Variable", "Part", "Constant", "-", "InsertIntoStartPosition", "Queue", "3", "Pushed"},
+            {"4", "Count", "", "List", "Device", "", "Constant", "-", "GetCurrentCount", "Queue", "3", "Count"},
+            {"5", "IsAbove", "", "IfThen", "Constant", "42.4", ">", "Constant", "42", "Constant", "above", "SetToValue", "Above"})
+        Ui(Sub()
+               For Each v In {"Queue_1", "Queue_2", "Queue_3"}
+                   SetVarRunTimeValue(GetVariableIndex(v), "-", 0, 0)
+               Next
+               SetVarRunTimeValue(GetVariableIndex("Above"), "0", 0, 0)
+               intVarListItemCount(GetVariableIndex("Queue")) = 0
+           End Sub)
+
+        Run("Text", "LOT-42-A")
+        Run("Text", "LOT-43-B")
+
+        Assert.Equal("43", VarValue("Part"))
+        Assert.Equal("LOT-42-A", VarValue("Checked"))   ' the IfThen cell passed only for 42
+        Assert.Equal({"43", "42", "-"}, {VarValue("Queue_1"), VarValue("Queue_2"), VarValue("Queue_3")})
+        Assert.Equal("2", VarValue("Count"))
+        Assert.Equal("above", VarValue("Above"))   ' compared as numbers, not rounded to whole ones
+    End Sub
+
+    ''' <summary>Mid counts from 1: a start of 0 is refused (the destination keeps its value) and the chart goes on; a length past the end takes the rest.</summary>
+    <Fact>
+    Public Sub SubStringRefusesAStartBeforeTheFirstCharacter()
+        ReadChart({"Bad", "Tail"}, "Bounds",
+            {"1", "FromZero", "", "SubString", "Device", "", "Constant", "0", "Constant", "2", "Bad"},
+            {"2", "PastEnd", "", "SubString", "Device", "", "Constant", "7", "Constant", "9", "Tail"})
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("Bad"), "kept", 0, 0))
+
+        Run("Bounds", "LOT-42-A")
+
+        Assert.Equal("kept", VarValue("Bad"))
+        Assert.Equal("-A", VarValue("Tail"))
+    End Sub
+
+    <Fact>
+    Public Sub LoopShiftArrayAndSplitCellsSteerTheChart()
+        ReadChart({"Counter", "Arr_1", "Arr_2", "Arr_3", "Below"}, "Flow",
+            {"1", "Count", "", "Math", "Constant", "1", "", "", "Constant", "", "IncrementAsNumber", "Counter", "Constant", "0", "", ""},
+            {"2", "ForLoop_1_3", "", "NoOperation"},
+            {"3", "ShiftArrayDown(Arr,3)", "", "NoOperation"},
+            {"4", "Fork", "", "Split"},
+            {"14", "SetBelow", "", "Math", "Constant", "split", "", "", "Constant", "", "SetVariableToValue", "Below", "Constant", "0", "", ""})
+        Ui(Sub()
+               SetVarRunTimeValue(GetVariableIndex("Counter"), "0", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Arr_1"), "a", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Arr_2"), "b", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Arr_3"), "c", 0, 0)
+           End Sub)
+
+        Run("Flow", "")
+
+        Assert.Equal("4", VarValue("Counter"))   ' once, then three times more through the loop
+        Assert.Equal({"0", "a", "b"}, {VarValue("Arr_1"), VarValue("Arr_2"), VarValue("Arr_3")})
+        Assert.Equal("split", VarValue("Below"))
+    End Sub
+
+    <Fact>
+    Public Sub FileCellsReadCopyAndStartAProgram()
+        ReadChart({"FirstLine", "CopyStatus", "ExeFolder"}, "Files",
+            {"1", "Read", "", "ActionReadFromFile", "Variable", "FirstLine", "Constant", "", "Constant", "", "Constant", "c:/PlantWatchTemp/", "Device", "", "Constant", "txt"},
+            {"2", "Copy", "", "FileManager", "Constant", "c:/PlantWatchTemp/", "Device", "", "Constant", "txt", "Constant", "c:/PlantWatchTemp/", "Constant", "copy", "Constant", "txt",
+                "Copy", "", "CopyStatus", "Variable", "CopyStatus", "Constant", "", "Constant", ""},
+            {"3", "Start", "", "ActionTriggerExe", "Variable", "ExeFolder", "Constant", "mark", "sh", "Hidden", "Device", "", "False", ""})
+        File.WriteAllLines(Path.Combine("c:", "PlantWatchTemp", "lot.txt"), {"lot 42", "second line"})
+        File.WriteAllText(Path.Combine("c:", "PlantWatchTemp", "mark.sh"), "#!/bin/sh" & vbLf & "echo ""$1"" > ""$(dirname ""$0"")/ran.txt""" & vbLf)
+        Process.Start("chmod", "+x c:/PlantWatchTemp/mark.sh").WaitForExit()
+        ' Mono starts a program only from a full path (on Windows the path names the drive).
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("ExeFolder"), Path.GetFullPath(Path.Combine("c:", "PlantWatchTemp")) & "/", 0, 0))
+
+        Run("Files", "lot")
+
+        Assert.Equal("lot 42", VarValue("FirstLine"))
+        Assert.Equal("Pass", VarValue("CopyStatus"))
+        Assert.Equal(File.ReadAllText(Path.Combine("c:", "PlantWatchTemp", "lot.txt")), File.ReadAllText(Path.Combine("c:", "PlantWatchTemp", "copy.txt")))
+        Dim ran As String = Path.Combine("c:", "PlantWatchTemp", "ran.txt")   ' the program's mark, with the device value as its argument
+        Assert.True(WaitFor(Function() File.Exists(ran) AndAlso File.ReadAllText(ran) = "lot" & vbLf, 5))
+    End Sub
+
+End Class
