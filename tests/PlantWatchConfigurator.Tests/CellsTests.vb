@@ -13,10 +13,6 @@ Public Class CellsTests
         LoadAllConfig()
     End Sub
 
-    Private Shared Sub Click(c As Object)
-        c.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Sub SetField(name As String, cell As Integer, value As String)
         Dim a As Array = GetType(modDeclaration).GetField(name).GetValue(Nothing)
         a.SetValue(value, 1, cell)

@@ -10,30 +10,8 @@ Public Class FormsTests
     Private ReadOnly Main As frmMain
 
     Public Sub New()
-        UseSampleConfig()
-        LoadAllConfig()
-        Main = Global.PlantWatchConfigurator.My.MyProject.Forms.frmMain
-        Main.RefreshTreeData()
+        Main = OpenSampleMain()
     End Sub
-
-    Private Shared Sub Click(c As Object)
-        c.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Runs the action and closes the message box it shows; True when it showed one.</summary>
-    Private Shared Function ShowsMessageBox(action As Action) As Boolean
-        Dim shown As Boolean = False
-        Using t As New Windows.Forms.Timer With {.Interval = 300}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal Then shown = True : f.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-        Return shown
-    End Function
 
     Private Shared Sub SaveAndLoad()
         SaveAllConfig363()

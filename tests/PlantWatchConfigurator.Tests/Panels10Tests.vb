@@ -17,41 +17,6 @@ Public Class Panels10Tests
         Main.RefreshTreeData()
     End Sub
 
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Selects the node as treeView_MouseDown does, then left-clicks it.</summary>
-    Private Sub ClickNode(node As TreeNode)
-        TreeViewMouseButton = MouseButtons.Left
-        strClickedNodeType = node.Name
-        strClickedNodeTag = node.Tag
-        strClickedNodeParentType = If(node.Parent Is Nothing, "", node.Parent.Name)
-        strClickedNodeParentTag = If(node.Parent Is Nothing, "", node.Parent.Tag)
-        If IsNumeric(strClickedNodeTag) Then intClickedNodeTypeIndex = CInt(strClickedNodeTag)
-        Main.treeView.SelectedNode = node
-        Click(Main.treeView)
-    End Sub
-
-    Private Function Child(parent As TreeNode, text As String) As TreeNode
-        Return parent.Nodes.Cast(Of TreeNode).FirstOrDefault(Function(n) n.Text = text)
-    End Function
-
-    ''' <summary>Runs the action and closes the message box it shows; True when it showed one.</summary>
-    Private Shared Function ShowsMessageBox(action As Action) As Boolean
-        Dim shown As Boolean = False
-        Using t As New Windows.Forms.Timer With {.Interval = 300}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal Then shown = True : f.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-        Return shown
-    End Function
-
     Private Shared Sub SaveAndLoad()
         SaveAllConfig363()
         intCurrentNumberOfStations = 0 : intCurrentNumberOfBCPrinters = 0 : intCurrentNumberOf_SecurityUsers = 0

@@ -24,10 +24,6 @@ Public Class TreeTests
         Main.Hide()
     End Sub
 
-    Private Shared Sub Click(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Sets what treeView_MouseDown sets for the node, then raises the click that follows it.</summary>
     Private Sub ClickNode(node As TreeNode, Optional rightButton As Boolean = False)
         TreeViewMouseButton = If(rightButton, MouseButtons.Right, MouseButtons.Left)
@@ -62,19 +58,6 @@ Public Class TreeTests
         Return Main.Controls.Cast(Of Control).Concat(Main.editorPanel.Controls.Cast(Of Control)).
             Where(Function(c) TypeOf c Is UserControl AndAlso c.Visible).Select(Function(c) c.Name).ToArray()
     End Function
-
-    ''' <summary>Runs the action while a timer hands each modal window it opens to the given routine.</summary>
-    Private Shared Sub WithModal(action As Action, handle As Action(Of Form))
-        Using t As New Windows.Forms.Timer With {.Interval = 300}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal Then handle(f)
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-    End Sub
 
     Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Descendants(x)))
