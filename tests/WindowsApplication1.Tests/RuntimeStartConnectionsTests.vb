@@ -23,12 +23,13 @@ Public Class RuntimeStartConnectionsTests
     ''' is off, so each test sees the chart's write arrive whatever ran before.
     ''' </summary>
     Private Shared Sub FromZero(ByVal variable As String, ByVal writeZero As Action)
-        Ui(Sub()
-               strDeviceDisabled(1) = "Yes"
-               SetVarRunTimeValue(GetVariableIndex(variable), "", 0, 0)
-               writeZero()
-           End Sub)
+        Ui(Sub() strDeviceDisabled(1) = "Yes")
         Try
+            Threading.Thread.Sleep(1100)   ' a run of WriteOut queued before Tick1s went off ends first
+            Ui(Sub()
+                   SetVarRunTimeValue(GetVariableIndex(variable), "", 0, 0)
+                   writeZero()
+               End Sub)
             Assert.True(WaitFor(Function() VarValue(variable) = "0", 5))
         Finally
             Ui(Sub() strDeviceDisabled(1) = "No")
