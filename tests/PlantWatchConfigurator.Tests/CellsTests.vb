@@ -67,23 +67,6 @@ Public Class CellsTests
         Return RunAndCloseMessage(Sub() Click(c))
     End Function
 
-    Private Shared Function RunAndCloseMessage(action As Action) As String
-        Dim text As String = ""
-        Using t As New Windows.Forms.Timer With {.Interval = 300}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.Modal Then
-                                           text = String.Join(" ", f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f)))) & "|"
-                                           f.Close()
-                                       End If
-                                   Next
-                               End Sub
-            t.Start()
-            action()
-        End Using
-        Return text
-    End Function
-
     Private Shared Sub SaveAndLoad()
         Assert.Equal("", RunAndCloseMessage(Sub() SaveAllConfig363()))
         LoadAllConfig()

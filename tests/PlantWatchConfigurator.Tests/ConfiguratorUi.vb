@@ -61,4 +61,14 @@ Module ConfiguratorUi
                           End Sub)
         Return shown
     End Function
+
+    ''' <summary>Runs the action and closes each modal window it shows; their texts, "" when none shows.</summary>
+    Public Function RunAndCloseMessage(action As Action) As String
+        Dim text As String = ""
+        WithModal(action, Sub(f)
+                              text &= String.Join(" ", f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f)))) & "|"
+                              f.Close()
+                          End Sub)
+        Return text
+    End Function
 End Module
