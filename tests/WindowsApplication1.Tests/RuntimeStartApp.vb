@@ -2,6 +2,8 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Starts the runtime once for the tests as the program does (its default frmMain on a thread of
 ''' its own, through Application.Run) on a copy of the sample configuration to which RuntimeConfig
