@@ -6,7 +6,7 @@ Public Class UclDevVariableEditor
     ''' </summary>
     Public Sub InitData()
         TreeEditOrNewMode = "Create"
-        LoadStations()
+        FillStationList(cboStation)
         txtName.Text = ""
         txtName.Enabled = True
         txtDescription.Text = ""
@@ -26,7 +26,7 @@ Public Class UclDevVariableEditor
     ''' </summary>
     Public Sub LoadData()
         TreeEditOrNewMode = "Edit"
-        LoadStations()
+        FillStationList(cboStation)
         txtName.Text = strDeviceName(intCurrentDeviceIndex)
         txtName.Enabled = False
         txtDescription.Text = strDeviceDescription(intCurrentDeviceIndex)
@@ -37,13 +37,6 @@ Public Class UclDevVariableEditor
         cboAssociatedVariable.Text = strDevice_Variable_AssociatedVariable(intCurrentDeviceIndex)
         chkTriggerOnChangeToZero.Checked = (strDevice_Variable_TriggerOnChangetoZero(intCurrentDeviceIndex) = "Yes")
         cmdDelete.Visible = True
-    End Sub
-
-    Private Sub LoadStations()
-        cboStation.Items.Clear()
-        For i As Integer = 1 To intCurrentNumberOfStations
-            cboStation.Items.Add(strStationName(i))
-        Next i
     End Sub
 
     Private Sub LoadVariables()
@@ -59,12 +52,7 @@ Public Class UclDevVariableEditor
     End Sub
 
     Private Sub cmdDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
-        ' A device that a chart's cells read from stays.
-        If Not OkayToDeleteDevice(strDeviceName(intCurrentDeviceIndex)) Then
-            MsgBox("The device is used by these logic charts:" & vbCrLf & ReturnNamesOfLogicsUsingDevice(strDeviceName(intCurrentDeviceIndex)))
-            Exit Sub
-        End If
-        DeviceDeleteCurrent()
+        If Not DeleteCurrentDeviceIfUnused() Then Exit Sub
         frmMain.UclDevVariableEditor.Visible = False
         frmMain.ResetEditorPanel()
         frmMain.RefreshTreeData()
@@ -76,7 +64,7 @@ Public Class UclDevVariableEditor
         ' As in the other editors, the name and data checks gate Create mode only; Edit writes
         ' back to the current index.
         If TreeEditOrNewMode = "Create" Then
-            If CheckForDuplicateDevice(txtName.Text) Or CheckForDuplicateLogicChart(txtName.Text) Or CheckForDuplicateOPCServer(txtName.Text) Or CheckForDuplicatePLCDevices(txtName.Text) Or CheckForDuplicateDatabase(txtName.Text) Or CheckForDuplicateIORack(txtName.Text) Then
+            If DeviceNameIsTaken(txtName.Text) Then
                 MsgBox("You must use a unique name for the device")
                 Exit Sub
             End If

@@ -6,7 +6,7 @@ Public Class uclDevCOMPortEditor
     ''' </summary>
     Public Sub InitData()
         TreeEditOrNewMode = "Create"
-        LoadStations()
+        FillStationList(cboStation)
         txtName.Text = ""
         txtName.Enabled = True
         txtDescription.Text = ""
@@ -31,7 +31,7 @@ Public Class uclDevCOMPortEditor
     ''' </summary>
     Public Sub LoadData()
         TreeEditOrNewMode = "Edit"
-        LoadStations()
+        FillStationList(cboStation)
         txtName.Text = strDeviceName(intCurrentDeviceIndex)
         txtName.Enabled = False
         txtDescription.Text = strDeviceDescription(intCurrentDeviceIndex)
@@ -49,25 +49,13 @@ Public Class uclDevCOMPortEditor
         cmdDelete.Visible = True
     End Sub
 
-    Private Sub LoadStations()
-        cboStation.Items.Clear()
-        For i As Integer = 1 To intCurrentNumberOfStations
-            cboStation.Items.Add(strStationName(i))
-        Next i
-    End Sub
-
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         frmMain.UclDevCOMPortEditor.Visible = False
         frmMain.editorPanel.Text = "Editor"
     End Sub
 
     Private Sub cmdDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
-        ' A device that a chart's cells read from stays.
-        If Not OkayToDeleteDevice(strDeviceName(intCurrentDeviceIndex)) Then
-            MsgBox("The device is used by these logic charts:" & vbCrLf & ReturnNamesOfLogicsUsingDevice(strDeviceName(intCurrentDeviceIndex)))
-            Exit Sub
-        End If
-        DeviceDeleteCurrent()
+        If Not DeleteCurrentDeviceIfUnused() Then Exit Sub
         frmMain.UclDevCOMPortEditor.Visible = False
         frmMain.ResetEditorPanel()
         frmMain.RefreshTreeData()
@@ -79,7 +67,7 @@ Public Class uclDevCOMPortEditor
         ' As in the other editors, the name and data checks gate Create mode only; Edit writes
         ' back to the current index.
         If TreeEditOrNewMode = "Create" Then
-            If CheckForDuplicateDevice(txtName.Text) Or CheckForDuplicateLogicChart(txtName.Text) Or CheckForDuplicateOPCServer(txtName.Text) Or CheckForDuplicatePLCDevices(txtName.Text) Or CheckForDuplicateDatabase(txtName.Text) Or CheckForDuplicateIORack(txtName.Text) Then
+            If DeviceNameIsTaken(txtName.Text) Then
                 MsgBox("You must use a unique name for the device")
                 Exit Sub
             End If
