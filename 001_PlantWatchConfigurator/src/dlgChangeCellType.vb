@@ -338,7 +338,7 @@ Friend Class dlgChangeCellType
         Else
             strLogicCellType(intCurrentLogicIndex, intCurrentLogicCellIndex) = lstType.Text
         End If
-        ' Hidden, not closed, so the form and its flags outlive the click.
+        ' Closing a dialog shown with ShowDialog does not dispose it, so the form and its flags outlive the click.
         Me.Close()
         frmScrollForm.uclLogicEditor.RefreshChart(CShort(intCurrentLogicIndex))
 

@@ -346,14 +346,13 @@ Friend Class dlgNewCell
         cancelCLicked = Not okClicked
 
 
-        ' Unlike OK, this writes at intCurrentLogicIndex and intCurrentLogicCellIndex rather than
-        ' chartId and cellIndex. No third-row check runs here.
-        strLogicCellName(intCurrentLogicIndex, intCurrentLogicCellIndex) = txtName.Text
-        strLogicCellDescription(intCurrentLogicIndex, intCurrentLogicCellIndex) = txtDescription.Text
+        ' No third-row check runs here.
+        strLogicCellName(chartId, cellIndex) = txtName.Text
+        strLogicCellDescription(chartId, cellIndex) = txtDescription.Text
         If rtvalA = True Then 'SET THE CORRECT PREFIX
-            strLogicCellType(intCurrentLogicIndex, intCurrentLogicCellIndex) = "Action" & lstType.Text
+            strLogicCellType(chartId, cellIndex) = "Action" & lstType.Text
         Else
-            strLogicCellType(intCurrentLogicIndex, intCurrentLogicCellIndex) = lstType.Text
+            strLogicCellType(chartId, cellIndex) = lstType.Text
         End If
 
         Me.Close()

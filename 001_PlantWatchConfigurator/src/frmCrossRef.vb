@@ -22,6 +22,7 @@ Public Class frmCrossRef
         ' Index holds the 1-based reference number, so sorting on it restores the original order
         ' after a user sort.
         xrFlexGrid.Sort(xrFlexGrid.Columns("Index"), System.ComponentModel.ListSortDirection.Ascending)
+        NoOfReferencesText.Text = xrFlexGrid.Rows.Count
         xrFlexGrid.Visible = True
     End Sub
 

@@ -38,6 +38,7 @@ Public Class frmXREFFilter
                 Dim v As String = CStr(row.Cells(cboFilterColumn.SelectedIndex).Value & "")
                 row.Visible = InStr(1, v, cboFilterSelection.Text, CompareMethod.Text) > 0
             Next
+            frmCrossRef.NoOfReferencesText.Text = grid.Rows.GetRowCount(DataGridViewElementStates.Visible)
         End If
     End Sub
 

@@ -93,7 +93,8 @@ Module modLogicDataCheck
             End If
         End If
         '==================================================================
-        If strLogicCellType(ChartIndex, cellIndex) = "SubString" Then
+        If strLogicCellType(ChartIndex, cellIndex) = "SubString" Or
+           strLogicCellType(ChartIndex, cellIndex) = "SubString" Then
             If LogicDataCheck_SubString(ChartIndex, cellIndex) = False Then
                 Return False
             End If

@@ -185,8 +185,17 @@ Public Class uclLogicEditor
         RefreshChart(chartId)
     End Sub
 
+    ''' <summary>
+    ''' Empties the cell as a place never used: every field of the cell tables at (chart, cellIndex),
+    ''' of whatever type (LogicEditCopy copies only the source type's fields, so copying an empty
+    ''' cell over it would leave them). The child tables, indexed by slot, not by cell, stay.
+    ''' </summary>
     Private Sub ClearCell(ByVal cellIndex As Integer, Optional ByVal chart As Integer = -1)
         If chart = -1 Then chart = chartId
+        For Each f As Reflection.FieldInfo In GetType(modDeclaration).GetFields()
+            Dim table As Array = TryCast(f.GetValue(Nothing), Array)
+            If f.Name.StartsWith("strLogicCell") And Not f.Name.Contains("Child_") And table IsNot Nothing AndAlso table.Rank = 2 Then table.SetValue(Nothing, chart, cellIndex)
+        Next
         strLogicCellName(chart, cellIndex) = ""
         strLogicCellDescription(chart, cellIndex) = ""
         strLogicCellType(chart, cellIndex) = ""

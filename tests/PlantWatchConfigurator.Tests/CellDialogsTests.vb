@@ -43,6 +43,16 @@ Public Class CellDialogsTests
     End Sub
 
     <Fact>
+    Public Sub NewCell_NotUsed_SetsTheCellTheDialogWasOpenedFor()
+        Call New uclLogicEditor().loadChart(1)
+        intCurrentLogicIndex = 1 : intCurrentLogicCellIndex = 1   ' the Math cell was clicked last
+        ' A double-click on the label of the empty cell 0 2 opens dlgNewCell; "Set to Not Used" is pressed.
+        WithModal(Sub() cells(0, 2).lblNoImage.GetType().GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cells(0, 2).lblNoImage, {EventArgs.Empty}),
+                  Sub(f) Click(CType(f, dlgNewCell).btnNotUsed))
+        Assert.Equal({"Math", "UnUsed"}, {strLogicCellType(1, 1), strLogicCellType(1, 2)})
+    End Sub
+
+    <Fact>
     Public Sub IfCell()
         Dim dlg As dlgIfCell = Open("If")
         dlg.optSourceTypeConstant.Checked = True : dlg.txtSourceConstant.Text = "5"

@@ -23,7 +23,7 @@ Module ConfiguratorUi
         c.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Sets what treeView_MouseDown sets for the node; a left click then raises the click that follows it.</summary>
+    ''' <summary>Sets what treeView_MouseDown sets for the node (the right button sets up the menu), then raises the click that follows it.</summary>
     Public Sub ClickNode(node As TreeNode, Optional rightButton As Boolean = False)
         TreeViewMouseButton = If(rightButton, MouseButtons.Right, MouseButtons.Left)
         strClickedNodeType = node.Name
@@ -32,7 +32,8 @@ Module ConfiguratorUi
         strClickedNodeParentTag = If(node.Parent Is Nothing, "", node.Parent.Tag)
         If IsNumeric(strClickedNodeTag) Then intClickedNodeTypeIndex = CInt(strClickedNodeTag)
         Main.treeView.SelectedNode = node
-        If Not rightButton Then Click(Main.treeView)
+        If rightButton Then Main.GetType().GetMethod("setupMenuOptions", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, Nothing)
+        Click(Main.treeView)
     End Sub
 
     Public Function Child(parent As TreeNode, text As String) As TreeNode

@@ -57,6 +57,17 @@ Public Class CoreChartEditorTests
     End Sub
 
     <Fact>
+    Public Sub DeleteAndInsert_LeaveNothingOfTheOldCell()
+        Dim editor = OpenSampleChart()
+        SelectCell(0, 1)
+        editor.InsertCellBeforeCellMenuItemCommonLogic(Nothing, EventArgs.Empty)
+        SelectCell(0, 2)
+        editor.DeleteCellMenuItemCommonLogic(Nothing, EventArgs.Empty)
+        ' The Math cell moved from place 1 to 2, then was deleted: neither place keeps its operation.
+        Assert.Equal({"", "", "", ""}, {strLogicCell_Math_Source(1, 1), strLogicCell_Math_Variable(1, 1), strLogicCell_Math_Source(1, 2), strLogicCell_Math_Variable(1, 2)}.Select(Function(v) v & ""))
+    End Sub
+
+    <Fact>
     Public Sub MenuCommands_ChangeNothingAtTheEndsOfARow()
         Dim editor = OpenSampleChart()
 

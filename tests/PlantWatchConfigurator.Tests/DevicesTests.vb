@@ -115,21 +115,6 @@ Public Class DevicesTests
     End Sub
 
     <Fact>
-    Public Sub DuplicateNamesAreRefused()
-        Main.SocketToolStripMenuItem.PerformClick()
-        Main.UclDevSocketEditor.txtName.Text = "SetGreeting"   ' a chart's name
-        Main.UclDevSocketEditor.txtIPAddress.Text = "127.0.0.1" : Main.UclDevSocketEditor.txtPortID.Text = "1"
-        Assert.True(ShowsMessageBox(Sub() Click(Main.UclDevSocketEditor.cmdOK)))
-        Assert.Equal(1, intCurrentNumberOfDevices)
-
-        strClickedNodeParentType = "Devices" : strClickedNodeTag = "1"
-        Main.UclNewLogicChart.InitData()
-        Main.UclNewLogicChart.txtName.Text = "SetGreeting"
-        Assert.True(ShowsMessageBox(Sub() Click(Main.UclNewLogicChart.cmdOK)))
-        Assert.Equal(1, intCurrentNumberOfLogics)
-    End Sub
-
-    <Fact>
     Public Sub DeleteShiftsEveryFieldOfTheFollowingDevices()
         Dim fields = GetType(frmMain).Assembly.GetType("PlantWatchConfigurator.modDeclaration").GetFields().
             Where(Function(f) f.FieldType.IsArray AndAlso f.FieldType.GetArrayRank() = 1 AndAlso

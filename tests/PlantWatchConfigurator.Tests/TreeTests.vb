@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The jobs of frmMain's tree that run on editors of the first commit (issue 13): browsing, the
 ''' variable editor and import, where referenced, the PLC and OPC-variable editors, the chart
@@ -22,19 +20,6 @@ Public Class TreeTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Main.Hide()
-    End Sub
-
-    ''' <summary>Sets what treeView_MouseDown sets for the node, then raises the click that follows it.</summary>
-    Private Sub ClickNode(node As TreeNode, Optional rightButton As Boolean = False)
-        TreeViewMouseButton = If(rightButton, MouseButtons.Right, MouseButtons.Left)
-        strClickedNodeType = node.Name
-        strClickedNodeTag = node.Tag
-        strClickedNodeParentType = If(node.Parent Is Nothing, "", node.Parent.Name)
-        strClickedNodeParentTag = If(node.Parent Is Nothing, "", node.Parent.Tag)
-        If IsNumeric(strClickedNodeTag) Then intClickedNodeTypeIndex = CInt(strClickedNodeTag)
-        Main.treeView.SelectedNode = node
-        If rightButton Then Main.GetType().GetMethod("setupMenuOptions", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, Nothing)
-        Click(Main.treeView)
     End Sub
 
     ''' <summary>The node reached from the roots by the texts shown in the tree.</summary>
@@ -168,6 +153,22 @@ Public Class TreeTests
         Dim rows = xref.xrFlexGrid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
             Select(Function(r) String.Join("|", r.Cells("Source").Value, r.Cells("Device Name").Value, r.Cells("Logic Chart Name").Value, r.Cells("Cell Name").Value, r.Cells("Variable List").Value))
         Assert.Contains("Logic|Tick1s|SetGreeting|SetText|Greeting", rows)
+        xref.Close()
+    End Sub
+
+    <Fact>
+    Public Sub WhereReferencedFilter_CountsTheRowsItLeaves()
+        ClickNode(Node("Variables", "Greeting"), rightButton:=True)
+        Main.WhereReferencedToolStripMenuItem.PerformClick()
+        Dim xref = Global.PlantWatchConfigurator.My.MyProject.Forms.frmCrossRef
+        Assert.Equal("2", xref.NoOfReferencesText.Text)      ' the chart's cell and the screen's label
+        xref.mnuAddFilter.PerformClick()
+        Dim filter = Application.OpenForms.OfType(Of frmXREFFilter).Last()
+        filter.cboFilterColumn.SelectedItem = "Source" : filter.cboFilterSelection.Text = "Logic"
+        Click(filter.cmdApply)
+        Assert.Equal("1", xref.NoOfReferencesText.Text)
+        xref.mnuRemoveFilter.PerformClick()
+        Assert.Equal("2", xref.NoOfReferencesText.Text)
         xref.Close()
     End Sub
 
