@@ -10,7 +10,7 @@ Public Class RawPrinterHelper
             Dim folder As String = IO.Path.Combine("PrinterSpool", String.Join("_", CStr(szPrinterName).Split(IO.Path.GetInvalidFileNameChars())))
             IO.Directory.CreateDirectory(folder)
             Dim job As Integer = Threading.Interlocked.Increment(_jobNumber)
-            IO.File.WriteAllText(IO.Path.Combine(folder, "job" & Date.Now.ToString("yyyyMMdd-HHmmss") & "-" & job.ToString() & ".prn"), szString, Text.Encoding.Default)
+            IO.File.WriteAllText(IO.Path.Combine(folder, "job" & Date.Now.ToString("yyyyMMdd-HHmmss") & "-" & job.ToString() & ".prn"), szString)
             Return True
         Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
             Return False

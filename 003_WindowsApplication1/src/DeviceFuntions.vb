@@ -13,7 +13,7 @@ Module DeviceFuntions
 
 		bolDataFound = False
 		For intCounter = 1 To intCurrentNumberOfComPorts
-			If COMPortDotNet(intCounter).IsOpen Then
+			If COMPortDotNet(intCounter) IsNot Nothing AndAlso COMPortDotNet(intCounter).IsOpen Then
 				If COMPortDotNet(intCounter).BytesToRead > 0 Then
 					bolDataFound = True
 					bolDevice_COMPort_DataPresent(intCounter) = True

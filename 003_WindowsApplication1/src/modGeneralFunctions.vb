@@ -274,7 +274,7 @@ Module modGeneralFunctions
         '------------------------------------------------------------
         If bolLogFile_KeepLogOpen Then
             Try
-                objLogLogicDetailFile_StreamWriter = New StreamWriter(strLogFile_FileSpec, True)
+                objLogFile_StreamWriter = New StreamWriter(strLogFile_FileSpec & "SystemLog_DOY" & Now.DayOfYear.ToString & ".Log", True)
             Catch ex As Exception
                 Call LogRecord("Error", "modGeneralFunctions", "InitializeAll-Failed to open " & strLogFile_FileSpec)
             End Try
@@ -3043,7 +3043,7 @@ Module modGeneralFunctions
 
                 'If any characters return successfully, then the database is connected
                 '-------------------------------------------------------------------
-                If DBBrowseDatabase_ConnectionState(i) <> "Stopped" Then
+                If DBBrowseDatabase_ConnectionState(i) <> "Stopped" And DBBrowseDatabase_ConnectionState(i) <> "" Then
 
                     bolConnectionTestSuccess = False
                     If strDBBrowseDatabase_NativeOrODBCType(i) = "NativeSQL" Then

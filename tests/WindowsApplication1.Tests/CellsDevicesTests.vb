@@ -72,4 +72,14 @@ Public Class CellsDevicesTests
         End Try
     End Sub
 
+    ''' <summary>A disabled COM port device is idle and the main loop runs on (Tick1s runs SetGreeting).</summary>
+    <Fact>
+    Public Sub DisabledComPortDeviceLeavesTheMainLoopRunning()
+        If MainForm Is Nothing Then Begin()
+        Lines(SampleConfig.UseSampleConfig(), "pwDevice.txt", True, "Scale", "scale on a COM port", "COMPort", "Station1", "Yes", "1", "9600,n,8,1", "n", "0", "n", "", "n", "")
+        StartRuntime()   ' InitializeAll sets Greeting to 0
+        Assert.True(WaitFor(Function() VarValue("Greeting") = "Hello PlantWatch", 5))
+        StopRuntime()
+    End Sub
+
 End Class

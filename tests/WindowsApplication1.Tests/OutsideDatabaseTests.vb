@@ -47,8 +47,9 @@ Public Class OutsideDatabaseTests
         Return lines.ToArray()
     End Function
 
-    Private Sub Start(ByVal connectionString As String)
-        OutsideConfig.Lines(cfg, "pwDBBDatabase.txt", False, "1", "PWDB", "plant database", connectionString, "30", "ODBC", "select 1", "60", "No", "yes", "DBStart", "DBStop", "DBStatus", "DBError")
+    Private Sub Start(ByVal connectionString As String, ByVal ParamArray secondDatabase As String())
+        OutsideConfig.Lines(cfg, "pwDBBDatabase.txt", False, If(secondDatabase.Length > 0, "2", "1"), "PWDB", "plant database", connectionString, "30", "ODBC", "select 1", "60", "No", "yes", "DBStart", "DBStop", "DBStatus", "DBError")
+        If secondDatabase.Length > 0 Then OutsideConfig.Lines(cfg, "pwDBBDatabase.txt", True, secondDatabase)
         OutsideConfig.StartRuntime()
     End Sub
 
@@ -82,6 +83,12 @@ Public Class OutsideDatabaseTests
         WaitFor(Function() VarValue("QtyRead") = "7", 5)
         Assert.Equal("7", VarValue("QtyRead"))
         Assert.True(WaitFor(Function() CLng(Sql("SELECT count(*) FROM parts WHERE partno = 'P-1'")) = 0, 5), "deleted")
+    End Sub
+
+    <Fact>
+    Public Sub ASecondDatabaseInTheFile_TheFirstStillComesUpConnected()
+        Start(Odbc, "PWDB2", "not reachable", "Server=127.0.0.1,1;Connect Timeout=2", "30", "NativeSQL", "select 1", "60", "No", "no", "", "", "", "")
+        Assert.True(WaitFor(Function() VarValue("DBStatus") = "Connected", 5))
     End Sub
 
     <Fact>

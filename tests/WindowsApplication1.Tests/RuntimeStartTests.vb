@@ -168,6 +168,22 @@ Public Class RuntimeStartTests
     End Sub
 
     <Fact>
+    Public Sub KeepLogOpen_TheLoggedLinesGoToTheSessionLog()
+        File.WriteAllLines(Path.Combine(SampleConfig.UseSampleConfig(), "pwDebugLoggingSetup.txt"), {"yes", "yes", "yes", "no", "no", "no", "no", "no"})
+        StartRuntime()
+        Try
+            Ui(Sub()
+                   LogRecord("Error", "RuntimeStartTests", "kept open")
+                   objLogFile_StreamWriter.Close()   ' as ControlledShutdown does
+               End Sub)
+            Assert.Contains("kept open", File.ReadAllText(Path.Combine("c:", "PlantWatchTemp", "SystemLog_DOY" & Now.DayOfYear.ToString & ".Log")))
+        Finally
+            StopRuntime()
+            bolLogFile_KeepLogOpen = False
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReadInConfig_ReadsEachFileOfTheSample()
         Dim frm = MainForm
         Assert.Equal("secret", strPassword)

@@ -45,7 +45,7 @@ Public Class ScreensPrintingTests
                 Assert.Equal("^XA^FO50,100^A0N,30,30^FDLOT42^FS^XZ", Text.Encoding.ASCII.GetString(label, 0, n))
             End Using
             Dim spooled = Directory.GetFiles(Path.Combine("PrinterSpool", "OfficePrinter"))
-            Assert.Equal("%!PS label", File.ReadAllText(spooled.Single()))
+            Assert.Equal(Text.Encoding.ASCII.GetBytes("%!PS label"), File.ReadAllBytes(spooled.Single()))
         Finally
             printer.Stop()
             Ui(Sub() intLastGUIIndex = 0)   ' the next refresh builds the screen of the configuration read then
