@@ -9,7 +9,7 @@ Imports System.Threading
 ''' holding registers; the runtime reads each slot's inputs from 32 registers a slot from address 0)
 ''' and function 16 (write multiple registers; the runtime writes a slot's outputs to 36864 +
 ''' 32 per slot), and replies with a Modbus exception to a frame it cannot take. While Silent it
-''' reads requests and answers none; Stop closes it and its connections.
+''' reads requests and answers none; Stop closes it and its connections. Main runs one on its own.
 ''' </summary>
 Public Class ModbusRack
     Private ReadOnly listener As TcpListener
@@ -29,6 +29,14 @@ Public Class ModbusRack
 
     Public Sub New(ByVal address As String, Optional ByVal port As Integer = 502)
         listener = New TcpListener(IPAddress.Parse(address), port)
+    End Sub
+
+    ''' <summary>Runs a rack on its own (start.sh rack) on the address given, port 502, until the process ends.</summary>
+    Public Shared Sub Main(ByVal args As String())
+        Dim rack As New ModbusRack(args(0))
+        rack.Start()
+        Console.WriteLine("Modbus rack stand-in listening on " & args(0) & ":502")
+        Thread.Sleep(Timeout.Infinite)
     End Sub
 
     Public Sub Start()
