@@ -114,12 +114,10 @@ Namespace AutomatedSolutions.ASCommStd
         Public Class Device
             Private Shared ReadOnly _controllers As New Dictionary(Of String, Dictionary(Of String, Object))(StringComparer.OrdinalIgnoreCase)
             Public Event [Error] As EventHandler(Of DeviceEventArgs)
-            Public ReadOnly Property Path As String
             Public ReadOnly Property Groups As GroupCollection
             Friend ReadOnly Tags As Dictionary(Of String, Object)
 
             Public Sub New(path As String)
-                Me.Path = path
                 Groups = New GroupCollection(Me)
                 SyncLock _controllers
                     If Not _controllers.TryGetValue(path, Tags) Then

@@ -28,10 +28,7 @@ Namespace OPCDA
     End Enum
 
     Public Class SERVERSTATUS
-        Public ftStartTime As Long
-        Public ftCurrentTime As Long
         Public eServerState As SERVERSTATE
-        Public szVendorInfo As String
     End Class
 
     Public Enum OPCACCESSRIGHTS
@@ -45,7 +42,6 @@ Namespace OPCDA.NET
     ''' <summary>A connection to a simulated server; servers with the same ProgID share their items.</summary>
     Public Class OpcServer
         Private Shared ReadOnly _servers As New Dictionary(Of String, Dictionary(Of String, Object))(StringComparer.OrdinalIgnoreCase)
-        Private _startTime As Date
         Friend Items As Dictionary(Of String, Object)
 
         Public Function Connect(progId As String) As Integer
@@ -56,14 +52,12 @@ Namespace OPCDA.NET
                     _servers.Add(progId, Items)
                 End If
             End SyncLock
-            _startTime = Date.Now
             Return OPC.HRESULTS.S_OK
         End Function
 
         Public Function GetStatus(ByRef status As OPCDA.SERVERSTATUS) As Integer
             If Items Is Nothing Then Return OPC.HRESULTS.E_FAIL
-            status = New OPCDA.SERVERSTATUS With {.ftStartTime = _startTime.ToFileTime(), .ftCurrentTime = Date.Now.ToFileTime(),
-                                                  .eServerState = OPCDA.SERVERSTATE.OPC_STATUS_RUNNING, .szVendorInfo = "Simulated OPC server"}
+            status = New OPCDA.SERVERSTATUS With {.eServerState = OPCDA.SERVERSTATE.OPC_STATUS_RUNNING}
             Return OPC.HRESULTS.S_OK
         End Function
 

@@ -8,16 +8,8 @@ Imports System.Threading.Tasks
 Namespace Microsoft.Web.WebView2.Core
 
     Public Class CoreWebView2Environment
-        Public ReadOnly Property BrowserExecutableFolder As String
-        Public ReadOnly Property UserDataFolder As String
-
-        Private Sub New(browserExecutableFolder As String, userDataFolder As String)
-            Me.BrowserExecutableFolder = browserExecutableFolder
-            Me.UserDataFolder = userDataFolder
-        End Sub
-
         Public Shared Function CreateAsync(Optional browserExecutableFolder As String = Nothing, Optional userDataFolder As String = Nothing) As Task(Of CoreWebView2Environment)
-            Return Task.FromResult(New CoreWebView2Environment(browserExecutableFolder, userDataFolder))
+            Return Task.FromResult(New CoreWebView2Environment())
         End Function
     End Class
 
@@ -27,11 +19,6 @@ Namespace Microsoft.Web.WebView2.Core
 
     Public Class CoreWebView2
         Public ReadOnly Property Settings As New CoreWebView2Settings
-        Public ReadOnly Property Environment As CoreWebView2Environment
-
-        Friend Sub New(environment As CoreWebView2Environment)
-            Me.Environment = environment
-        End Sub
     End Class
 
     Public Class CoreWebView2InitializationCompletedEventArgs
@@ -48,23 +35,18 @@ Namespace Microsoft.Web.WebView2.Core
     Public Class CoreWebView2NavigationStartingEventArgs
         Inherits EventArgs
         Public ReadOnly Property Uri As String
-        Public ReadOnly Property NavigationId As ULong
-        Public Property Cancel As Boolean
 
-        Friend Sub New(uri As String, navigationId As ULong)
+        Friend Sub New(uri As String)
             Me.Uri = uri
-            Me.NavigationId = navigationId
         End Sub
     End Class
 
     Public Class CoreWebView2NavigationCompletedEventArgs
         Inherits EventArgs
         Public ReadOnly Property IsSuccess As Boolean
-        Public ReadOnly Property NavigationId As ULong
 
-        Friend Sub New(isSuccess As Boolean, navigationId As ULong)
+        Friend Sub New(isSuccess As Boolean)
             Me.IsSuccess = isSuccess
-            Me.NavigationId = navigationId
         End Sub
     End Class
 
@@ -76,7 +58,6 @@ Namespace Microsoft.Web.WebView2.WinForms
         Inherits Control
 
         Private _source As Uri
-        Private _navigationId As ULong
 
         Public Event CoreWebView2InitializationCompleted As EventHandler(Of Core.CoreWebView2InitializationCompletedEventArgs)
         Public Event NavigationStarting As EventHandler(Of Core.CoreWebView2NavigationStartingEventArgs)
@@ -86,7 +67,7 @@ Namespace Microsoft.Web.WebView2.WinForms
 
         Public Function EnsureCoreWebView2Async(Optional environment As Core.CoreWebView2Environment = Nothing) As Task
             If CoreWebView2 Is Nothing Then
-                CoreWebView2 = New Core.CoreWebView2(environment)
+                CoreWebView2 = New Core.CoreWebView2()
                 If _source Is Nothing Then _source = New Uri("about:blank")
                 RaiseEvent CoreWebView2InitializationCompleted(Me, New Core.CoreWebView2InitializationCompletedEventArgs(Nothing))
                 If _source.AbsoluteUri <> "about:blank" Then Navigate(_source)
@@ -106,14 +87,11 @@ Namespace Microsoft.Web.WebView2.WinForms
         End Property
 
         Private Sub Navigate(address As Uri)
-            _navigationId += 1UL
-            Dim starting As New Core.CoreWebView2NavigationStartingEventArgs(address.AbsoluteUri, _navigationId)
-            RaiseEvent NavigationStarting(Me, starting)
-            If starting.Cancel Then Return
+            RaiseEvent NavigationStarting(Me, New Core.CoreWebView2NavigationStartingEventArgs(address.AbsoluteUri))
             Text = address.AbsoluteUri
             Invalidate()
             Dim found As Boolean = Not address.IsFile OrElse IO.File.Exists(address.LocalPath)
-            RaiseEvent NavigationCompleted(Me, New Core.CoreWebView2NavigationCompletedEventArgs(found, _navigationId))
+            RaiseEvent NavigationCompleted(Me, New Core.CoreWebView2NavigationCompletedEventArgs(found))
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
