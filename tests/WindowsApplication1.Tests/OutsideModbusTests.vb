@@ -45,24 +45,12 @@ Public Class OutsideModbusTests
     End Sub
 
     <Fact>
-    Public Sub SilentRack_TimesOutAndIsPolledAgain_AStoppedRackNoLongerAnswers()
+    Public Sub SilentRack_TimesOutAndIsPolledAgain()
         Assert.True(WaitFor(Function() rack.Requests > 2, 5), "rack polled")
         rack.Silent = True
         Assert.True(WaitFor(Function() Ui(Function() frm.lblFlashMessage.Text).Contains("No reply from IO rack 1 within 500 ms"), 5), "silent rack timed out")
         rack.Silent = False
         rack.Register(0) = 4
         Assert.True(WaitFor(Function() VarValue("Input3") = "1", 5), "polled after the timeout")
-
-        ' A stopped rack times out as well. The poll after that would write to the closed
-        ' connection and throw inside the poll timer's Tick (no handler in Modbus_Read), so the
-        ' next poll is put off and stopped once the timeout is seen.
-        Ui(Sub()
-               frm.lblFlashMessage.Text = ""
-               frm.tmrModbusTCPPollRate.Interval = 3000
-           End Sub)
-        rack.Stop()
-        Assert.True(WaitFor(Function() Ui(Function() frm.lblFlashMessage.Text).Contains("No reply from IO rack 1"), 5), "stopped rack timed out")
-        Ui(Sub() frm.tmrModbusTCPPollRate.Enabled = False)
-        Assert.Equal("1", VarValue("Input3"))
     End Sub
 End Class

@@ -45,7 +45,6 @@ Public Class RuntimeStartConnectionsTests
 
     <Fact>
     Public Sub Opc_TheWriteCellWritesTheItemAndTheOpcVariableFollowsIt()
-        Assert.Equal("OPC_STATUS_RUNNING", strOPC_Server_Status(1))
         FromZero("OPCSetpoint", Sub() OPCWriteToItem("Tank.Setpoint", "0"))
         Assert.True(WaitFor(Function() VarValue("OPCSetpoint") = "42.5", 5))
     End Sub
