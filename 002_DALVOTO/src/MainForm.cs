@@ -56,6 +56,7 @@ namespace DALVOTO
             grid.PropertyValueChanged += Grid_PropertyValueChanged;
             screens.SelectedIndexChanged += (s, e) => { if (screens.SelectedIndex >= 0) ShowScreen(screens.Text); };
             startup.SelectedIndexChanged += (s, e) => { if (startup.SelectedIndex >= 0) strGUI_StartupScreen = startup.Text; };
+            FormClosing += MainForm_FormClosing;
 
             string[] names = PWConfig.currentConfig.getFormNames();
             FillScreenLists(names.Contains(strGUI_StartupScreen) ? strGUI_StartupScreen : names.FirstOrDefault());
@@ -130,7 +131,7 @@ namespace DALVOTO
         internal void Canvas_DragDrop(object sender, DragEventArgs e)
         {
             DragControl tool = (DragControl)e.Data.GetData(typeof(DragControl));
-            AddControl(tool.ControlType, canvas.PointToClient(new Point(e.X, e.Y)));
+            if (cur != null) AddControl(tool.ControlType, canvas.PointToClient(new Point(e.X, e.Y)));
         }
 
         internal PWControl AddControl(PwControlType type, Point at)
@@ -227,6 +228,17 @@ namespace DALVOTO
             if (ValidateConfigResult != "Pass") return false;
             writer.WriteConfig(PWConfig.currentLocation + @"\pwGui.txt", PWConfig.currentConfig);
             return true;
+        }
+
+        /// <summary>
+        /// Unsaved changes ask whether to save: Yes saves as File > Save does and stays open when
+        /// that fails, No closes, Cancel stays.
+        /// </summary>
+        private void MainForm_FormClosing(object sender, FormClosingEventArgs e)
+        {
+            if (!PWConfig.isDirty) return;
+            DialogResult answer = MessageBox.Show(this, "Save the changes to the screens?", Text, MessageBoxButtons.YesNoCancel);
+            e.Cancel = answer == DialogResult.Cancel || answer == DialogResult.Yes && !Save();
         }
     }
 }

@@ -51,16 +51,16 @@ namespace DALVOTO.Tests
         }
 
         /// <summary>
-        /// Runs an action that may raise the writer's modal reports, closing each; returns how many.
+        /// Runs an action that may raise modal reports or questions, closing each with the answer; returns how many.
         /// </summary>
-        static int ClosingReports(Action action)
+        static int ClosingReports(Action action, DialogResult answer = DialogResult.Cancel)
         {
             int closed = 0;
             using (Timer timer = new Timer { Interval = 100 })
             {
                 timer.Tick += (s, e) =>
                 {
-                    foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => !(f is MainForm)).ToList()) { f.Close(); closed++; }
+                    foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => !(f is MainForm)).ToList()) { f.DialogResult = answer; f.Close(); closed++; }
                 };
                 timer.Start();
                 action();
@@ -111,6 +111,20 @@ namespace DALVOTO.Tests
                 }
                 Assert.Equal(11, form.cur.PWControls.Count);
                 Assert.True(PWConfig.isDirty);
+            }
+        }
+
+        [Fact]
+        public void DropWithNoScreenAddsNothing()
+        {
+            cfg = SampleConfig.UseSampleConfig();
+            File.WriteAllText(Path.Combine(cfg, "pwGui.txt"), "\nScreens, count is next line\n0\n");
+            using (MainForm form = Open(false))
+            {
+                DataObject data = new DataObject(new DragControl { ControlType = PwControlType.Label });
+                form.Canvas_DragDrop(form.canvas, new DragEventArgs(data, 0, 10, 10, DragDropEffects.All, DragDropEffects.Copy));
+                Assert.Null(form.cur);
+                Assert.Empty(form.canvas.Controls);
             }
         }
 
@@ -247,6 +261,24 @@ namespace DALVOTO.Tests
                 Assert.Equal("Second", form.cur.Name);
                 Assert.Equal("Main", ((PWChangeFormButton)form.cur.PWControlsInOrder.Single()).ScreenName);
                 Assert.Equal(2, PWConfig.currentConfig.getForm("Main").PWControls.Count);
+            }
+        }
+
+        [Fact]
+        public void ClosingWithUnsavedChangesAsksToSave()
+        {
+            using (MainForm form = Open())
+            {
+                form.Show();
+                PWChangeFormButton change = (PWChangeFormButton)form.AddControl(PwControlType.ChangeFormButton, new Point(40, 50));
+                Assert.Equal(2, ClosingReports(form.Close, DialogResult.Yes));
+                change.ScreenName = "Main";
+                Assert.Equal(1, ClosingReports(form.Close, DialogResult.Cancel));
+                Assert.False(form.IsDisposed);
+                Assert.Equal(1, ClosingReports(form.Close, DialogResult.Yes));
+                Assert.True(form.IsDisposed);
+                Assert.False(PWConfig.isDirty);
+                Assert.Contains(change.Name, File.ReadAllLines(Path.Combine(cfg, "pwGui.txt")));
             }
         }
 

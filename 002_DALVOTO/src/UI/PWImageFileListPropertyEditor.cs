@@ -28,9 +28,12 @@ namespace DALVOTO.UI
                 for (int i = 0; i < PWImage.NumImages; i++)
                     rows.Rows.Add(map[i]?.Key, map[i]?.TargetFile);
                 Button ok = new Button { Text = "OK", DialogResult = DialogResult.OK, Dock = DockStyle.Bottom };
+                Button cancel = new Button { Text = "Cancel", DialogResult = DialogResult.Cancel, Dock = DockStyle.Bottom };
                 dialog.Controls.Add(rows);
                 dialog.Controls.Add(ok);
+                dialog.Controls.Add(cancel);
                 dialog.AcceptButton = ok;
+                dialog.CancelButton = cancel;
                 if (dialog.ShowDialog() != DialogResult.OK) return value;
                 rows.EndEdit();
                 PWImage.PWVariableImageMap[] edited = new PWImage.PWVariableImageMap[PWImage.NumImages];
