@@ -24,41 +24,20 @@ Public Class dlgPasswordEntryEraseAllConfiguration
     End Sub
 
     ''' <summary>
-    ''' Every list of the configuration is read and written by its count, so zero counts empty it.
-    ''' The system variables follow the (now no) user variables again.
+    ''' The whole configuration is held in modDeclaration: each of its fields goes back to what it
+    ''' holds at start-up, but the password and the chart editor's cell controls. The system
+    ''' variables follow the (now no) user variables again.
     ''' </summary>
     Private Sub EraseAllConfiguration()
-        intCurrentNumberOfEntitys = 0
-        intCurrentNumberOfLocations = 0
-        intCurrentNumberOfPlants = 0
-        intCurrentNumberOfLines = 0
-        intCurrentNumberOfStations = 0
-        intCurrentNumberOfPartnumbers = 0
-        intCurrentNumberOfPartnumberSubparts = 0
-        intCurrentNumberOfPartnumberAttributes = 0
-        intCurrentNumberOfRtEf_Routes = 0
-        intCurrentNumberOfRtEf_Operations = 0
-        intCurrentNumberOfRtEf_RouteOps = 0
-        intCurrentNumberOfRtEf_SourceOps = 0
-        intCurrentNumberOfGUIs = 0
-        intCurrentNumberOfDBBDatabases = 0
-        intCurrentNumberOfBCPrinters = 0
-        intCurrentNumberOfLocalPrinters = 0
-        intCurrentNumberOfNetworkPrinters = 0
-        intCurrentNumberOfDevices = 0
-        intCurrentNumberOfLogics = 0
-        CurrentNumberOfDBBrowsers = 0
-        intCurrentNumberOfPrintBarCodes = 0
-        intCurrentNumberOfPrintNetwork = 0
-        intCurrentNumberOfStoredProcedures = 0
-        intCurrentNumberOfVars = 0
-        intCurrentNumberOfRacks = 0
-        intCurrentNumberOf_OPC_Servers = 0
-        intCurrentNumberOf_OPC_Groups = 0
-        intCurrentNumberOf_PLC_Devices = 0
-        intCurrentNumberOf_PLC_Groups = 0
-        intNumberOfUsedSecuritylevels = 0
-        intCurrentNumberOf_SecurityUsers = 0
+        For Each field As Reflection.FieldInfo In GetType(modDeclaration).GetFields()
+            If field.IsLiteral OrElse field.Name = "strPWPassword" OrElse field.Name = "cells" OrElse field.Name = "ctl" Then Continue For
+            Dim value As Object = field.GetValue(Nothing)
+            If TypeOf value Is Array Then
+                Array.Clear(value, 0, value.Length)
+            Else
+                field.SetValue(Nothing, If(field.FieldType.IsValueType, Activator.CreateInstance(field.FieldType), Nothing))
+            End If
+        Next
         AddDefaultConfiguration()
         AddSystemVariables()
     End Sub

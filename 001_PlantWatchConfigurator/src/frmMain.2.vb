@@ -229,8 +229,8 @@ Partial Public Class frmMain
 
     Private Sub WhereReferencedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WhereReferencedToolStripMenuItem.Click
         Dim strVariable As String
-        If intCurrentVarIndex > 0 Then
-            strVariable = strVarName(intCurrentVarIndex)
+        If strClickedNodeParentType = "Variables" Then
+            strVariable = strVarName(intClickedNodeTypeIndex)
         Else
             strVariable = ""
         End If

@@ -146,9 +146,10 @@ Partial Module modFunctions
 
             'Now check for any OPC groups that were dependent on this OPC server
             'check all groups to see if they are dependent on this OPC server
-            For index1 = 1 To intCurrentNumberOf_OPC_Groups
-                If strOPC_Server(index1) = strOPC_Group_Server(index1) Then 'this indicates that a record may have to be erased
-                    intCurrentNumberOf_OPC_Groups -= 1
+            For index1 = intCurrentNumberOf_OPC_Groups To 1 Step -1
+                If strOPC_Group_Server(index1) = strClickedNodeTag Then 'this group belongs to the deleted server
+                    intCurrentOPCGroupIndex = index1
+                    OPCGroupDeleteCurrent()
                 End If
             Next index1
         End If

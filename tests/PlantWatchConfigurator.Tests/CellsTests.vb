@@ -254,6 +254,20 @@ Public Class CellsTests
         Assert.Equal(type, CStr(rows.Single().Cells("Cell Type").Value))
     End Sub
 
+    <Fact>
+    Public Sub WhereReferenced_ListsTheRightClickedVariableOnly()
+        Dim main = OpenSampleMain()
+        AddArrayVariable("Other")
+        main.RefreshTreeData()
+        ClickNode(Child(main.treeView.Nodes("Variables"), "Other"))
+        ClickNode(Child(main.treeView.Nodes("Variables"), "Greeting"), rightButton:=True)
+        Click(main.treeView)
+        main.WhereReferencedToolStripMenuItem.PerformClick()
+        Dim listed = Global.PlantWatchConfigurator.My.MyProject.Forms.frmCrossRef.xrFlexGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Variable List").Value))
+        Assert.NotEmpty(listed)
+        Assert.All(listed, Sub(v) Assert.Equal("Greeting", v))
+    End Sub
+
     <Theory>
     <InlineData("If")>
     <InlineData("IfThen")>

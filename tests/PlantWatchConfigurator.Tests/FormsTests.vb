@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Part numbers, routes and the two password dialogs (issue 11), driven through their handlers on
-''' a copy of the sample configuration.
+''' Part numbers, routes, the two password dialogs (issue 11) and the OPC server's delete, driven
+''' through their handlers on a copy of the sample configuration.
 ''' </summary>
 <Collection("Configuration")>
 Public Class FormsTests
@@ -195,5 +195,32 @@ Public Class FormsTests
         Assert.Equal("ABCCompany", strEntityName(1))
         Assert.Equal(3, intCurrentNumberOf_SecurityUsers)
         Assert.Equal(0, Main.treeView.Nodes("Devices").Nodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub CreateBlankApplication_SavesNothingOfTheOldOne()
+        Dim dlg As New dlgPasswordEntryEraseAllConfiguration
+        dlg.Show()
+        dlg.txtPassword.Text = "secret"
+        Click(dlg.OK_Button)
+        SaveAllConfig363()
+        ' The sample's start screen, level descriptions, user levels, screen font and trace database.
+        Dim saved = Directory.GetFiles("c:/PlantWatchConfig", "pw*.txt").Select(AddressOf File.ReadAllText)
+        For Each old In {"Main", " level", "Supervisor", "Arial", "SQLEXPRESS"}
+            Assert.DoesNotContain(saved, Function(text) text.Contains(old))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DeleteOPCServer_RemovesItsGroupsOnly()
+        intCurrentNumberOf_OPC_Servers = 2 : strOPC_Server(1) = "S1" : strOPC_Server(2) = "S2"
+        intCurrentNumberOf_OPC_Groups = 2
+        strOPC_Group_Name(1) = "G2" : strOPC_Group_Server(1) = "S2"
+        strOPC_Group_Name(2) = "G1" : strOPC_Group_Server(2) = "S1"
+        Main.RefreshTreeData()
+        ClickNode(Child(Main.treeView.Nodes("OPCServers"), "S2"))
+        Click(Main.UclOPCServerEditor.cmdDelete)
+        SaveAllConfig363()
+        Assert.Equal({"1", "G1", "", "S1"}, File.ReadAllLines("c:/PlantWatchConfig/pwOPCGroups.txt").Skip(1).Take(4))
     End Sub
 End Class

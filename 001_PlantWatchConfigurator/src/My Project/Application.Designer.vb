@@ -11,6 +11,9 @@ Namespace My
             Me.EnableVisualStyles = True
             Me.SaveMySettingsOnExit = False
             Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+            ' Mono makes each message box an owned form of the main window and finalizes it at End; its
+            ' finalizer then lays out the main window, whose image and X connection are already freed.
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() MainForm?.SuspendLayout()
         End Sub
 
         <Global.System.Diagnostics.DebuggerStepThrough()> _
