@@ -261,7 +261,6 @@ Public Class CellsTests
         main.RefreshTreeData()
         ClickNode(Child(main.treeView.Nodes("Variables"), "Other"))
         ClickNode(Child(main.treeView.Nodes("Variables"), "Greeting"), rightButton:=True)
-        Click(main.treeView)
         main.WhereReferencedToolStripMenuItem.PerformClick()
         Dim listed = Global.PlantWatchConfigurator.My.MyProject.Forms.frmCrossRef.xrFlexGrid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Variable List").Value))
         Assert.NotEmpty(listed)
