@@ -55,7 +55,7 @@ namespace DALVOTO
             canvas.MouseDown += (s, e) => { cur?.Selection.clear(); grid.SelectedObject = null; };
             grid.PropertyValueChanged += Grid_PropertyValueChanged;
             screens.SelectedIndexChanged += (s, e) => { if (screens.SelectedIndex >= 0) ShowScreen(screens.Text); };
-            startup.SelectedIndexChanged += (s, e) => { if (startup.SelectedIndex >= 0) strGUI_StartupScreen = startup.Text; };
+            startup.SelectedIndexChanged += (s, e) => { if (startup.SelectedIndex >= 0 && startup.Text != strGUI_StartupScreen) { strGUI_StartupScreen = startup.Text; PWConfig.isDirty = true; } };
             FormClosing += MainForm_FormClosing;
 
             string[] names = PWConfig.currentConfig.getFormNames();

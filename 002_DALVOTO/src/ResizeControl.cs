@@ -61,12 +61,12 @@ namespace DALVOTO
         public void MoveControl(int dx, int dy)
         {
             _target.Location = new Point(_target.Left + dx, _target.Top + dy);
+            if (dx != 0 || dy != 0) PWConfig.isDirty = true;
         }
 
         public void StopMoveControl(int dx, int dy)
         {
             MoveControl(dx, dy);
-            if (dx != 0 || dy != 0) PWConfig.isDirty = true;
         }
 
         public void HideResizeBoxes()

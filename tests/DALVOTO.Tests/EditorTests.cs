@@ -26,6 +26,7 @@ namespace DALVOTO.Tests
             if (freshFolder) cfg = SampleConfig.UseSampleConfig();
             PWConfig.currentConfig = new PWConfig();
             MainForm.strGUI_StartupScreen = "";
+            PWConfig.isDirty = false;
             string at = PWConfig.currentLocation + @"\";
             PWV5SystemReader system = new PWV5SystemReader();
             system.LoadConfig(at + "pwsystem.txt");
@@ -270,6 +271,16 @@ namespace DALVOTO.Tests
             using (MainForm form = Open())
             {
                 form.Show();
+                Assert.False(PWConfig.isDirty);
+                PWControl button = form.cur.PWControls["btnReset"];
+                form.Control_MouseDown(button, new MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0));
+                Raise(button.control, "OnMouseMove", 15, 25);
+                Raise(button.control, "OnMouseUp", 5, 5);
+                Assert.Equal(1, ClosingReports(form.Close, DialogResult.Cancel));
+                form.NewScreen("Second");
+                Assert.True(form.Save());
+                form.startup.SelectedItem = "Second";
+                Assert.Equal(1, ClosingReports(form.Close, DialogResult.Cancel));
                 PWChangeFormButton change = (PWChangeFormButton)form.AddControl(PwControlType.ChangeFormButton, new Point(40, 50));
                 Assert.Equal(2, ClosingReports(form.Close, DialogResult.Yes));
                 change.ScreenName = "Main";
@@ -279,6 +290,7 @@ namespace DALVOTO.Tests
                 Assert.True(form.IsDisposed);
                 Assert.False(PWConfig.isDirty);
                 Assert.Contains(change.Name, File.ReadAllLines(Path.Combine(cfg, "pwGui.txt")));
+                Assert.Equal("Second", File.ReadLines(Path.Combine(cfg, "pwGui.txt")).First());
             }
         }
 
