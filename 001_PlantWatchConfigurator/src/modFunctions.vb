@@ -99,6 +99,7 @@ Partial Module modFunctions
         For index1 = intCurrentPLCGroupIndex To intCurrentNumberOf_PLC_Groups - 1
             strPLC_Group_Name(index1) = strPLC_Group_Name(index1 + 1)
             strPLC_Group_Description(index1) = strPLC_Group_Description(index1 + 1)
+            strPLC_Group_Device_Name(index1) = strPLC_Group_Device_Name(index1 + 1)
             strPLC_Group_RefreshRate(index1) = strPLC_Group_RefreshRate(index1 + 1)
         Next index1
         intCurrentNumberOf_PLC_Groups -= 1
@@ -166,6 +167,7 @@ Partial Module modFunctions
             End If
         Next index1
         If intCurrentPLCDeviceIndex > 0 Then 'we have found an index of a PLC device to delete.
+            Dim strDeletedDevice As String = strPLC_Device(intCurrentPLCDeviceIndex) 'the clicked node's tag is its index, not its name
             If intCurrentPLCDeviceIndex = intCurrentNumberOf_PLC_Devices Then
                 intCurrentNumberOf_PLC_Devices -= 1
             Else
@@ -174,15 +176,17 @@ Partial Module modFunctions
                 For index1 = intCurrentPLCDeviceIndex To intCurrentNumberOf_PLC_Devices - 1
                     strPLC_Device(index1) = strPLC_Device(index1 + 1)
                     strPLC_Device_Description(index1) = strPLC_Device_Description(index1 + 1)
+                    strPLC_IP_Address(index1) = strPLC_IP_Address(index1 + 1)
                 Next index1
                 intCurrentNumberOf_PLC_Devices -= 1
             End If
 
             'Now check for any PLC groups that were dependent on this PLC device
             'check all groups to see if they are dependent on this PLC device
-            For index1 = 1 To intCurrentNumberOf_PLC_Groups
-                If strPLC_Device(index1) = strPLC_Group_Device_Name(index1) Then 'this indicates that a record may have to be erased
-                    intCurrentNumberOf_PLC_Groups -= 1
+            For index1 = intCurrentNumberOf_PLC_Groups To 1 Step -1
+                If strPLC_Group_Device_Name(index1) = strDeletedDevice Then 'this group belongs to the deleted device
+                    intCurrentPLCGroupIndex = index1
+                    PLCGroupDeleteCurrent()
                 End If
             Next index1
         End If

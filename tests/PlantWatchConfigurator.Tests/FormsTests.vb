@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Part numbers, routes, the two password dialogs (issue 11) and the OPC server's delete, driven
+''' Part numbers, routes, the two password dialogs (issue 11) and the OPC and PLC deletes, driven
 ''' through their handlers on a copy of the sample configuration.
 ''' </summary>
 <Collection("Configuration")>
@@ -222,5 +222,29 @@ Public Class FormsTests
         Click(Main.UclOPCServerEditor.cmdDelete)
         SaveAllConfig363()
         Assert.Equal({"1", "G1", "", "S1"}, File.ReadAllLines("c:/PlantWatchConfig/pwOPCGroups.txt").Skip(1).Take(4))
+    End Sub
+
+    <Fact>
+    Public Sub DeletePLCDeviceOrGroup_LeavesTheOthersWithTheirOwn()
+        Dim twoPLCs As Action = Sub()
+                                    strPLCEnabled = "Yes" : intCurrentNumberOf_PLC_Devices = 2 : intCurrentNumberOf_PLC_Groups = 2
+                                    strPLC_Device(1) = "PA" : strPLC_IP_Address(1) = "127.0.0.1" : strPLC_Device(2) = "PB" : strPLC_IP_Address(2) = "127.0.0.2"
+                                    strPLC_Group_Name(1) = "GA" : strPLC_Group_Description(1) = "ga desc" : strPLC_Group_Device_Name(1) = "PA" : strPLC_Group_RefreshRate(1) = "500"
+                                    strPLC_Group_Name(2) = "GB" : strPLC_Group_Description(2) = "gb desc" : strPLC_Group_Device_Name(2) = "PB" : strPLC_Group_RefreshRate(2) = "600"
+                                    Main.RefreshTreeData()
+                                End Sub
+        Dim saved = Function(name As String) File.ReadAllLines("c:/PlantWatchConfig/" & name).Skip(1)
+        twoPLCs()
+        ClickNode(Child(Main.treeView.Nodes("PLCs"), "PA"))
+        Click(Main.UclPLCDeviceEditor.cmdDelete)
+        SaveAllConfig363()
+        Assert.Equal({"1", "PB", "127.0.0.2"}, saved("pwPLCDevices.txt"))
+        Assert.Equal({"1", "GB", "gb desc", "PB", "600"}, saved("pwPLCGroups.txt"))
+        ' Deleting the first of the two groups leaves the other on its own device.
+        twoPLCs()
+        ClickNode(Child(Child(Main.treeView.Nodes("PLCs"), "PA"), "GA"))
+        Click(Main.UclPLCGroupEditor.cmdDelete)
+        SaveAllConfig363()
+        Assert.Equal({"1", "GB", "gb desc", "PB", "600"}, saved("pwPLCGroups.txt"))
     End Sub
 End Class
