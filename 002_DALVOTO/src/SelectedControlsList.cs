@@ -47,13 +47,6 @@ namespace DALVOTO
             else
             {
                 ResizeControl rzCtrl = new ResizeControl(pwControl.control, true);
-                if (mouseEventArgs != null)
-                {
-                    // Passing the original mouse-down on to the new resizer lets the click that
-                    // selected a control also start dragging it; a null argument adds the resizer
-                    // without starting a drag.
-                    rzCtrl.MouseDownParent(null, mouseEventArgs);
-                }
                 _resizeControls.Add(pwControl, rzCtrl);
                 _resizeControls[pwControl].hilight(Color.White);
                 // Each resizer reports to this list, so dragging any one selected control moves
@@ -62,6 +55,13 @@ namespace DALVOTO
                 rzCtrl.MouseDown += new ResizeControl.MouseParams(ResizeControl_MouseDown);
                 rzCtrl.MouseMove += new ResizeControl.MouseParams(ResizeControl_MouseMove);
                 rzCtrl.MouseUp += new ResizeControl.MouseParams(ResizeControl_MouseUp);
+                if (mouseEventArgs != null)
+                {
+                    // Passing the original mouse-down on to the new resizer lets the click that
+                    // selected a control also start dragging it; a null argument adds the resizer
+                    // without starting a drag.
+                    rzCtrl.MouseDownParent(null, mouseEventArgs);
+                }
             }
         }
         /***
@@ -243,7 +243,6 @@ namespace DALVOTO
             foreach (DALVOTO.UI.PWControl pwc in _resizeControls.Keys)
             {
                 _resizeControls[pwc].HideResizeBoxes();
-                pwc.Width = ActiveControl.Width;
                 _resizeControls[pwc].ShowResizeBoxes();
             }
         }
