@@ -18,7 +18,6 @@ namespace DALVOTO
         private readonly Control _target;
         private readonly bool _movable;
         private readonly Panel[] _boxes = new Panel[8];
-        private MouseEventArgs _pendingDown;
         private Point _pressAt;
         private Rectangle _boundsAtPress;
         private bool _detached;
@@ -45,12 +44,11 @@ namespace DALVOTO
         }
 
         /// <summary>
-        /// Takes the press that selected the control. The list subscribes only after this call, so
-        /// the press is handed on with the first move or release that follows.
+        /// Takes the press that selected the control, so that the same press can start dragging it.
         /// </summary>
         public void MouseDownParent(object sender, MouseEventArgs e)
         {
-            _pendingDown = e;
+            if (_movable) MouseDown?.Invoke(this, e);
         }
 
         public void hilight(Color color)
@@ -115,29 +113,18 @@ namespace DALVOTO
 
         private void Target_MouseDown(object sender, MouseEventArgs e)
         {
-            _pendingDown = null;
             if (_movable && e.Button == MouseButtons.Left) MouseDown?.Invoke(this, e);
         }
 
         private void Target_MouseMove(object sender, MouseEventArgs e)
         {
             if (e.Button != MouseButtons.Left) return;
-            SendPendingDown();
             if (_movable) MouseMove?.Invoke(this, e);
         }
 
         private void Target_MouseUp(object sender, MouseEventArgs e)
         {
-            SendPendingDown();
             if (_movable) MouseUp?.Invoke(this, e);
-        }
-
-        private void SendPendingDown()
-        {
-            if (_pendingDown == null) return;
-            MouseEventArgs down = _pendingDown;
-            _pendingDown = null;
-            if (_movable) MouseDown?.Invoke(this, down);
         }
 
         private void Box_MouseDown(object sender, MouseEventArgs e)
