@@ -222,7 +222,7 @@ namespace DALVOTO.IO
 
             // An image record always holds exactly eight key/target pairs, used or not, so the
             // count is fixed rather than read from the file.
-            for (int i = 0; i < 8; i++)
+            for (int i = 0; i < PWImage.NumImages; i++)
             {
                 PWImage.PWVariableImageMap map = new PWImage.PWVariableImageMap();
                 map.Key = ReadText();
