@@ -86,7 +86,7 @@ namespace DALVOTO {
             var out1 = new List<String>();
 
             for (length = 0; length < var.Count; length++) {
-                name = (string)var[length];
+                name = var[length];
                 // The name comes from the dictionary's own keys, so this lookup always finds an
                 // entry; the match on "Array" is exact and case-sensitive.
                 if (variables[name].vType == "Array") {
@@ -115,7 +115,7 @@ namespace DALVOTO {
 
             // don't list the array types because those are meant for data tables not data logger
             for (length = 0; length < var.Count; length++) {
-                name = (string)var[length];
+                name = var[length];
                 if (variables[name].vType != "Array") {
                     out1.Add(var[length]);
                 }
