@@ -12,10 +12,6 @@ namespace DALVOTO.IO
         {
             string tmpString = "";
             Int32 x;
-            Int32 y;
-
-            // Overwritten before use, since a failed parse throws rather than falling back to 500.
-            string tmpResolutionWidth = "500";
 
             OpenFile(fileName);
             PWV5ScreenDefaults screen = new PWV5ScreenDefaults();
@@ -26,16 +22,13 @@ namespace DALVOTO.IO
             // Throws FormatException on text that is not an integer. A null line converts to 0.
             // The round trip normalizes the text, so " 0800" is stored as "800".
             x = Convert.ToInt32(tmpString);
-            y = x;
-            tmpResolutionWidth = y.ToString();
-            screen.ResolutionWidth = tmpResolutionWidth;
+            screen.ResolutionWidth = x.ToString();
 
             // ResolutionHeight
             tmpString = ReadText();
 
             x = Convert.ToInt32(tmpString);
-            y = x;
-            screen.ResolutionHeight = y.ToString();
+            screen.ResolutionHeight = x.ToString();
 
             // FullScreenResolution
             tmpString = ReadText();

@@ -14,7 +14,7 @@ namespace DALVOTO.IO
         {
             bExceptionExit = false;
             OpenFile(fileName);
-            string TEMP = ReadText();
+            ReadText();
             CheckMarker("PlantwatchApplicationVersion:");
             string currentVersion = ReadText();
             Console.WriteLine("Version Number of Configuration Data: "+ currentVersion );
