@@ -175,9 +175,9 @@ namespace DALVOTO.UI
         /// TextBox2.
         /// </summary>
         private static decimal _nextCtrlNumber = 1;
-        private static string GetNextName(PwControlType btn)
+        private static string GetNextName(PwControlType type)
         { 
-            return btn.ToString() + _nextCtrlNumber++;
+            return type.ToString() + _nextCtrlNumber++;
         }
     }
 }
