@@ -13,8 +13,8 @@ namespace DALVOTO.UI {
     /// The wrapped Windows Forms control holds all position, size, colour, font and text; the
     /// properties below read and write it directly.
     /// </summary>
-    public PWControl(Control newBtn) {
-      control = newBtn;
+    public PWControl(Control newControl) {
+      control = newControl;
     }
 
     /// <summary>

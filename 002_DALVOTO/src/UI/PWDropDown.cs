@@ -5,7 +5,7 @@ using System.Windows.Forms;
 
 namespace DALVOTO.UI {
   public class PWDropDown: PWControl {
-    public PWDropDown(Control newBtn): base(newBtn)
+    public PWDropDown(Control newControl): base(newControl)
     {
         // A new drop-down starts with an array length of one.
         ArrayLength = 1;

@@ -18,8 +18,8 @@ namespace DALVOTO.UI
         private string _variable;
         private Boolean _isConstant = true;
 
-        public PWImage(PictureBox newBtn) :
-            base(newBtn)
+        public PWImage(PictureBox newControl) :
+            base(newControl)
         {
             // Every map slot gets an empty entry so the property grid and the copy constructor
             // never meet a null element.

@@ -11,8 +11,8 @@ namespace DALVOTO.UI
     /// </summary>
     public class PWLabel : PWControl
     {
-        public PWLabel(Control newBtn) :
-            base(newBtn)
+        public PWLabel(Control newControl) :
+            base(newControl)
         {}
 
         public PWLabel(PWLabel Original)

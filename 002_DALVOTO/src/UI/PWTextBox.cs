@@ -9,8 +9,8 @@ namespace DALVOTO.UI
     /// </summary>
     public class PWTextBox : PWControl
     {
-        public PWTextBox(Control newBtn) :
-            base(newBtn)
+        public PWTextBox(Control newControl) :
+            base(newControl)
         {}
 
         public PWTextBox(PWTextBox Original)

@@ -9,8 +9,8 @@ namespace DALVOTO.UI
     /// </summary>
     public class PWVariableList : PWControl
     {
-        public PWVariableList(Control newBtn) :
-            base(newBtn)
+        public PWVariableList(Control newControl) :
+            base(newControl)
         {
             // New lists start at length one so an unset array still shows a single entry.
             ArrayLength = 1;

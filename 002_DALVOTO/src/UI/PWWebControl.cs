@@ -10,8 +10,8 @@ namespace DALVOTO.UI
     /// </summary>
     public  class PWWebControl : PWControl
     {
-        public PWWebControl(Control newBtn) :
-            base(newBtn)
+        public PWWebControl(Control newControl) :
+            base(newControl)
         {
             webURL = "";
             // The zoom is kept as text; "1.0" means unscaled.
