@@ -312,8 +312,8 @@ namespace DALVOTO.IO
         private void ReadListBoxes(PWForm form)
         {
             CheckMarker("Listboxes, count is next line");
-            int lblct = ReadInt();
-            for (int i = 0; i < lblct; i++)
+            int lbct = ReadInt();
+            for (int i = 0; i < lbct; i++)
             {
                 form.addControl(ReadListBox());
             }
