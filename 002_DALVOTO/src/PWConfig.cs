@@ -80,17 +80,17 @@ namespace DALVOTO {
 
         // used just for shifting data in arrays
         public List<String> getVariableNamesOnlyArray() {
-            var length = 0;
+            var i = 0;
             var name = "";
             var var = getVariableNames();
             var out1 = new List<String>();
 
-            for (length = 0; length < var.Count; length++) {
-                name = var[length];
+            for (i = 0; i < var.Count; i++) {
+                name = var[i];
                 // The name comes from the dictionary's own keys, so this lookup always finds an
                 // entry; the match on "Array" is exact and case-sensitive.
                 if (variables[name].vType == "Array") {
-                    out1.Add(var[length]);
+                    out1.Add(var[i]);
                 }
             }
             return out1;
@@ -104,7 +104,7 @@ namespace DALVOTO {
          */
         public List<String> getVariableNamesNotArray() {
 
-            var length = 0;
+            var i = 0;
             var j = 0;
             var name = "";
             var var = getVariableNames();
@@ -114,10 +114,10 @@ namespace DALVOTO {
 
 
             // don't list the array types because those are meant for data tables not data logger
-            for (length = 0; length < var.Count; length++) {
-                name = var[length];
+            for (i = 0; i < var.Count; i++) {
+                name = var[i];
                 if (variables[name].vType != "Array") {
-                    out1.Add(var[length]);
+                    out1.Add(var[i]);
                 }
             }
             // These built-in fields follow the real variables, in the same order as in
