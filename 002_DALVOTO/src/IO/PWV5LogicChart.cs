@@ -4,7 +4,7 @@ using DALVOTO.IO;
 namespace DALVOTO.IO
 {
     /// <summary>
-    /// Holds a chart name and description with its cells. The reader shown fills only Name.
+    /// Holds a chart name and description with its cells. PWV5LogicChartReader fills only Name.
     /// </summary>
     public class PWV5LogicChart
     {
