@@ -6,13 +6,13 @@ Partial Friend Class dlgReadFromFileCell
 
     ''' <summary>
     ''' Validates the chosen sources and then writes every setting of the current cell into the
-    ''' shared modDeclaration arrays. Nothing is written unless all checks pass. ErrorFound starts
+    ''' shared modDeclaration arrays. Nothing is written unless all checks pass. DataOK starts
     ''' True and any failed check sets it False. ErrorStr is overwritten by each failure, so only
     ''' the last failing check's message is shown.
     ''' </summary>
     Private Sub cmdOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
 
-        Dim ErrorFound As Boolean = True
+        Dim DataOK As Boolean = True
         Dim ErrorStr As String
 
         Dim VarIdx As Short
@@ -22,12 +22,12 @@ Partial Friend Class dlgReadFromFileCell
         VarIdx = modFunctions.GetVariableIndex(cboResultVariable.Text)
         If VarIdx < 1 Then
             ErrorStr = "You must have a valid Result Variable"
-            ErrorFound = False
+            DataOK = False
         End If
 
         If optFileSpecPathTypeConstant.Checked = False And optFileSpecPathTypeVariable.Checked = False And optFileSpecPathTypeDevice.Checked = False Then
             ErrorStr = "You must choose a File Spec Path Type of Constant, Device or Variable"
-            ErrorFound = False
+            DataOK = False
 
         End If
         ' The variable name is only checked when Variable is the chosen source. Constant and
@@ -36,42 +36,42 @@ Partial Friend Class dlgReadFromFileCell
             VarIdx = modFunctions.GetVariableIndex(cboFileSpecPathVariable.Text)
             If VarIdx < 1 Then
                 ErrorStr = "You must have a valid File Spec File Path Variable"
-                ErrorFound = False
+                DataOK = False
 
             End If
         End If
 
         If optFileSpecPathTypeConstant.Checked = False And optFileSpecPathTypeVariable.Checked = False And optFileSpecPathTypeDevice.Checked = False Then
             ErrorStr = "You must choose a File Spec Filename Type of Constant, Device or Variable"
-            ErrorFound = False
+            DataOK = False
 
         End If
         If optFileSpecFilenameTypeVariable.Checked = True Then
             VarIdx = modFunctions.GetVariableIndex(cboFileSpecFilenameVariable.Text)
             If VarIdx < 1 Then
                 ErrorStr = "You must have a valid File Spec File Name Variable"
-                ErrorFound = False
+                DataOK = False
 
             End If
         End If
 
         If optFileSpecPathTypeConstant.Checked = False And optFileSpecPathTypeVariable.Checked = False And optFileSpecPathTypeDevice.Checked = False Then
             ErrorStr = "You must choose a File Spec File Extension Type of Constant, Device or Variable"
-            ErrorFound = False
+            DataOK = False
 
         End If
         If optFileSpecFileextensionTypeVariable.Checked = True Then
             VarIdx = modFunctions.GetVariableIndex(cboFileSpecFileExtensionVariable.Text)
             If VarIdx < 1 Then
                 ErrorStr = "You must have a valid File Spec File Extension Variable"
-                ErrorFound = False
+                DataOK = False
 
             End If
         End If
 
         ' True here means no check failed. The dialog closes only on this path. On failure it
         ' stays open with all entries kept.
-        If ErrorFound = True Then
+        If DataOK = True Then
             ' CheckState 1 is Checked and 0 is Unchecked. Option Strict Off lets the integer stand
             ' in for the enum.
             If chkResultVariableTypeArray.CheckState = 1 Then

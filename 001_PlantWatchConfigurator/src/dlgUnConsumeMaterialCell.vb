@@ -9,15 +9,15 @@ Friend Class dlgUnConsumeMaterialCell
 	Inherits System.Windows.Forms.Form
 	
 	Private Sub cmdOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
-		' bError stays True only while every check passes, and each failed check sets it False.
+		' bGoodData stays True only while every check passes, and each failed check sets it False.
 		' Every check runs, so sErrorString ends up holding the message of the last failing check
 		' only.
-		Dim bError As Boolean = True
+		Dim bGoodData As Boolean = True
 		Dim sErrorString As String
 		Dim iTemp As Short
 		If optModeRemoveAll.Checked = False And optModeRemoveSpecificItem.Checked = False Then
 			sErrorString = "You must choose to Remove All or Remove a Specific Item"
-			bError = False
+			bGoodData = False
 		End If
 		
 		' In Remove All mode the unconsumed material part and serial settings are not validated at
@@ -25,12 +25,12 @@ Friend Class dlgUnConsumeMaterialCell
 		If optModeRemoveAll.Checked = False Then
 			If optUnconsumedMaterialPartNumberTypeConstant.Checked = False And optUnconsumedMaterialPartNumberTypeVariable.Checked = False Then
 				sErrorString = "You must choose a Unconsumed material Part Number Source Type of Constant or Variable"
-				bError = False
+				bGoodData = False
 			End If
 			
 			If optUnconsumedMaterialPartNumberTypeConstant.Checked = True And txtUnconsumedMaterialPartNumberConstant.Text = "" Then
 				sErrorString = "You must have a valid Unconsumed Material Part Number Constant"
-				bError = False
+				bGoodData = False
 			End If
 			
 			If optUnconsumedMaterialPartNumberTypeVariable.Checked = True Then
@@ -39,20 +39,20 @@ Friend Class dlgUnConsumeMaterialCell
 				iTemp = GetVariableIndex(cboUnconsumedMaterialPartNumberVariable.Text)
 				If iTemp < 1 Then
 					sErrorString = "You must have a valid Unconsumed Material Part Number Variable"
-					bError = False
+					bGoodData = False
 				End If
 			End If
 			
 			If optUnconsumedMaterialSerialNumberTypeDevice.Checked = False And optUnconsumedMaterialSerialNumberTypeVariable.Checked = False Then
 				sErrorString = "You must choose a Unconsumed Material Serial Number Source Type of Device or Variable"
-				bError = False
+				bGoodData = False
 			End If
 			
 			If optUnconsumedMaterialSerialNumberTypeVariable.Checked = True Then
 				iTemp = GetVariableIndex(cboUnconsumedMaterialSerialNumberVariable.Text)
 				If iTemp < 1 Then
 					sErrorString = "You must have a valid Unconsumed Material Part Serial Number Variable"
-					bError = False
+					bGoodData = False
 				End If
 			End If
 			
@@ -60,32 +60,32 @@ Friend Class dlgUnConsumeMaterialCell
 		
 		If optParentPartNumberTypeConstant.Checked = False And optParentPartNumberTypeVariable.Checked = False Then
 			sErrorString = "You must choose a Parent Part Number Source Type of Constant or Variable"
-			bError = False
+			bGoodData = False
 		End If
 		
 		If optParentPartNumberTypeConstant.Checked = True And txtParentPartNumberConstant.Text = "" Then
 			sErrorString = "You must have a valid Parent Part Number Constant"
-			bError = False
+			bGoodData = False
 		End If
 		
 		If optParentPartNumberTypeVariable.Checked = True Then
 			iTemp = GetVariableIndex(cboParentPartNumberVariable.Text)
 			If iTemp < 1 Then
 				sErrorString = "You must have a valid Parent Part Number Variable"
-				bError = False
+				bGoodData = False
 			End If
 		End If
 		
 		If optParentSerialNumberTypeDevice.Checked = False And optParentSerialNumberTypeVariable.Checked = False Then
 			sErrorString = "You must choose a Parent Serial Number Source Type of Device or Variable"
-			bError = False
+			bGoodData = False
 		End If
 		
 		If optParentSerialNumberTypeVariable.Checked = True Then
 			iTemp = GetVariableIndex(cboParentSerialNumberVariable.Text)
 			If iTemp < 1 Then
 				sErrorString = "You must have a valid Parent Part Serial Number Variable"
-				bError = False
+				bGoodData = False
 			End If
 		End If
 		
@@ -93,13 +93,13 @@ Friend Class dlgUnConsumeMaterialCell
 		iTemp = GetVariableIndex(cboStatusVariable.Text)
 		If iTemp < 1 Then
 			sErrorString = "You must have a valid Status Variable"
-			bError = False
+			bGoodData = False
 		End If
 		
 		' The literals stored here ("Constant", "Variable", "Device", "RemoveAll",
 		' "RemoveSpecificItem") must match the ones LoadData compares against. A stored value that
 		' matches none of them leaves the SetDefaultValues choice on screen.
-		If bError = True Then
+		If bGoodData = True Then
 			' The unconsumed material fields are written even in Remove All mode, taking whatever
 			' option is checked, which is the default if the user never changed it.
 			If optUnconsumedMaterialPartNumberTypeConstant.Checked = True Then

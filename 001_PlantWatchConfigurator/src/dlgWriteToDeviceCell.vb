@@ -14,7 +14,7 @@ Friend Class dlgWriteToDeviceCell
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
 		' True means every check passed. Checks only ever set it to False, so their order does not
 		' change whether saving happens.
-		Dim StopProcessing As Boolean
+		Dim blnOK As Boolean
 		' Each failing check overwrites this message. When several fail, only the last one in
 		' order (device, crlf, suffix, source, prefix) is shown.
 		Dim strTempString As String
@@ -22,13 +22,13 @@ Friend Class dlgWriteToDeviceCell
 		
 		'perform some simple data validation
 		
-		StopProcessing = True
+		blnOK = True
 		
 		'---check the prefix
 		
 		If optPrefixTypeConstant.Checked = False And optPrefixTypeVariable.Checked = False Then
 			strTempString = "You must choose a Prefix Source Type of Constant or Variable"
-			StopProcessing = False
+			blnOK = False
 		End If
 		
 		If optPrefixTypeVariable.Checked = True Then
@@ -36,21 +36,21 @@ Friend Class dlgWriteToDeviceCell
 			intVarIndex = GetVariableIndex(cboPrefixVariable.Text)
 			If intVarIndex < 1 Then
 				strTempString = "You must have a valid Prefix Variable"
-				StopProcessing = False
+				blnOK = False
 			End If
 		End If
 		
 		'---check the source
 		If optSourceTypeDevice.Checked = False And optSourceTypeConstant.Checked = False And optSourceTypeVariable.Checked = False Then
 			strTempString = "You must choose a Source Type of Constant, Device or Variable"
-			StopProcessing = False
+			blnOK = False
 		End If
 		
 		If optSourceTypeVariable.Checked = True Then
 			intVarIndex = GetVariableIndex(cboSourceVariable.Text)
 			If intVarIndex < 1 Then
 				strTempString = "You must have a valid Source Variable"
-				StopProcessing = False
+				blnOK = False
 			End If
 		End If
 		
@@ -58,35 +58,35 @@ Friend Class dlgWriteToDeviceCell
 		'---check the suffix
 		If optSuffixTypeConstant.Checked = False And optSuffixTypeVariable.Checked = False Then
 			strTempString = "You must choose a Suffix Source Type of Constant or Variable"
-			StopProcessing = False
+			blnOK = False
 		End If
 		
 		If optSuffixTypeVariable.Checked = True Then
 			intVarIndex = GetVariableIndex(cboSuffixVariable.Text)
 			If intVarIndex < 1 Then
 				strTempString = "You must have a valid Suffix Variable"
-				StopProcessing = False
+				blnOK = False
 			End If
 		End If
 		
 		'---check the crlf
 		If optAddcrlfYes.Checked = False And optAddcrlfNo.Checked = False Then
 			strTempString = "You must choose if you want to add a Carriage Return"
-			StopProcessing = False
+			blnOK = False
 		End If
 		
 		'---check the device picked
 		If cboDestDevice.Text = "" Then
 			' Any non-empty text counts as a device here, whether or not it is in the list.
 			strTempString = "You must have a valid Device Selected to write to"
-			StopProcessing = False
+			blnOK = False
 		End If
 		
 		
 		'we are good to go
 		
 		
-		If StopProcessing = True Then
+		If blnOK = True Then
 			
 			' The radio buttons in each group box are exclusive, so at most one branch writes each
 			' field.

@@ -10,13 +10,13 @@ Friend Class dlgWriteToFileCell
 	Inherits System.Windows.Forms.Form
 
 	Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
-		Dim DataError As Boolean
+		Dim DataOK As Boolean
 		Dim ErrorMessage As String
 		Dim VarIndex As Short
 
-		' DataError is True while every check passes. Any failed check sets it to False, and the
+		' DataOK is True while every check passes. Any failed check sets it to False, and the
 		' arrays are written only when it is still True.
-		DataError = True
+		DataOK = True
 		' Each failing check overwrites ErrorMessage, so the user sees only the last failure
 		' found.
 		ErrorMessage = ""
@@ -24,7 +24,7 @@ Friend Class dlgWriteToFileCell
         'field one validation - value to write
         If (optValueTypeConstant.Checked = False) And (optValueTypeVariable.Checked = False) And (optValueTypeDevice.Checked = False) Then
 			ErrorMessage = "You must choose a Value To Write Type of Constant, Variable or Device"
-			DataError = False
+			DataOK = False
 		End If
 
 		If optValueTypeVariable.Checked = True Then
@@ -33,53 +33,53 @@ Friend Class dlgWriteToFileCell
 			' is not checked, so an empty constant is accepted.
 			If VarIndex < 1 Then
 				ErrorMessage = "You must have a valid Value Variable"
-				DataError = False
+				DataOK = False
 			End If
 		End If
 
 		'field two - file spec path
 		If (optFileSpecPathTypeConstant.Checked = False) And (optFileSpecPathTypeVariable.Checked = False) And (optFileSpecPathTypeDevice.Checked = False) Then
 			ErrorMessage = "You must choose a Value Source Type of Constant, Device or Variable"
-			DataError = False
+			DataOK = False
 		End If
 
 		If optFileSpecPathTypeVariable.Checked = True Then
 			VarIndex = GetVariableIndex(cboFileSpecPathVariable.Text)
 			If VarIndex < 1 Then
 				ErrorMessage = "You must have a valid File Spec File Path Variable"
-				DataError = False
+				DataOK = False
 			End If
 		End If
 
 		'field three - file spec file name
 		If (optFileSpecPathTypeConstant.Checked = False) And (optFileSpecPathTypeVariable.Checked = False) And (optFileSpecPathTypeDevice.Checked = False) Then
 			ErrorMessage = "You must choose a Value Source Type of Constant, Device or Variable"
-			DataError = False
+			DataOK = False
 		End If
 
 		If optFileSpecFilenameTypeVariable.Checked = True Then
 			VarIndex = GetVariableIndex(cboFileSpecFilenameVariable.Text)
 			If VarIndex < 1 Then
 				ErrorMessage = "You must have a valid File Spec File Name Variable"
-				DataError = False
+				DataOK = False
 			End If
 		End If
 
 		'field four - file spec file extension
 		If (optFileSpecPathTypeConstant.Checked = False) And (optFileSpecPathTypeVariable.Checked = False) And (optFileSpecPathTypeDevice.Checked = False) Then
 			ErrorMessage = "You must choose a Value Source Type of Constant, Device or Variable"
-			DataError = False
+			DataOK = False
 		End If
 
 		If optFileSpecFileextensionTypeVariable.Checked = True Then
 			VarIndex = GetVariableIndex(cboFileSpecFileExtensionVariable.Text)
 			If VarIndex < 1 Then
 				ErrorMessage = "You must have a valid File Spec File Extension Variable"
-				DataError = False
+				DataOK = False
 			End If
 		End If
 
-		If DataError = True Then
+		If DataOK = True Then
 			'fill array
 			' FIRST - Field One
 			If optValueTypeConstant.Checked = True Then
