@@ -85,7 +85,7 @@ Friend Class dlgWriteToPLCCell
 
 	End Sub
 
-	Private Sub dlgWriteToOPCCell_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+	Private Sub dlgWriteToPLCCell_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         Me.Text = "Write to PLC Cell Editor - [Logic Chart -> " & publicCurrentLogicName & ",  Device -> " & publicCurrentDevice & ",   Cell -> " & publictxtname & "]"
 
@@ -139,7 +139,7 @@ Friend Class dlgWriteToPLCCell
     ''' <summary>
     ''' Every PLC tag is listed whichever device is chosen. An empty device leaves the list empty.
     ''' </summary>
-    Private Sub cboPWVars_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboPLCDevices.SelectedIndexChanged
+    Private Sub cboPLCDevices_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboPLCDevices.SelectedIndexChanged
         Dim ItemNames As Integer
         Dim i As Integer
 
@@ -155,7 +155,7 @@ Friend Class dlgWriteToPLCCell
 
     End Sub
 
-    Private Sub cboPWItems_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboPWVars.SelectedIndexChanged
+    Private Sub cboPWVars_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboPWVars.SelectedIndexChanged
         Dim ItemNames As Integer
         Dim i As Integer
 
