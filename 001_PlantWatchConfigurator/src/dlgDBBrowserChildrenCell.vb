@@ -76,7 +76,7 @@ Friend Class dlgDBBrowserChildrenCell
 			' The list ends at the first row where all six fields are empty, and the count is the
 			' number of rows before it. For example, rows 1 to 3 filled and row 4 blank give a
 			' count of 3.
-			For k = 1 To 260
+			For k = 1 To MaxCount_DBBRowser_ChildRecords
 				If strLogicCell_DBBrowserChild_Variable(j, k) = "" And strLogicCell_DBBrowserChild_Column(j, k) = "" And strLogicCell_DBBrowserChild_ColumnType(j, k) = "" And strLogicCell_DBBrowserChild_ColumnLength(j, k) = "" And strLogicCell_DBBrowserChild_Operator(j, k) = "" And strLogicCell_DBBrowserChild_Condition(j, k) = "" Then
 					LastChildRecord = k - 1
                     Exit For
@@ -86,7 +86,7 @@ Friend Class dlgDBBrowserChildrenCell
 			strLogicCell_DBBrowser_ChildCount(intCurrentLogicIndex, intCurrentLogicCellIndex) = LastChildRecord
 			' Every row after the first blank one is cleared, even if it holds data, so a blank
 			' row left in the middle of the list drops everything below it.
-			For k = LastChildRecord + 1 To 260
+			For k = LastChildRecord + 1 To MaxCount_DBBRowser_ChildRecords
 				strLogicCell_DBBrowserChild_Variable(j, k) = ""
 				strLogicCell_DBBrowserChild_Column(j, k) = ""
 				strLogicCell_DBBrowserChild_ColumnType(j, k) = ""

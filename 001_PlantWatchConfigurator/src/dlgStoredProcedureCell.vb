@@ -230,7 +230,7 @@ Friend Class dlgStoredProcedureCell
 				cboDatabaseConnection.Items.Add(strDBB_Database_Name(i))
 			Next 
 			' Offers counts from 0 to 260, which is 261 entries per list.
-			For i = 0 To 260
+			For i = 0 To MaxCount_StoredProcedure_ChildRecords
 				cboNumberOfInputs.Items.Add(CStr(i))
 				cboNumberOfResults.Items.Add(CStr(i))
 			Next 
