@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Logic-cell dialogs (issue 12): each cell type's dialog opened as the chart editor opens it for
+''' Logic-cell dialogs: each cell type's dialog opened as the chart editor opens it for
 ''' cell 2 of chart 1 of a copy of the sample configuration, edited and OKed; the cell's fields are
 ''' checked, then saved and loaded back.
 ''' </summary>

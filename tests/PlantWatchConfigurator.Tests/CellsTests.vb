@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Logic-cell dialogs (issue 12): the three new dialogs and the DBBrowser child rows, opened as the
+''' Logic-cell dialogs: the List, LotManagement and PartXfer dialogs and the DBBrowser child rows, opened as the
 ''' chart editor and the cross-reference grid open them, and the rules of the cross-reference and
 ''' the logic data check, on chart 1 of a copy of the sample configuration.
 ''' </summary>
@@ -152,7 +152,7 @@ Public Class CellsTests
     End Sub
 
     <Fact>
-    Public Sub NewCellDialogs_RefuseAMissingVariable_AndKeepTheCell()
+    Public Sub LotManagementCell_RefusesAMissingVariable_AndKeepsTheCell()
         PutCell("ActionLotManagement", "strLogicCell_LotManagement_StatusVariable", "Greeting")
         Dim dlg As dlgLotManagementCell = ChartEditorCell().ChooseActionForm()
         dlg.Show()

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Part numbers, routes, the two password dialogs (issue 11) and the OPC and PLC deletes, driven
+''' Part numbers, routes, the two password dialogs and the OPC and PLC deletes, driven
 ''' through their handlers on a copy of the sample configuration.
 ''' </summary>
 <Collection("Configuration")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs of frmMain's tree that run on editors of the first commit (issue 13): browsing, the
+''' The jobs of frmMain's tree: browsing, the
 ''' variable editor and import, where referenced, the PLC and OPC-variable editors, the chart
 ''' manager and the enable/disable items, driven as the user drives them on a copy of the sample.
 ''' </summary>
