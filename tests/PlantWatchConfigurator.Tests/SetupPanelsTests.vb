@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' frmMain joins them (menus, tree clicks, buttons) on a copy of the sample configuration.
 ''' </summary>
 <Collection("Configuration")>
-Public Class Panels10Tests
+Public Class SetupPanelsTests
 
     Private ReadOnly Main As frmMain
     Private ReadOnly Cfg As String

@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' (menus, tree clicks, buttons) on a copy of the sample configuration.
 ''' </summary>
 <Collection("Configuration")>
-Public Class Panels9Tests
+Public Class ConnectionPanelsTests
 
     Private ReadOnly Main As frmMain
 
