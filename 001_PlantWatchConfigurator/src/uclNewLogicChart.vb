@@ -77,7 +77,7 @@ Public Class uclNewLogicChart
             intCurrentLogicIndex = intCurrentNumberOfLogics
 
             ' A new chart has 30 empty cells; the slot may still hold a deleted chart's cells.
-            For i As Integer = 1 To 30
+            For i As Integer = 1 To MaxCount_LogicChartCells
                 strLogicCellName(intCurrentLogicIndex, i) = ""
                 strLogicCellDescription(intCurrentLogicIndex, i) = ""
                 strLogicCellType(intCurrentLogicIndex, i) = ""
