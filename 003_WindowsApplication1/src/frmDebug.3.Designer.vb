@@ -1,4 +1,0 @@
-Partial Class frmDebug
-    Inherits System.Windows.Forms.Form
-
-End Class
