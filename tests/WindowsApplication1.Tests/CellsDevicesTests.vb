@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ''' <summary>
-''' Issue 6 job 2 in the running program (RuntimeStartApp, started and stopped by OutsideConfig):
+''' Devices in the running program (RuntimeStartApp, started and stopped by OutsideConfig):
 ''' a Socket device, the runtime's TCP client of a peer on loopback whose port pwDevice.txt sets,
 ''' fires its chart with what the peer sends, and the chart's WriteToDevice cell answers on the
 ''' same connection; the socket's command and status variables report and stop it.

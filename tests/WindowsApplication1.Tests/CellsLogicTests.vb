@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6 job 1 in the running program (RuntimeStartApp): charts of the cells without outside
+''' Logic cells in the running program (RuntimeStartApp): charts of the cells without outside
 ''' needs, each run as a screen button runs it (LogicExecute with a value), on the configuration
 ''' of a fresh copy of the sample with the variables and the chart the test adds.
 ''' </summary>

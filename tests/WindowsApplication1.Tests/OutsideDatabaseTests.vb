@@ -1,7 +1,7 @@
 Imports System.Data.Odbc
 
 ''' <summary>
-''' Issue 6 job 6 in the running program (RuntimeStartApp): the sample plus the DB browser
+''' The DB browser in the running program (RuntimeStartApp): the sample plus the DB browser
 ''' database PWDB (pwDBBDatabase.txt) over ODBC to the PostgreSQL database plantwatch on loopback
 ''' (user and password plantwatch; .ci/run makes them), with the command and status variables
 ''' DBStart, DBStop, DBStatus and DBError, and the chart Parts, run by Tick1s, whose DB browser

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6 job 5 in the running program (RuntimeStartApp): the sample plus an IO rack on loopback
+''' The Modbus TCP IO rack in the running program (RuntimeStartApp): the sample plus an IO rack on loopback
 ''' (pwIO.txt: rack 1 at a loopback address 127.0.x.y, slot 1 "8 Dig Ins followed by 8 Dig Outs", polled every 100 ms,
 ''' 500 ms timeout) served by the stand-in ModbusRack, the IO variable Input3 on input 3 of slot 1,
 ''' and the chart SetLamp, run by Tick1s, whose WriteToIO cell turns on output 10 of slot 1. The

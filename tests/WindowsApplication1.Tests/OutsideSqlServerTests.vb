@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6 job 7 in the running program (RuntimeStartApp): the StoredProcedure cell and the
+''' What needs SQL Server, in the running program (RuntimeStartApp): the StoredProcedure cell and the
 ''' traceability database go through System.Data.SqlClient to SQL Server, which is not to be had
 ''' here. The sample plus the trace database (pwTraceDatabase.txt) and the DB browser database
 ''' PWSQL (NativeSQL, command and status variables SPStart, SPStop, SPStatus, SPError), both at a

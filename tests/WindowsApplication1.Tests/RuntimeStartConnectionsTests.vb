@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ''' <summary>
-''' Issue 6 jobs 3, 4 and 9 from the runtime's start (RuntimeStartApp's configuration): the chart
+''' The PLC, the OPC server and remote clients from the runtime's start (RuntimeStartApp's configuration): the chart
 ''' WriteOut writes the PLC and the OPC server through their stand-ins and the variables follow the
 ''' tag and the item; a remote client on loopback is served over UDP.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The runtime's jobs (issue 4), each through frmMain as the program joins it, on the sample
+''' The runtime's jobs, each through frmMain as the program joins it, on the sample
 ''' configuration, plus the rules they rest on.
 ''' </summary>
 <Collection("Runtime globals")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6 job 1 in the running program (RuntimeStartApp): the chart Cells, as a screen button runs
+''' Logic cells in the running program (RuntimeStartApp): the chart Cells, as a screen button runs
 ''' it with a value, passes its If cell only for "go"; then its Math cell sets Greeting, its
 ''' WriteToFile cell writes the value to c:\PlantWatchTemp\cells.txt and its ScreenControl cell
 ''' changes to the screen Second (of sample/PlantWatchScreens). A failed If skips the rest of its row.

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6 job 2 in the running program (RuntimeStartApp), its main loop running: a Variable
+''' Devices in the running program (RuntimeStartApp), its main loop running: a Variable
 ''' device fires its chart when its variable changes, and a ReadFromFile device fires its chart
 ''' with the first line of a file that appears (and deletes the file).
 ''' </summary>

@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ''' <summary>
-''' Issue 6 job 8 in the running program (RuntimeStartApp): the chart PrintLabel, as a screen button
+''' Printing in the running program (RuntimeStartApp): the chart PrintLabel, as a screen button
 ''' runs it, prints a ZPL label to the barcode printer of pwBCPrinter.txt (a loopback listener
 ''' stands for it) and sends a PostScript file to the network printer of pwNetworkPrinter.txt
 ''' (RawPrinterHelper's stand-in spools it below the working folder).

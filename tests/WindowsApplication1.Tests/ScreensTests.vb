@@ -1,5 +1,5 @@
 ''' <summary>
-''' The operator screens (issue 5) in the running program (RuntimeStartApp), on the sample with
+''' The operator screens in the running program (RuntimeStartApp), on the sample with
 ''' the screens Main and Second of sample/PlantWatchScreens (pwGUI, pwVariable and pwLogic with the
 ''' charts they run, and the lamp images), read into it as Begin reads its own. Each step runs on
 ''' the program's thread as an operator's action would, through the handlers frmMainScreens.vb
