@@ -157,7 +157,6 @@ Public Class RuntimeStartTests
 
     <Fact>
     Public Sub Job7_LogsGoToTheLogFolderAsTheLoggingSetupSays()
-        Dim frm = MainForm
         Dim log As String = Path.Combine("c:", "PlantWatchTemp", "SystemLog_DOY" & Now.DayOfYear.ToString & ".Log")
         Assert.True(bolLogFile_Logic_Enabled)
         Assert.False(bolLogFile_Stack_Enabled)
@@ -185,7 +184,6 @@ Public Class RuntimeStartTests
 
     <Fact>
     Public Sub ReadInConfig_ReadsEachFileOfTheSample()
-        Dim frm = MainForm
         Assert.Equal("secret", strPassword)
         Assert.Equal("363", strConfigurationFilesVersion)
         Assert.Equal("yes", strRemoteClientEnabled)
@@ -232,7 +230,6 @@ Public Class RuntimeStartTests
 
     <Fact>
     Public Sub SecurityCheck_NeedsALoggedInUserWithTheLevel()
-        Dim frm = MainForm
         Ui(Sub()
                Assert.True(GUI_ScreenSecurityCheck(""))
                GraphicsSecurity_UserLoggedIn = False
