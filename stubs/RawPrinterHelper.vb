@@ -7,7 +7,7 @@ Public Class RawPrinterHelper
     ''' <summary>Hands the text to the named printer as one raw job; False when the job cannot be written.</summary>
     Public Shared Function SendStringToPrinter(szPrinterName As String, szString As String) As Boolean
         Try
-            Dim folder As String = IO.Path.Combine("PrinterSpool", String.Join("_", CStr(szPrinterName).Split(IO.Path.GetInvalidFileNameChars())))
+            Dim folder As String = IO.Path.Combine("PrinterSpool", String.Join("_", szPrinterName.Split(IO.Path.GetInvalidFileNameChars())))
             IO.Directory.CreateDirectory(folder)
             Dim job As Integer = Threading.Interlocked.Increment(_jobNumber)
             IO.File.WriteAllText(IO.Path.Combine(folder, "job" & Date.Now.ToString("yyyyMMdd-HHmmss") & "-" & job.ToString() & ".prn"), szString)
