@@ -6,9 +6,9 @@
 set -e
 root=$(cd "$(dirname "$0")" && pwd)
 case "${1:-}" in
-  configurator) proj=001_PlantWatchConfigurator/src/PlantWatchConfigurator.vbproj; exe=PlantWatchConfigurator.exe ;;
-  editor) proj=002_DALVOTO/src/DALVOTO.csproj; exe=PWUIEditorApplication.exe ;;
-  runtime) proj=003_WindowsApplication1/src/WindowsApplication1.vbproj; exe=WindowsApplication1.exe ;;
+  configurator) proj=PlantWatchConfigurator/src/PlantWatchConfigurator.vbproj; exe=PlantWatchConfigurator.exe ;;
+  editor) proj=DALVOTO/src/DALVOTO.csproj; exe=PWUIEditorApplication.exe ;;
+  runtime) proj=WindowsApplication1/src/WindowsApplication1.vbproj; exe=WindowsApplication1.exe ;;
   rack) proj=stubs/Stubs.vbproj; exe=Stubs.exe; build="-p:OutputType=Exe -p:IntermediateOutputPath=obj/rack/" ;;
   *) echo "usage: $0 configurator|editor|runtime|rack"; exit 2 ;;
 esac
