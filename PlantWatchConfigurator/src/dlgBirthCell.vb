@@ -144,9 +144,8 @@ Friend Class dlgBirthCell
 
         cboSerialNumberVariable.Items.Clear()
 
-        ' This guard counts user variables only, although the loop also covers system variables.
-        ' With no user variables the list stays empty even when system variables exist.
-        If intCurrentNumberOfVars > 0 Then
+        ' This guard counts both user and system variables, matching the loop below.
+        If (intCurrentNumberOfVars + intCurrentNumberOfSystemVars) > 0 Then
 
             For i = 1 To (intCurrentNumberOfVars + intCurrentNumberOfSystemVars)
 
