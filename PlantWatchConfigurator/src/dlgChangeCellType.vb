@@ -199,13 +199,13 @@ Friend Class dlgChangeCellType
     End Function
     ''' <summary>
     ''' Looks up the icon at the same position as the matching list item. Returns Nothing when no
-    ''' item equals celltype.
+    ''' item equals celltype, with or without the "Action" prefix.
     ''' </summary>
     Function findcelltype(ByVal celltype As String) As Image
         Dim count As Short
         For count = 0 To lstType.Items.Count - 1
 
-            If lstType.Items(count) = celltype Then
+            If lstType.Items(count) = celltype Or ("Action" & lstType.Items(count).ToString()) = celltype Then
                 Return iconImages.Images(count)
             End If
         Next
@@ -314,8 +314,6 @@ Friend Class dlgChangeCellType
         ActionCellFound = False
         cellFound = SearchForCellType(lstType.Text)
         ActionCellFound = SearchForActionCellType(lstType.Text)
-        okClicked = True
-        cancelClicked = Not okClicked
         ' Cell indexes 21 to 30 form the chart's third row. Split and If are refused there because
         ' logic cannot branch from that row.
         If ((intCurrentLogicCellIndex >= 21) And (intCurrentLogicCellIndex <= 30)) Then
@@ -329,6 +327,8 @@ Friend Class dlgChangeCellType
             End If
         End If
 
+        okClicked = True
+        cancelClicked = Not okClicked
         ' The chart arrays are written before RefreshChart, so the redraw shows the new values.
         strLogicCellName(intCurrentLogicIndex, intCurrentLogicCellIndex) = txtName.Text
         strLogicCellDescription(intCurrentLogicIndex, intCurrentLogicCellIndex) = txtDescription.Text
