@@ -148,7 +148,7 @@ Friend Class dlgChangeScreenCell
 		' paints the variable list.
 		cboSourceVariable.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
 		
-		If intCurrentNumberOfVars > 0 Then
+		If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
 			' User variables come first, then system variables, both counted from 1.
 			For intTemp = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
 				If strVarType(intTemp) <> "Array" Then
@@ -159,9 +159,7 @@ Friend Class dlgChangeScreenCell
 		
 		If intCurrentNumberOfGUIs > 0 Then
 			For intTemp = 1 To intCurrentNumberOfGUIs
-				If strVarType(intTemp) <> "Array" Then
-					cboSourceConstant.Items.Add(strGUI_Name(intTemp))
-				End If
+				cboSourceConstant.Items.Add(strGUI_Name(intTemp))
 			Next intTemp
 		End If
 		
