@@ -175,8 +175,8 @@ Friend Class dlgDBBrowserCell
 			End If
 			If optArrayStartConstant.Checked = True Then
 				If IsNumeric(txtArrayStartConstant.Text) Then
-					' IsNumeric accepts decimals and CShort rounds them, so "1.6" passes as 2.
-					If CShort(txtArrayStartConstant.Text) > 999 Or CShort(txtArrayStartConstant.Text) < 1 Then
+					' IsNumeric accepts decimals and they are rounded, so "1.6" passes as 2.
+					If Math.Round(CDbl(txtArrayStartConstant.Text)) > 999 Or Math.Round(CDbl(txtArrayStartConstant.Text)) < 1 Then
 						strResult = "You must enter a numeric entry from 1 to 999 for Array Start constant value"
 					End If
 				Else
@@ -195,7 +195,7 @@ Friend Class dlgDBBrowserCell
 			End If
 			If optArrayLengthConstant.Checked = True Then
 				If IsNumeric(txtArrayLengthConstant.Text) Then
-					If CShort(txtArrayLengthConstant.Text) > 999 Or CShort(txtArrayLengthConstant.Text) < 1 Then
+					If Math.Round(CDbl(txtArrayLengthConstant.Text)) > 999 Or Math.Round(CDbl(txtArrayLengthConstant.Text)) < 1 Then
 						strResult = "You must enter a numeric entry from 1 to 999 for Array Length constant value"
 					End If
 				Else
