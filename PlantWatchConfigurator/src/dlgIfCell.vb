@@ -144,7 +144,7 @@ Friend Class dlgIfCell
         cboCompareOperator.Items.Clear()
         ' Indexes run from 1 over the user variables and then the system variables. Array
         ' variables are left out because they are not offered as a single value here.
-        If intCurrentNumberOfVars > 0 Then
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             For tmp = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
                 If strVarType(tmp) <> "Array" Then
                     cboSourceVariable.Items.Add(strVarName(tmp))
