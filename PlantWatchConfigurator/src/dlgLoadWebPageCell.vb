@@ -41,16 +41,14 @@ Friend Class dlgLoadWebPageCell
 			End If
 		End If
 
+		If blnProceed AndAlso Me.txtWebURL.Text = "" Then
+			strMessage = "You must specify a Web URL for the Web Address (URL) Parameter"
+			blnProceed = False
+		End If
+
 		If blnProceed Then
 			'User entered in valid data
 			strLogicCell_LoadWebPage_Name(intCurrentLogicIndex, intCurrentLogicCellIndex) = Me.txtWebURL.Text
-			' The URL, argument and result are written to the tables even when the URL is empty.
-			' Only closing the form is held back, so the blank URL stays stored until it is
-			' corrected.
-			If Me.txtWebURL.Text = "" Then
-				strMessage = "You must specify a Web URL for the Web Address (URL) Parameter"
-				blnProceed = False
-			End If
 			If Me.optArgumentTypeConstant.Checked = True Then
 				strLogicCell_LoadWebPage_Argument_Type(intCurrentLogicIndex, intCurrentLogicCellIndex) = "Constant"
 				strLogicCell_LoadWebPage_Argument(intCurrentLogicIndex, intCurrentLogicCellIndex) = Me.txtArgument.Text
@@ -77,9 +75,8 @@ Friend Class dlgLoadWebPageCell
 				strLogicCell_LoadWebPage_ResultVariable(intCurrentLogicIndex, intCurrentLogicCellIndex) = ""
 			End If
 
-			If Not blnProceed Then MsgBox(strMessage)
 			'Close the Form
-			If blnProceed Then Me.Close()
+			Me.Close()
 		Else
 			' Invalid data given, notify user and don't close the form
 			MsgBox(strMessage)
