@@ -521,9 +521,13 @@ Friend Class dlgMathCell
             'get a safe int representation of the start index
             If IsNumeric(txtClearStartIndex.Text) Then
                 ' IsNumeric also accepts text such as "2.5" or "40000". CShort rounds 2.5 to 2 (to
-                ' even) and throws an OverflowException outside -32768 to 32767. The start plus
-                ' length sum below is also a Short, so a sum above 32767 throws as well.
-                ClearStartIndexNumeric = CShort(txtClearStartIndex.Text)
+                ' even) and throws an OverflowException outside -32768 to 32767, which is reported
+                ' as a message. The start plus length sum below is taken as an Integer.
+                Try
+                    ClearStartIndexNumeric = CShort(txtClearStartIndex.Text)
+                Catch ex As OverflowException
+                    NewDataEntryOK = "The value for Clear Start index must be between -32768 and 32767"
+                End Try
             Else
                 ' A non-numeric field leaves its Short at 0, and the range check below still runs
                 ' with that 0. For example, start "abc" with length 10 gives 0 + 10 - 1 = 9, so
@@ -533,7 +537,11 @@ Friend Class dlgMathCell
 
             'get a safe int representation of the length
             If IsNumeric(txtClearLength.Text) Then
-                ClearLengthNumeric = CShort(txtClearLength.Text)
+                Try
+                    ClearLengthNumeric = CShort(txtClearLength.Text)
+                Catch ex As OverflowException
+                    NewDataEntryOK = "The value for Clear Length must be between -32768 and 32767"
+                End Try
             Else
                 NewDataEntryOK = "You must enter a numeric value for Clear Length"
             End If
@@ -542,7 +550,7 @@ Friend Class dlgMathCell
             VarIndex = GetVariableIndex(cboOutputVariable.Text)
 
             'check to make sure that the index for cleared array whill not go outside the variable array length
-            If ClearStartIndexNumeric + ClearLengthNumeric - 1 > strVarArrayLength(VarIndex) Then
+            If CInt(ClearStartIndexNumeric) + ClearLengthNumeric - 1 > strVarArrayLength(VarIndex) Then
                 ' Worked example: start 3 and length 4 clear indexes 3 through 6 (3 + 4 - 1). An
                 ' array of length 5 is rejected and one of length 6 passes.
                 NewDataEntryOK = "The values for Clear Start and Length result in an index beyond the length of the Variable, " + strVarArrayLength(VarIndex)
