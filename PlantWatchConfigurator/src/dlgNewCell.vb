@@ -267,8 +267,8 @@ Friend Class dlgNewCell
     End Sub
 
     Private Sub lstType_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstType.MouseClick
-        ' Assumes an item is selected; SelectedIndex is -1 when none is.
-        pbIconImage.Image = iconImages.Images(lstType.SelectedIndex)
+        ' SelectedIndex is -1 when no item is selected, so the image is only set for a selection.
+        If lstType.SelectedIndex >= 0 Then pbIconImage.Image = iconImages.Images(lstType.SelectedIndex)
     End Sub
 
     Private Sub lstType_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstType.SelectedValueChanged
