@@ -18,6 +18,8 @@ Friend Class dlgNewVariable
             lblNewVarArrayLength.Visible = False
             cboNewVarOPCGroupName.Visible = False
             txtNewVarOPCAddress.Visible = False
+            cboNewVarPLCGroupName.Visible = False
+            txtNewVarPLCItemAddress.Visible = False
             lblNewVarPLCGroupName.Visible = False
             lblNewVarPLCAddress.Visible = False
             lblPLCDataType.Visible = False
