@@ -90,7 +90,7 @@ Friend Class dlgPrintBarCodeCell
 	
 	Private Sub dlgPrintBarCodeCell_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		CurrentChildIndex = strLogicCell_PrintBarcode_ChildIndex(intCurrentLogicIndex, intCurrentLogicCellIndex)
+		CurrentChildIndex = Val(strLogicCell_PrintBarcode_ChildIndex(intCurrentLogicIndex, intCurrentLogicCellIndex))
 		
 		' These are placeholders until the stored data arrives. LoadData replaces the count combo
 		' text, and the first timer tick raises CurrentNumberOfFields to it.
@@ -144,8 +144,10 @@ Friend Class dlgPrintBarCodeCell
 				CurrentNumberOfFields = CShort(cboNumberOfFields.Text)
 			End If
 			If CShort(cboNumberOfFields.Text) < CurrentNumberOfFields Then
-				If CurrentFieldIndex > CurrentNumberOfFields Then
+				If CurrentFieldIndex > CShort(cboNumberOfFields.Text) Then
+					Dim strNewNumberOfFields As String = cboNumberOfFields.Text
 					LoadData()
+					cboNumberOfFields.Text = strNewNumberOfFields
 				End If
 				CurrentNumberOfFields = CShort(cboNumberOfFields.Text)
 			End If
@@ -271,6 +273,10 @@ Friend Class dlgPrintBarCodeCell
 		
 		' Only a Constant source uses txtSource, which is cleared for every other type. A Variable
 		' source is shown in cboSource, and a Device source stores no text.
+		optSourceTypeConstant.Checked = True
+		optSourceTypeDevice.Checked = False
+		optSourceTypeVariable.Checked = False
+		cboSource.Text = ""
 		If strLogicCell_PrintBarcodeChild_SourceType(ChildIndex, FieldIndex) = "Constant" Then
 			txtSource.Text = strLogicCell_PrintBarcodeChild_Source(ChildIndex, FieldIndex)
 			optSourceTypeConstant.Checked = True
