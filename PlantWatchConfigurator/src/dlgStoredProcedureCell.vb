@@ -24,7 +24,7 @@ Friend Class dlgStoredProcedureCell
 	Private Sub cmdResultsSaveScrollDown_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdResultsSaveScrollDown.Click
 		Dim strMsgBoxResponse As String
 		Dim blnVarOK As Boolean
-		strMsgBoxResponse = "DataOK"
+		strMsgBoxResponse = CheckForValidNewDataEntry
 		If strMsgBoxResponse = "DataOK" Then
 			blnVarOK = True
 		Else
@@ -272,7 +272,7 @@ Friend Class dlgStoredProcedureCell
 			cboStatus.Text = strLogicCell_StoredProcedure_Status(intCurrentLogicIndex, intCurrentLogicCellIndex)
 			
 			Dim intTmpLogicCellChildIndex As Short
-			intTmpLogicCellChildIndex = CShort(strLogicCell_StoredProcedure_ChildIndex(intCurrentLogicIndex, intCurrentLogicCellIndex))
+			intTmpLogicCellChildIndex = CShort(Val(strLogicCell_StoredProcedure_ChildIndex(intCurrentLogicIndex, intCurrentLogicCellIndex)))
 			
 			' Rows are blanked first so that rows past the item count show nothing.
 			For i = 1 To 5
@@ -376,7 +376,7 @@ Friend Class dlgStoredProcedureCell
 			If CShort(cboNumberOfInputs.Text) > 0 Then
 				' Row controls are indexed directly by i, so the numbers in these messages are row
 				' positions, not item numbers.
-				For i = 1 To CShort(cboNumberOfInputs.Text) - Inputs_ScrollDown_Offset
+				For i = 1 To Math.Min(CShort(cboNumberOfInputs.Text) - Inputs_ScrollDown_Offset, 5)
 					If txtInputName(i).Text = "" Then
 						CheckForValidNewDataEntry = "You must enter a valid Data Input Name for Input " & i
 					End If
@@ -403,7 +403,7 @@ Friend Class dlgStoredProcedureCell
 		End If
 		If IsNumeric(cboNumberOfResults.Text) Then
 			If CShort(cboNumberOfResults.Text) > 0 Then
-				For i = 1 To CShort(cboNumberOfResults.Text)
+				For i = 1 To Math.Min(CShort(cboNumberOfResults.Text) - Results_ScrollDown_Offset, 5)
 					If cboResultDataType(i).Text = "" Then
 						CheckForValidNewDataEntry = "You must select a valid Result Type for Result " & i
 					End If
