@@ -165,6 +165,9 @@ Friend Class dlgSubstringCell
         SetDefaultValues()
 
         cboSourceVariable.Items.Clear()
+        cboDestVariable.Items.Clear()
+        cboStartCharVariable.Items.Clear()
+        cboLengthVariable.Items.Clear()
 
         If intCurrentNumberOfVars > 0 Then
             ' The loop runs only when user variables exist, and then also covers the system
