@@ -176,7 +176,7 @@ Friend Class dlgTriggerExeCell
         cboName.Items.Clear()
         cboArgument.Items.Clear()
         cboResult.Items.Clear()
-        If intCurrentNumberOfVars > 0 Then
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             ' Variables are indexed from 1. Array variables are left out of all four lists, so
             ' none of these fields can be bound to an array.
             For intCount = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
