@@ -208,9 +208,8 @@ Friend Class dlgUnConsumeMaterialCell
         cboParentSerialNumberVariable.Items.Clear()
         cboStatusVariable.Items.Clear()
 
-        ' If there are no user variables, the system variables are not listed either, even though
-        ' the loop would include them.
-        If intCurrentNumberOfVars > 0 Then
+        ' System variables are listed even when there are no user variables.
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             ' User and system variables share one 1-based range. For example, 3 user and 2 system
             ' variables give indices 1 to 5.
             For iTemp = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
