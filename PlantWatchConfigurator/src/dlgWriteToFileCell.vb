@@ -222,9 +222,9 @@ Friend Class dlgWriteToFileCell
         cboFileSpecFileExtensionVariable.Items.Clear()
 
         ' System variables are listed after the user variables, at indexes above
-        ' intCurrentNumberOfVars. Because of this test, when there are no user variables none are
-        ' listed at all. Example: 5 user variables and 3 system variables give indexes 1 to 8.
-        If intCurrentNumberOfVars > 0 Then
+        ' intCurrentNumberOfVars. When there are no user variables, the system variables are still
+        ' listed. Example: 5 user variables and 3 system variables give indexes 1 to 8.
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             Dim VarCount As Short = intCurrentNumberOfVars + intCurrentNumberOfSystemVars
             For VarIndex = 1 To VarCount
                 ' Array variables are left out of all four lists, so they cannot be chosen as a
