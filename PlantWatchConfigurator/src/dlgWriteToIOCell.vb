@@ -83,9 +83,10 @@ Friend Class dlgWriteToIOCell
 		End If
 		
 		' Set the modDeclaration.intCurrentRackIndex
+		intCurrentRackIndex = 0
 		For j = 1 To CShort(intCurrentNumberOfRacks)
-            ' Rack numbers are compared as text. If no entry matches, intCurrentRackIndex keeps
-            ' whatever value it already had, and the slot-type lookup below uses that rack.
+            ' Rack numbers are compared as text. If no entry matches, intCurrentRackIndex stays 0,
+            ' and the slot-type lookup below finds no configured rack.
             If intCurrentIORackNum = strIORackNumber(j) Then intCurrentRackIndex = j
         Next j
 		
