@@ -6,6 +6,7 @@ Friend Class dlgWriteToPLCCell
         Dim tmpStr As String
         Dim tmpVariableIndex As Short
         Dim g As Integer
+        Dim foundVarIndex As Integer
         passedTests = True
         passedVariableFound = False
         If plcDataTypeVariable.Checked = False And plcDataTypeConstant.Checked = False Then
@@ -35,29 +36,29 @@ Friend Class dlgWriteToPLCCell
             tmpStr = "You must have a valid Item Address"
             passedTests = False
         End If
-        ' The stored variable index is reset to 0 and written before any check result is used, so
-        ' it changes even when the dialog stays open.
-        strLogicCell_WriteToPLC_VarIndex(intCurrentLogicIndex, intCurrentLogicCellIndex) = CStr(0)
+        ' The found variable index is kept locally and written to the cell only once all checks
+        ' pass. A constant with no tag picked keeps the stored index.
+        foundVarIndex = 0
 
         ' User and system variables are both searched, though LoadData lists user variables only.
         ' A match in slot 7 is stored as "7".
         For g = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
             If strVarType(g) = "PLC Tag" Then
                 If strVarName(g) = cboPWVars.Text Then
-                    strLogicCell_WriteToPLC_VarIndex(intCurrentLogicIndex, intCurrentLogicCellIndex) = CStr(g)
+                    foundVarIndex = g
                     passedVariableFound = True
                     Exit For
                 End If
             End If
         Next
 
-        ' The tag lookup runs in Constant mode too, so a constant still needs the combo to name a
-        ' PLC tag.
-        If passedVariableFound = False Then
+        ' A missing PLC tag fails the checks only in Variable mode.
+        If plcDataTypeVariable.Checked And passedVariableFound = False Then
             tmpStr = "You must specify a valid  Variable"
             passedTests = False
         End If
         If passedTests Then
+            If passedVariableFound Then strLogicCell_WriteToPLC_VarIndex(intCurrentLogicIndex, intCurrentLogicCellIndex) = CStr(foundVarIndex)
             If plcDataTypeConstant.Checked Then
                 strLogicCell_WriteToPLC_Data_Type(intCurrentLogicIndex, intCurrentLogicCellIndex) = "Constant"
                 strLogicCell_WriteToPLC_Data(intCurrentLogicIndex, intCurrentLogicCellIndex) = txtConstantValue.Text
