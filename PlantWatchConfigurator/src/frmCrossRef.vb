@@ -111,7 +111,7 @@ Public Class frmCrossRef
 
                 'do not allow system variables to be deleted...???
                 If IsSystemVariable(xrFlexGrid.Rows(r).Cells("Variable List").Value) = True Then
-                    xrFlexGrid.Text = " "
+                    xrFlexGrid.Rows(r).Cells("Delete").Value = " "
                 End If
             End If
             'make the strings look like hyperlinks for Logic names and Cell Types to undeerline 'em.
@@ -299,9 +299,9 @@ Public Class frmCrossRef
 
     Private Sub xrFlexGrid_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles xrFlexGrid.CellMouseDown
         If e.Button = MouseButtons.Right Then
-            ' The menu is placed at the cursor in form coordinates. The stored row or column index
+            ' The menu is placed at the cursor in grid coordinates. The stored row or column index
             ' is -1 when a header is clicked.
-            mnuXREFPopUp.Show(sender, Me.PointToClient(Cursor.Position))
+            mnuXREFPopUp.Show(sender, xrFlexGrid.PointToClient(Cursor.Position))
             gxfSelectedColumn = e.ColumnIndex
             gxfSelectedRow = e.RowIndex
         End If
