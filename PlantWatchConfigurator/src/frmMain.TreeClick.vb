@@ -609,7 +609,9 @@ Partial Public Class frmMain
             End If
         End If
 
+        Exit Sub
 OOps:
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub EnableNetworkClientsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles EnableNetworkClientsToolStripMenuItem.Click
