@@ -427,7 +427,7 @@ Partial Module modConfig362
 
                         Next
                     End If
-                    If strLogicCell_StoredProcedure_NumberOfInputs(i, j) > 0 Then
+                    If strLogicCell_StoredProcedure_NumberOfResults(i, j) > 0 Then
                         For m = 1 To strLogicCell_StoredProcedure_NumberOfResults(i, j)
 
                             savefile.WriteLine(strLogicCell_StoredProcedureChild_Result_Name(k, m))
