@@ -261,7 +261,7 @@ Module modDeclaration
 	Public strGUI_Description(60) As String
 	Public strGUI_BackGroundColor(60) As String
 
-	Public intGUI_NumberOf_Used_Buttons(50) As Integer
+	Public intGUI_NumberOf_Used_Buttons(60) As Integer
 	''' <summary>
 	''' The button tables are indexed (screen, button): 61 × 51 = 3111 slots per property.
 	''' </summary>
