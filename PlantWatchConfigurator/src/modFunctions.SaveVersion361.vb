@@ -387,6 +387,7 @@ Partial Module modFunctions
 
         'write the Logic file
         objWriter = New StreamWriter("c:\PlantWatchConfig\pwLogic.txt")
+        Try
         '************************************
         '* Logic
         '************************************
@@ -643,7 +644,7 @@ Partial Module modFunctions
                             objWriter.WriteLine(strLogicCell_StoredProcedureChild_Input_DataLength(intChildIndex, intException))
                         Next intException
                     End If
-                    If CInt(strLogicCell_StoredProcedure_NumberOfInputs(intLogicIndex, intcol)) > 0 Then
+                    If CInt(strLogicCell_StoredProcedure_NumberOfResults(intLogicIndex, intcol)) > 0 Then
                         For intException = 1 To CInt(strLogicCell_StoredProcedure_NumberOfResults(intLogicIndex, intcol))
                             objWriter.WriteLine(strLogicCell_StoredProcedureChild_Result_Name(intChildIndex, intException))
                             objWriter.WriteLine(strLogicCell_StoredProcedureChild_Result_DataType(intChildIndex, intException))
@@ -835,7 +836,9 @@ Partial Module modFunctions
                 End If
             Next intcol
         Next intLogicIndex
-        objWriter.Close()
+        Finally
+            objWriter.Close()
+        End Try
 
         'write the logic names file
         objWriter = New StreamWriter("c:\PlantWatchConfig\pwLogicNames.txt")
