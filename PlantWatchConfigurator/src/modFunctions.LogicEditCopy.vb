@@ -394,6 +394,7 @@ Partial Module modFunctions
                 strLogicCell_StoredProcedure_NumberOfInputs(DestLogicIndex, DestLogicCellIndex) = strLogicCell_StoredProcedure_NumberOfInputs(SourceLogicIndex, SourceLogicCellIndex)
                 strLogicCell_StoredProcedure_NumberOfResults(DestLogicIndex, DestLogicCellIndex) = strLogicCell_StoredProcedure_NumberOfResults(SourceLogicIndex, SourceLogicCellIndex)
                 strLogicCell_StoredProcedure_Status(DestLogicIndex, DestLogicCellIndex) = strLogicCell_StoredProcedure_Status(SourceLogicIndex, SourceLogicCellIndex)
+                strLogicCell_StoredProcedure_ChildIndex(DestLogicIndex, DestLogicCellIndex) = strLogicCell_StoredProcedure_ChildIndex(SourceLogicIndex, SourceLogicCellIndex)
                 destChildIndex = CInt(strLogicCell_StoredProcedure_ChildIndex(DestLogicIndex, DestLogicCellIndex))
                 strLogicCell_StoredProcedure_AssociatedLogicChart(destChildIndex) = Str(DestLogicIndex)
                 strLogicCell_StoredProcedure_AssociatedLogicCell(destChildIndex) = Str(DestLogicCellIndex)
