@@ -339,8 +339,12 @@ Partial Module modFunctions
                             End If
                         End If
 
+                        If strLogicCell_Math_Variable(iCount, iCount2) = VariableName Then
+                            OkayToDeleteVariable = False
+                        End If
+
                         If strLogicCell_Math_Variable_ArrayIndex_Type(iCount, iCount2) = "Variable" Then
-                            If strLogicCell_Math_Variable(iCount, iCount2) = VariableName Then
+                            If strLogicCell_Math_Variable_ArrayIndex(iCount, iCount2) = VariableName Then
                                 OkayToDeleteVariable = False
                             End If
                         End If
@@ -436,7 +440,6 @@ Partial Module modFunctions
                     ' (logic, child number), not by cell. Each loop runs from 1 to the count held
                     ' on this cell.
                     If strLogicCellType(iCount, iCount2) = "StoredProcedure" Then
-                        intCurrentNumberOfStoredProcedures += 1
 
                         ' The stored procedure status field is compared directly, with no type
                         ' test.
