@@ -546,6 +546,7 @@ Partial Module modFunctions
 	''' </summary>
 	Public Sub CommonComboBoxLogic(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs)
 		e.DrawBackground()
+		If e.Index < 0 Then Return
 		Dim textColor As Color = Color.Black
 		Dim brush1 As Brush = New SolidBrush(Color.White)
 		Dim str As String = sender.Items(e.Index).ToString
@@ -556,10 +557,12 @@ Partial Module modFunctions
 		' This white fill covers whatever DrawBackground painted, including the selection
 		' highlight. Only the focus rectangle marks the current item.
 		e.Graphics.FillRectangle(brush1, e.Bounds)
+		brush1.Dispose()
 		brush1 = New SolidBrush(textColor)
 		' The text is clipped to the item bounds, so long names are cut off rather than wrapped
 		' into the next item.
 		e.Graphics.DrawString(sender.Items(e.Index).ToString, e.Font, brush1, New RectangleF(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height))
+		brush1.Dispose()
 		e.DrawFocusRectangle()
 	End Sub
 End Module
