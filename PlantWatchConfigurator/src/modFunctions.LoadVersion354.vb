@@ -18,6 +18,11 @@ Partial Module modFunctions
         Dim strInputString As String
         Dim intLoopCounter, intLoopCounter2, intLoopCounter3, intLoopCounter4 As Integer
         Dim strEntityNameSaved, strLocationNameSaved, strPlantNameSaved, strLineNameSaved, strStationNameSaved As String
+        strEntityNameSaved = strEntityName(intCurrentEntityIndex)
+        strLocationNameSaved = strLocationName(intCurrentLocationIndex)
+        strPlantNameSaved = strPlantName(intCurrentPlantIndex)
+        strLineNameSaved = strLineName(intCurrentLineIndex)
+        strStationNameSaved = strStationName(intCurrentStationIndex)
 
         '*****************************
         'load entity info
