@@ -829,11 +829,11 @@ Partial Module modFunctions
                     strLogicCell_ScreenControl_Source(intCurrentNumberOfLogics, LayerNum) = UserID_File.ReadLine()
                 End If
 
-                If CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics)) = True Then
-                    MsgBox("Duplicate Logic Chart Name: {" & strLogicName(intCurrentNumberOfLogics) & "}")
-                    intCurrentNumberOfLogics = intCurrentNumberOfLogics - 1
-                End If
             Next
+            If CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics)) = True Then
+                MsgBox("Duplicate Logic Chart Name: {" & strLogicName(intCurrentNumberOfLogics) & "}")
+                intCurrentNumberOfLogics = intCurrentNumberOfLogics - 1
+            End If
             ' After all 30 cells, the next line is the following chart's name, or Nothing at end
             ' of file, which ends the loop.
             s = UserID_File.ReadLine()
@@ -1085,8 +1085,8 @@ Partial Module modFunctions
             strDBB_Database_StatusVariable(intCurrentNumberOfDBBDatabases) = UserID_File.ReadLine()
             strDBB_Database_LastErrorMsgVariable(intCurrentNumberOfDBBDatabases) = UserID_File.ReadLine()
             If strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "" Then
+                strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "NativeSQL"
             End If
-            strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "NativeSQL"
             s = UserID_File.ReadLine()
 
         Loop
