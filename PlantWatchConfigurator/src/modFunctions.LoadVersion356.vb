@@ -786,11 +786,11 @@ Partial Module modFunctions
                     strLogicCell_ScreenControl_Source(intCurrentNumberOfLogics, SubIdx) = reader.ReadLine
                 End If
 
-                If CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics)) Then
-                    MsgBox("Duplicate Logic Chart Name: {" & strLogicName(intCurrentNumberOfLogics) & "}")
-                    intCurrentNumberOfLogics = intCurrentNumberOfLogics - 1
-                End If
             Next
+            If CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics)) Then
+                MsgBox("Duplicate Logic Chart Name: {" & strLogicName(intCurrentNumberOfLogics) & "}")
+                intCurrentNumberOfLogics = intCurrentNumberOfLogics - 1
+            End If
             LineIn = reader.ReadLine
         End While
         reader.Close()
