@@ -811,7 +811,7 @@ Partial Module modFunctions
                     strLogicCell_ScreenControl_Source(intCurrentNumberOfLogics, CLoop) = objReader.ReadLine
                 End If
 
-                If CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics)) = True Then
+                If CLoop = 30 AndAlso CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics)) = True Then
                     MsgBox("Duplicate Logic Chart Name: {" & strLogicName(intCurrentNumberOfLogics) & "}")
                     intCurrentNumberOfLogics = intCurrentNumberOfLogics - 1
                 End If
@@ -1326,7 +1326,7 @@ CommonErrorHandler:
         ' ReadInConfig_DebugData holds "Opening " plus the last file started, so the message names
         ' the file in which the error happened, but not the record or field.
         MsgBox("Error on load of configuration = " & ReadInConfig_DebugData)
-        objReader.Close()
+        If objReader IsNot Nothing Then objReader.Close()
     End Sub
 
 End Module
