@@ -1105,15 +1105,14 @@ Partial Module modFunctions
                 'End if for ScreenControl
 
 
-                If (CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics))) Then
-
-                    MsgBox("Duplicate Logic Chart Name: {" & strLogicName(intCurrentNumberOfLogics) & "}")
-                    intCurrentNumberOfLogics = intCurrentNumberOfLogics - 1
-
-                End If
-
-
             Next
+
+            If (CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics))) Then
+
+                MsgBox("Duplicate Logic Chart Name: {" & strLogicName(intCurrentNumberOfLogics) & "}")
+                intCurrentNumberOfLogics = intCurrentNumberOfLogics - 1
+
+            End If
 
             ' After the 30th cell, the next line is either the next chart's name or end of file.
             newLine = MyReader.ReadLine
