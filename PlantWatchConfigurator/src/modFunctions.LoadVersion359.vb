@@ -275,7 +275,7 @@ Partial Module modFunctions
         sr.Close()
 
         'pwServerConnections.txt
-        If Dir(ConfigFilename, FileAttribute.Normal) <> "" Then
+        If Dir("c:\PlantWatchConfig\pwServerConnections.txt", FileAttribute.Normal) <> "" Then
             'use this file 
         Else
             'skip this file
@@ -292,7 +292,7 @@ Partial Module modFunctions
         sr.Close()
 SkipServerConnections:
         'pwDebugLoggingSetup.txt
-        If Dir(ConfigFilename, FileAttribute.Normal) <> "" Then
+        If Dir("c:\PlantWatchConfig\pwDebugLoggingSetup.txt", FileAttribute.Normal) <> "" Then
             'use this file 
         Else
             'skip this file
@@ -358,7 +358,7 @@ SkipDebugLoggingSetup:
         sr.Close()
 
         'pwScreenDefaults.txt
-        If Dir(ConfigFilename, FileAttribute.Normal) <> "" Then
+        If Dir("c:\PlantWatchConfig\pwScreenDefaults.txt", FileAttribute.Normal) <> "" Then
             'use this file 
         Else
             'skip this file
