@@ -291,8 +291,8 @@ Partial Module modFunctions
         StreamReader.Close()
 
         '----------------------------------------------------------------------------------
+        strFileName = "c:\PlantWatchConfig\pwServerConnections.txt"
         If Dir(strFileName) <> "" Then
-            strFileName = "c:\PlantWatchConfig\pwServerConnections.txt"
             ReadInConfig_DebugData = "Opening " & strFileName
             StreamReader = New System.IO.StreamReader(strFileName)
             ' Four lines read once, with no loop: enabled flag, server IP address, transmit port,
@@ -306,8 +306,8 @@ Partial Module modFunctions
 
 
         '----------------------------------------------------------------------------------
+        strFileName = "c:\PlantWatchConfig\pwDebugLoggingSetup.txt"
         If Dir(strFileName) <> "" Then
-            strFileName = "c:\PlantWatchConfig\pwDebugLoggingSetup.txt"
             ReadInConfig_DebugData = "Opening " & strFileName
             StreamReader = New System.IO.StreamReader(strFileName)
             ' Eight flag lines in this fixed order. Anything after the eighth is ignored.
@@ -371,8 +371,8 @@ Partial Module modFunctions
         StreamReader.Close()
 
         '----------------------------------------------------------------------------------
+        strFileName = "c:\PlantWatchConfig\pwScreenDefaults.txt"
         If Dir(strFileName) <> "" Then
-            strFileName = "c:\PlantWatchConfig\pwScreenDefaults.txt"
             ReadInConfig_DebugData = "Opening " & strFileName
             StreamReader = New System.IO.StreamReader(strFileName)
             ' Sixteen lines read once, in this order: three resolution values, four colors, then
@@ -1161,8 +1161,8 @@ Partial Module modFunctions
             strDBB_Database_LastErrorMsgVariable(intCurrentNumberOfDBBDatabases) = StreamReader.ReadLine
 
             If strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "" Then
+                strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "NativeSQL"
             End If
-            strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "NativeSQL"
             TmpStr = StreamReader.ReadLine
         Loop
         StreamReader.Close()
