@@ -408,7 +408,7 @@ Module modLogicDataCheck
         'SOURCE BLANK IS OK
         If strLogicCell_FileManager_Source_Type(ChartIndex, cellIndex) = "Constant" And
            strLogicCell_FileManager_Source(ChartIndex, cellIndex) = "" Then
-            bolResult = True
+            ' A blank constant needs no further check.
         End If
         '==========================================================='
         If strLogicCell_FileManager_Source_Type(ChartIndex, cellIndex) = "Variable" Then
@@ -428,7 +428,7 @@ Module modLogicDataCheck
         'SOURCE BLANK IS OK
         If strLogicCell_FileManager_SourceSuffix_Type(ChartIndex, cellIndex) = "Constant" And
            strLogicCell_FileManager_SourceSuffix(ChartIndex, cellIndex) = "" Then
-            bolResult = True
+            ' A blank constant needs no further check.
         End If
         '==========================================================='
         If strLogicCell_FileManager_SourceSuffix_Type(ChartIndex, cellIndex) = "Variable" Then
@@ -448,7 +448,7 @@ Module modLogicDataCheck
         'DEST PREFIX BLANK IS OK
         If strLogicCell_FileManager_DestPrefix_Type(ChartIndex, cellIndex) = "Constant" And
            strLogicCell_FileManager_DestPrefix(ChartIndex, cellIndex) = "" Then
-            bolResult = True
+            ' A blank constant needs no further check.
         End If
         '==========================================================='
         If strLogicCell_FileManager_DestPrefix_Type(ChartIndex, cellIndex) = "Variable" Then
@@ -468,7 +468,7 @@ Module modLogicDataCheck
         'DEST BLANK IS OK
         If strLogicCell_FileManager_Dest_Type(ChartIndex, cellIndex) = "Constant" And
            strLogicCell_FileManager_Dest(ChartIndex, cellIndex) = "" Then
-            bolResult = True
+            ' A blank constant needs no further check.
         End If
         '==========================================================='
         If strLogicCell_FileManager_Dest_Type(ChartIndex, cellIndex) = "Variable" Then
@@ -488,7 +488,7 @@ Module modLogicDataCheck
         'DEST BLANK IS OK
         If strLogicCell_FileManager_DestSuffix_Type(ChartIndex, cellIndex) = "Constant" And
            strLogicCell_FileManager_DestSuffix(ChartIndex, cellIndex) = "" Then
-            bolResult = True
+            ' A blank constant needs no further check.
         End If
         '==========================================================='
         If strLogicCell_FileManager_DestSuffix_Type(ChartIndex, cellIndex) = "Variable" Then
@@ -935,7 +935,7 @@ Module modLogicDataCheck
         End If
         '==========================================================='
         If strLogicCell_WriteToFile_FileSpecFilename_Type(ChartIndex, cellIndex) = "Constant" And
-           Not strLogicCell_WriteToFile_FileSpecPath(ChartIndex, cellIndex) = "" Then
+           Not strLogicCell_WriteToFile_FileSpecFilename(ChartIndex, cellIndex) = "" Then
             bolFilespecFilenameOK = True
         End If
         If strLogicCell_WriteToFile_FileSpecFilename_Type(ChartIndex, cellIndex) = "Device" Then
