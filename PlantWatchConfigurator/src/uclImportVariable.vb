@@ -89,6 +89,7 @@ Public Class uclImportVariable
                     intCurrentNumberOfImportVars = 0
 
                     stmSysFile = New System.IO.StreamReader(OpenFileDialog.FileName)
+                    Try
                     strLine = stmSysFile.ReadLine
 
                     ' The first line must be exactly "ImportFileFormat". Anything else reads no
@@ -101,7 +102,7 @@ Public Class uclImportVariable
                             ' After the header, each variable takes three lines in order: name,
                             ' description, type. Label1 shows a sample file in this layout.
                             strLine = stmSysFile.ReadLine
-                            Do Until strLine Is Nothing
+                            Do Until strLine Is Nothing OrElse intCurrentNumberOfImportVars >= constMaxNoOfImportVars
 
                                 ' The counter goes up before the store so that the first record
                                 ' lands in slot 1.
@@ -126,7 +127,9 @@ Public Class uclImportVariable
                     End Select
 
 
-                    stmSysFile.Close()
+                    Finally
+                        stmSysFile.Close()
+                    End Try
 
                     If intCurrentNumberOfImportVars > 0 Then
 
