@@ -437,11 +437,11 @@ Public Class uclLogicCellEditor
     End Sub
 
     ''' <summary>
-    ''' idx is converted from the cell index. Assigning idx / 10 to a Short rounds to nearest rather
-    ''' than truncating. For example, 23 gives 2.3, so x = 2 and the result is "Cell 2 3".
+    ''' idx is converted from the cell index. Integer division by 10 truncates, so x is the tens
+    ''' digit. For example, 23 gives x = 2 and the result is "Cell 2 3".
     ''' </summary>
     Private Function CellNLabel(idx As String) As String
-        Dim x As Short = idx / 10
+        Dim x As Short = CInt(idx) \ 10
         Dim y As Short = idx - (x * 10)
         Return "Cell " & x.ToString & " " & y.ToString
     End Function
