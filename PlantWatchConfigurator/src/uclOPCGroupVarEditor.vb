@@ -6,12 +6,13 @@ Public Class uclOPCGroupVarEditor
 
 
     ''' <summary>
-    ''' Clears both fields for a new link. The list depends on intCurrentVarIndex and
-    ''' intCurrentOPCGroupIndex, so set those first.
+    ''' Clears both fields for a new link. The list depends on
+    ''' intCurrentOPCGroupIndex, so set it first.
     ''' </summary>
     Public Sub InitData()
 
         LoadCBOs()
+        cboVar.Enabled = True
         cboVar.Text = ""
         txtOPCItemAddress.Text = ""
     End Sub
@@ -22,15 +23,16 @@ Public Class uclOPCGroupVarEditor
         If strVarType(intCurrentVarIndex) <> "OPC" Then
             Dim blnOpcVarFound As Boolean = False
             For i As Short = 1 To CShort(intCurrentNumberOfVars)
-                ' The flag keeps the first OPC variable in table order; later matches never
+                ' The flag keeps the first OPC variable of this group in table order; later matches never
                 ' overwrite it.
-                If CBool(strVarType(i) = "OPC") And blnOpcVarFound = False Then
+                If CBool(strVarType(i) = "OPC") And CBool(strVarOPCGroupName(i) = strOPC_Group_Name(intCurrentOPCGroupIndex)) And blnOpcVarFound = False Then
                     cboVar.Text = strVarName(i)
+                    intCurrentVarIndex = i
                     blnOpcVarFound = True
                 End If
             Next
             If blnOpcVarFound = False Then
-                ' Shown when no variable is typed OPC, so the name lookups in OK and Delete cannot
+                ' Shown when no variable of this group is typed OPC, so the name lookups in OK and Delete cannot
                 ' match it.
                 cboVar.Text = "*****"
             End If
@@ -48,7 +50,7 @@ Public Class uclOPCGroupVarEditor
         cboVar.Items.Clear()
 
         For i As Short = 1 To CShort(intCurrentNumberOfVars)
-            If CBool(strVarOPCGroupName(intCurrentVarIndex) <> strOPC_Group_Name(intCurrentOPCGroupIndex)) Then
+            If CBool(strVarOPCGroupName(i) <> strOPC_Group_Name(intCurrentOPCGroupIndex)) Then
                 ' Array variables are never offered in the list.
                 If CBool(strVarType(i) <> "Array") Then
                     cboVar.Items.Add(strVarName(i))
@@ -84,12 +86,15 @@ Public Class uclOPCGroupVarEditor
     Private Sub cmdDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
 
 
+        Dim blnVarFound As Boolean = False
         For i As Short = 1 To CShort(intCurrentNumberOfVars)
             If CBool(strVarName(i) = cboVar.Text) Then
                 intCurrentVarIndex = i
+                blnVarFound = True
                 Exit For
             End If
         Next i
+        If blnVarFound = False Then Exit Sub
 
         If strVarType(intCurrentVarIndex) <> "OPC" Then
             MsgBox("Note that variable " & strVarName(intCurrentVarIndex) & " is not declared as an OPC variable: ")
@@ -113,12 +118,15 @@ Public Class uclOPCGroupVarEditor
     Private Sub cmdOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
 
 
+        Dim blnVarFound As Boolean = False
         For i As Short = 1 To CShort(intCurrentNumberOfVars)
             If CBool(strVarName(i) = cboVar.Text) Then
                 intCurrentVarIndex = i
+                blnVarFound = True
                 Exit For
             End If
         Next i
+        If blnVarFound = False Then Exit Sub
 
         ' Only a variable already typed OPC is saved; any other type shows a note and nothing
         ' changes.
