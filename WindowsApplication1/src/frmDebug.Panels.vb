@@ -224,7 +224,7 @@ Partial Public Class frmDebug
             For x = 0 To intCurrentNumberOfWatches
                 If y = intWatchIndex(x) Then
                     bolWatchFound = True
-                    While x + 1 < intCurrentNumberOfWatches
+                    While x + 1 <= intCurrentNumberOfWatches
                         intWatchIndex(x) = intWatchIndex(x + 1)
                         x = x + 1
                     End While
@@ -240,7 +240,7 @@ Partial Public Class frmDebug
     Private Sub cmdWriteValue_Click(sender As Object, e As EventArgs) Handles cmdWriteValue.Click
         Dim varIndex As Integer
 
-        varIndex = 0
+        varIndex = -1
         If cboWatchTagList.Text <> "" Then
             varIndex = GetVariableIndex(cboWatchTagList.Text)
         End If
