@@ -202,8 +202,7 @@ Partial Public Class frmDebug
             strCheckTag = strVarName(intWatchIndex(intTemp)) + " (" + intWatchIndex(intTemp).ToString + ")                                      "
             strCheckTag = Mid(strCheckTag, 1, 50)
 
-            ' Nothing is added when values are hidden, so unticking this box leaves the watch list
-            ' empty.
+            ' When values are hidden, only the name and ID are added.
             If chkWatchlist_ShowValue.Checked = True Then
                 ' The two zero arguments and the caller tag are passed as fixed values on every
                 ' call.
@@ -219,6 +218,8 @@ Partial Public Class frmDebug
                     lstWatches.Items.Add(strCheckTag)
 
                 End If
+            Else
+                lstWatches.Items.Add(strCheckTag)
             End If
         Next intTemp
     End Sub
@@ -276,9 +277,8 @@ Partial Public Class frmDebug
 
         txtModbusLastIncommingValue.Text = tcpModbusClient_LastValueReceived
         txtModbusLastIncommingValueTimestamp.Text = tcpModbusClient_LastValueReceivedTimestamp
-        ' Elapsed.Milliseconds is only the millisecond part (0-999) of the elapsed time, not the
-        ' total. For example, 1.25 s shows as 250.
-        txtModbusLastReponseTime.Text = tcpModbusClient_Stopwatch.Elapsed.Milliseconds.ToString
+        ' ElapsedMilliseconds is the total elapsed time in milliseconds. For example, 1.25 s shows as 1250.
+        txtModbusLastReponseTime.Text = tcpModbusClient_Stopwatch.ElapsedMilliseconds.ToString
 
         ' The slots are checked in order, so if several boxes are ticked the highest slot wins. If
         ' none is ticked, the text keeps its previous value.
