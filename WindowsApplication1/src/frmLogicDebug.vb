@@ -307,9 +307,9 @@ Public Class frmLogicDebug
 
         SaveTemporaryChanges()
 
-        ' Moves forward while the offset is below the chart count. With 25 charts the offset goes
-        ' 0, 10, 20, 30 and then stops.
-        If PageUpDownCount < intCurrentNumberOfLogics Then
+        ' Moves forward while charts remain beyond the current page. With 25 charts the offset goes
+        ' 0, 10, 20 and then stops.
+        If PageUpDownCount + 10 < intCurrentNumberOfLogics Then
             PageUpDownCount += 10
             DisplayChartsForDetailedLogging()
         End If
