@@ -35,6 +35,7 @@ Public Class frmLogin
         End If
 
         lblStatus.Text = MessageText
+        lblStatus.Visible = True
         lblStatusDetail.Text = MessageDetail
 
 
