@@ -77,7 +77,7 @@ Partial Module modLogicFunctions
 
         If strLogicCell_FileManager_Operator(ChartIndex, CellIndex) = "Dir" Then
             ' Only the first match is stored. If nothing matches, the result variable keeps its
-            ' old value, and this branch never writes a status on success.
+            ' old value and the status is Fail.
             If strLogicCell_FileManager_ResultVariable_Type(ChartIndex, CellIndex) = "Variable" Then
                 Try
                     strSearchPattern = strLogicCell_FileManager_DirSearchPattern(ChartIndex, CellIndex)
@@ -91,6 +91,13 @@ Partial Module modLogicFunctions
                         SetVarRunTimeValue(strLogicCell_FileManager_ResultVariable(ChartIndex, CellIndex), strFileName, ChartIndex, CellIndex, "")
                         Exit For
                     Next
+                    If temparray.Length > 0 Then
+                        SetVarRunTimeValue(strLogicCell_FileManager_StatusVariable(ChartIndex, CellIndex), "Pass", ChartIndex, CellIndex, "")
+                        strLogResult = "Pass"
+                    Else
+                        SetVarRunTimeValue(strLogicCell_FileManager_StatusVariable(ChartIndex, CellIndex), "Fail", ChartIndex, CellIndex, "")
+                        strLogResult = "Fail"
+                    End If
                 Catch ex As Exception
                     SetVarRunTimeValue(strLogicCell_FileManager_StatusVariable(ChartIndex, CellIndex), "Fail", ChartIndex, CellIndex, "")
                     strLogResult = "Fail"
@@ -106,7 +113,10 @@ Partial Module modLogicFunctions
                     ' A non-numeric length makes CInt throw, and the catch turns that into Fail.
                     intFileCount = intStartIndex - 1 + CInt(strLogicCell_FileManager_ResultVariable_ArrayLength(ChartIndex, CellIndex))
                     For Each strFileName In temparray
-                        strLookupName = resultVariableName
+                        ' Writing stops once the counter passes the bound, even if more
+                        ' files were found.
+                        If intStartIndex > intFileCount Then Exit For
+                        strLookupName = resultVariableName & "_" & intStartIndex.ToString
                         resultVariableIndex = CheckVariableIndex(strLookupName)
                         If resultVariableIndex > 0 Then
                             SetVarRunTimeValue(resultVariableIndex, strFileName, ChartIndex, CellIndex, "")
@@ -115,14 +125,11 @@ Partial Module modLogicFunctions
                             LogRecord("Error", "ExecuteActionFileManager", strComment)
                         End If
                         intStartIndex = intStartIndex + 1
-                        ' Writing stops as soon as the counter reaches the bound, even if more
-                        ' files were found.
-                        If intStartIndex = intFileCount Then Exit For
                     Next
                     ' The slots left between the counter and the bound are set to empty strings,
                     ' so fewer matches than slots still clear the remainder.
-                    While intStartIndex < intFileCount
-                        strLookupName = resultVariableName
+                    While intStartIndex <= intFileCount
+                        strLookupName = resultVariableName & "_" & intStartIndex.ToString
                         resultVariableIndex = CheckVariableIndex(strLookupName)
                         SetVarRunTimeValue(resultVariableIndex, "", ChartIndex, CellIndex, "")
                         intStartIndex = intStartIndex + 1
