@@ -135,7 +135,7 @@ Partial Module modLogicFunctions
                     If strLogicCell_DBBrowser_UseResultVariable(ChartIndex, Cellindex).ToLower = "yes" Then
                         strLogicCell_DBBrowser_ResultVariable(ChartIndex, Cellindex) = "Failed"
                     End If
-                    If strDBBrowseDatabase_UseCommandAndStatusVariables(CInt(DBInstance)) = "yes" Then
+                    If strDBBrowseDatabase_UseCommandAndStatusVariables(CInt(DBInstance)).ToLower = "yes" Then
                         ' LastErrorMsg receives the full statement and the exception text.
                         SetVarRunTimeValue(CInt(strDBBrowseDatabase_Variable_LastErrorMsg(CInt(DBInstance))), DBReturncode, 0, 0, "")
                     End If
