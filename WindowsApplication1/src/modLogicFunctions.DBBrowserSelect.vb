@@ -152,6 +152,7 @@ Partial Module modLogicFunctions
                     End If
                     myDBBrowserReader.Close()
                 Catch ex As Exception
+                    If myDBBrowserReader IsNot Nothing AndAlso Not myDBBrowserReader.IsClosed Then myDBBrowserReader.Close()
                     Call LogRecord("Error", "Logic Execute DBBrowser Select Error", SelectStr & ex.ToString)
                     debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = "Failed" & vbCrLf & SelectStr & vbCrLf & "Exception-" & ex.ToString
                 End Try
@@ -167,7 +168,11 @@ Partial Module modLogicFunctions
                     myDBBrowserODBCReader.Read()
                     If myDBBrowserODBCReader.HasRows = True Then
                         For ReaderIndex As Integer = 1 To CInt(SelectColumnCtr)
-                            VariableIndexStr = CInt(VariableIndex(ReaderIndex))
+                            If AggregateFcnCount > 0 Then
+                                VariableIndexStr = CInt(strLogicCell_DBBrowser_ResultVariable(ChartIndex, CellIndex))
+                            Else
+                                VariableIndexStr = CInt(VariableIndex(ReaderIndex))
+                            End If
                             Call SetVarRunTimeValue(VariableIndexStr, myDBBrowserODBCReader(ReaderIndex - 1).ToString, ChartIndex, CellIndex, "")
                         Next
                     Else
@@ -178,6 +183,7 @@ Partial Module modLogicFunctions
                     End If
                     myDBBrowserODBCReader.Close()
                 Catch ex As Exception
+                    If myDBBrowserODBCReader IsNot Nothing AndAlso Not myDBBrowserODBCReader.IsClosed Then myDBBrowserODBCReader.Close()
                     Call LogRecord("Error", "Logic Execute DBBrowser Select Error", SelectStr & ex.ToString)
                     debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = "Failed" & vbCrLf & SelectStr & vbCrLf & "Exception-" & ex.ToString
                 End Try
@@ -291,7 +297,7 @@ Partial Module modLogicFunctions
                     Else
                         ArrayReaderCtr = 0
                     End If
-                    Do While myDBBrowserReader.Read = True And ArrayReaderCtr < ArrayLengthIndex And ArrayReaderCtr < (ArrayStopValue + 1)
+                    Do While myDBBrowserReader.Read = True And ArrayReaderCtr < ArrayStopValue
                         ArrayReaderCtr = ArrayReaderCtr + 1
                         For ReaderIndex As Integer = 1 To CInt(SelectColumnCtr)
                             ArrayIndexStr = ArrayReaderCtr
@@ -305,7 +311,7 @@ Partial Module modLogicFunctions
                         Next
                     Loop
                     myDBBrowserReader.Close()
-                    Do While ArrayReaderCtr < ArrayLengthIndex
+                    Do While ArrayReaderCtr < ArrayStopValue
                         ArrayReaderCtr = ArrayReaderCtr + 1
                         For ReaderIndex As Integer = 1 To CInt(SelectColumnCtr)
                             ArrayIndexStr = ArrayReaderCtr
@@ -319,6 +325,7 @@ Partial Module modLogicFunctions
                         Next
                     Loop
                 Catch ex As Exception
+                    If myDBBrowserReader IsNot Nothing AndAlso Not myDBBrowserReader.IsClosed Then myDBBrowserReader.Close()
                     Call LogRecord("Error", "Logic Execute DBBrowser Select Error", ex.ToString)
                     debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = "Failed" & vbCrLf & SelectStr & vbCrLf & "Exception-" & ex.ToString
                 End Try
@@ -336,7 +343,7 @@ Partial Module modLogicFunctions
                     Else
                         ArrayReaderCtr = 0
                     End If
-                    Do While myDBBrowserODBCReader.Read = True And ArrayReaderCtr < ArrayLengthIndex And ArrayReaderCtr < (ArrayStopValue + 1)
+                    Do While myDBBrowserODBCReader.Read = True And ArrayReaderCtr < ArrayStopValue
                         ArrayReaderCtr = ArrayReaderCtr + 1
                         For ReaderIndex As Integer = 1 To CInt(SelectColumnCtr)
                             ArrayIndexStr = ArrayReaderCtr
@@ -350,7 +357,7 @@ Partial Module modLogicFunctions
                         Next
                     Loop
                     myDBBrowserODBCReader.Close()
-                    Do While ArrayReaderCtr < ArrayLengthIndex
+                    Do While ArrayReaderCtr < ArrayStopValue
                         ArrayReaderCtr = ArrayReaderCtr + 1
                         For ReaderIndex As Integer = 1 To CInt(SelectColumnCtr)
                             ArrayIndexStr = ArrayReaderCtr
@@ -364,6 +371,7 @@ Partial Module modLogicFunctions
                         Next
                     Loop
                 Catch ex As Exception
+                    If myDBBrowserODBCReader IsNot Nothing AndAlso Not myDBBrowserODBCReader.IsClosed Then myDBBrowserODBCReader.Close()
                     Call LogRecord("Error", "Logic Execute DBBrowser Select Error", ex.ToString)
                     debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = "Failed" & vbCrLf & SelectStr & vbCrLf & "Exception-" & ex.ToString
                 End Try
