@@ -141,6 +141,7 @@ Partial Module modLogicFunctions
 				'
 				intReturnBirth = myCommand.Parameters("@SP_Result").Value
 			Catch ex As Exception
+				intReturnBirth = -1
 				tmpMessage = "Failed Birth" & vbNewLine
 				tmpMessage = tmpMessage & "PartNumber-" & tmpPartNumber & vbNewLine
 				tmpMessage = tmpMessage & "SerialNumber-" & tmpSN & vbNewLine
@@ -192,6 +193,9 @@ Partial Module modLogicFunctions
 				Else
 					tmpMessage = "Failed to find " & tmpSerial_Full & "for Serial Number array variable"
 					LogRecord("Error", "ExecuteActionBirth", tmpMessage)
+					intReturnBirth = -1
+					tmpString = tmpString & intReturnBirth.ToString
+					Continue For
 				End If
 				Try
 					If myCommand.CommandText <> "Item_Insert" Then myCommand.CommandText = "Item_Insert"
@@ -211,6 +215,7 @@ Partial Module modLogicFunctions
 					'
 					intReturnBirth = myCommand.Parameters("@SP_Result").Value
 				Catch ex As Exception
+					intReturnBirth = -1
 					tmpMessage = "Failed Birth" & vbNewLine
 					tmpMessage = tmpMessage & "PartNumber-" & tmpPartNumber & vbNewLine
 					tmpMessage = tmpMessage & "SerialNumber-" & tmpSN & vbNewLine
