@@ -124,7 +124,7 @@ Partial Module modLogicFunctions
 
                 myCommand.ExecuteNonQuery()
                 ' This flag only records that the procedure ran. A negative @SPStatus is logged
-                ' below but still ends in "Pass" for the set, increment and decrement actions.
+                ' below and ends in a failure status for the set, increment and decrement actions.
                 ActionSuccess = True
                 ResultCode = myCommand.Parameters("@Result").Value
                 SPStatus = myCommand.Parameters("@SPStatus").Value
@@ -134,9 +134,10 @@ Partial Module modLogicFunctions
                 End If
 
             Catch ex As Exception
+                LogRecord("Error", "ExecuteActionLotManagement", ex.ToString)
             End Try
 
-            If ActionSuccess = True Then
+            If ActionSuccess = True And SPStatus >= 0 Then
                 LogRecord("Logic", "LotManagement", StrActionDetails)
                 ' The result and status variable indexes are also converted with CInt outside the
                 ' Try blocks.
@@ -183,9 +184,10 @@ Partial Module modLogicFunctions
                 End If
 
             Catch ex As Exception
+                LogRecord("Error", "ExecuteActionLotManagement", ex.ToString)
             End Try
 
-            If ActionSuccess = True Then
+            If ActionSuccess = True And SPStatus >= 0 Then
                 LogRecord("Logic", "LotManagement", StrActionDetails)
                 SetVarRunTimeValue(CInt(strLogicCell_LotManagement_ResultVariable(ChartIndex, CellIndex)), ResultCode.ToString, ChartIndex, CellIndex, "")
                 SetVarRunTimeValue(CInt(strLogicCell_LotManagement_StatusVariable(ChartIndex, CellIndex)), "Pass", ChartIndex, CellIndex, "")
@@ -228,7 +230,7 @@ Partial Module modLogicFunctions
             End Try
 
 
-            If ActionSuccess = True Then
+            If ActionSuccess = True And SPStatus >= 0 Then
                 LogRecord("Logic", "LotManagement", StrActionDetails)
                 SetVarRunTimeValue(CInt(strLogicCell_LotManagement_ResultVariable(ChartIndex, CellIndex)), ResultCode.ToString, ChartIndex, CellIndex, "")
                 SetVarRunTimeValue(CInt(strLogicCell_LotManagement_StatusVariable(ChartIndex, CellIndex)), "Pass", ChartIndex, CellIndex, "")
