@@ -131,10 +131,11 @@ Partial Module modLogicFunctions
                 myCommand.Parameters("@SP_Result").Size = 20
                 Try
                     myCommand.ExecuteNonQuery()
-                    ' If the call or the CInt conversion throws, result keeps its reset value of
-                    ' 0, and the insert below is still attempted.
+                    ' If the call or the CInt conversion throws, result is set to -1, and the
+                    ' insert below is skipped.
                     result = CInt(myCommand.Parameters("@SP_Result").Value)
                 Catch ex As Exception
+                    result = -1
                     ' Exceptions are logged to the chart detail under TriggerExe, while BOM
                     ' results go under ConsumeMaterial.
                     logMessage = "Consume Material Failed-Code exception" & vbCrLf &
@@ -203,6 +204,7 @@ Partial Module modLogicFunctions
                     ' instead.
                     SetVarRunTimeValue(CInt(strLogicCell_Consume_StatusVariable(ChartIndex, CellIndex)), CStr(result), ChartIndex, CellIndex, "")
                 Catch ex As Exception
+                    result = -1
                     logMessage = "Consume Material Failed-Code exception" & vbCrLf &
                         "Consumed material part number-" & ConsumedPN & vbCrLf &
                         "Consumed material serial number-" & ConsumedSN & vbCrLf &
@@ -269,6 +271,7 @@ Partial Module modLogicFunctions
                     ' chart setup errors.
                     logMessage = "Failed to find " & varIndexName & " for Consumed Material Serial Number array variable"
                     LogRecord("Error", "ExecuteActionConsumeMaterial", logMessage)
+                    Continue For
                 End If
                 ConsumedSN = GetVarRunTimeValue(varIndex, ChartIndex, CellIndex, "")
 
@@ -291,6 +294,7 @@ Partial Module modLogicFunctions
                         myCommand.ExecuteNonQuery()
                         result = CInt(myCommand.Parameters("@SP_Result").Value)
                     Catch ex As Exception
+                        result = -1
                         bomError = ""
                         If result = 1 Then bomError = "Bad station"
                         If result = 2 Then bomError = "Bad Parent Part Number"
