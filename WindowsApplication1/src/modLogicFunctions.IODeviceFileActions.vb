@@ -35,7 +35,7 @@ Partial Module modLogicFunctions
         Next
         'default =0
         If InStr(1, strIO_SlotType(CardIndex, IoSlot), "8 Dig Ins followed by 8 Dig Outs") <> 0 Then
-            If strIORackDisabled(1) <> "yes" Then
+            If strIORackDisabled(1) <> "yes" And strIORackDisabled(CardIndex) <> "yes" Then
                 tcpModbusClient_WriteBufferCurrentCount += 1
                 If ValueToWrite <> "0" And ValueToWrite <> "" Then
                     tcpModbusClient_WriteBuffer(tcpModbusClient_WriteBufferCurrentCount) = 1
@@ -161,7 +161,7 @@ Partial Module modLogicFunctions
             ", prefix from " & strLogicCell_WriteToDevice_Prefix_Type(ChartIndex, CellIndex) & "+" & strLogicCell_WriteToDevice_Prefix(ChartIndex, CellIndex) & "=" & ValuePrefix & _
             ", source from " & strLogicCell_WriteToDevice_Source_Type(ChartIndex, CellIndex) & "+" & strLogicCell_WriteToDevice_Source(ChartIndex, CellIndex) & "=" & ValueSource & _
             ", suffix from " & strLogicCell_WriteToDevice_Suffix_Type(ChartIndex, CellIndex) & "+" & strLogicCell_WriteToDevice_Suffix(ChartIndex, CellIndex) & "=" & ValueSuffix & ", Value written =" & ValueWritten
-        LogRecord("Error", "WriteToDevice", Message)
+        LogRecord("Logic", "WriteToDevice", Message)
     End Sub
     Public Sub ExecuteActionWriteToFile(DeviceValue As String, ChartIndex As Integer, CellIndex As Integer, StationName As String)
         Dim Message As String
@@ -299,6 +299,7 @@ Partial Module modLogicFunctions
             End If
 
             sr.Close()
+            Message = "File Path-" & FilePath & vbNewLine & "Value Read-" & ValueRead
             LogLogicDetail(strLogicName(ChartIndex), ChartIndex, CellIndex.ToString, "ReadFromFile", Message)
             debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = Message
             Exit Sub
@@ -306,6 +307,8 @@ Partial Module modLogicFunctions
             LogRecord("Error", "modLogicFunctions", "ExecuteActionReadFromFile-Error filespec was " & FilePath & ex.ToString)
             LogLogicDetail(strLogicName(ChartIndex), ChartIndex, CellIndex.ToString, "ReadFromFile", "Failed" & vbNewLine & Message & vbNewLine & "Exception-" & ex.ToString)
             debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = "Failed" & vbNewLine & Message & vbNewLine & "Exception-" & ex.ToString
+        Finally
+            If sr IsNot Nothing Then sr.Close()
         End Try
     End Sub
 End Module
