@@ -60,6 +60,7 @@ Partial Module modLogicFunctions
                 startInfo.Arguments = Arguments
             End If
             Dim p As Process = Process.Start(startInfo)
+            If p IsNot Nothing Then p.Dispose()
             tempVar = "File Path-" & FilePath & vbNewLine &
               "Arguments passed-" & Arguments
             LogLogicDetail(strLogicName(ChartIndex), ChartIndex, CStr(CellIndex), "TriggerExe", tempVar)
@@ -114,8 +115,9 @@ Partial Module modLogicFunctions
 
             GUIDestIndex = intCurrentGUIIndex
             Try
-                ScreenChange(CStr(tempVar4))
-                tempVar6 = "Destination screen-" & strGUI_Name(tempVar4) & vbNewLine &
+                If GUISourceIndex = 0 Then Throw New ArgumentException(NewScreenName)
+                ScreenChange(CStr(GUISourceIndex))
+                tempVar6 = "Destination screen-" & strGUI_Name(GUISourceIndex) & vbNewLine &
                   "Original screen-" & strGUI_Name(GUIDestIndex)
                 debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = tempVar6
                 LogLogicDetail(strLogicName(ChartIndex), ChartIndex, CStr(CellIndex), "ScreenContol", tempVar6)
@@ -376,8 +378,8 @@ Partial Module modLogicFunctions
         End If
 
         If strLogicCell_If_Compare_Operator(ChartIndex, CellIndex) = "LogicalOr2Tags" Then
-            tempVar7 = CInt(SourceOneString)
-            tempVar4 = CInt(SourceTwoString)
+            tempVar7 = If(IsNumeric(SourceOneString), CInt(SourceOneString), 0)
+            tempVar4 = If(IsNumeric(SourceTwoString), CInt(SourceTwoString), 0)
             If tempVar7 = 1 Or tempVar4 = 1 Then
                 strLogicCell_If_Passed = True
             Else
@@ -386,8 +388,8 @@ Partial Module modLogicFunctions
         End If
 
         If strLogicCell_If_Compare_Operator(ChartIndex, CellIndex) = "LogicalAnd2Tags" Then
-            tempVar7 = CInt(SourceOneString)
-            tempVar4 = CInt(SourceTwoString)
+            tempVar7 = If(IsNumeric(SourceOneString), CInt(SourceOneString), 0)
+            tempVar4 = If(IsNumeric(SourceTwoString), CInt(SourceTwoString), 0)
             If tempVar7 = 1 And tempVar4 = 1 Then
                 strLogicCell_If_Passed = True
             Else
