@@ -50,6 +50,7 @@ Module modOPCFunctions
                 RetVal = Srv.GetStatus(State)
                 If OPC.HRESULTS.Failed(RetVal) Then
                     strOPC_Server_Status(r) = "Error " & RetVal.ToString & " at GetStatus."
+                    Srv.Disconnect()
                     Srv = Nothing
                     Exit Sub
                 End If
@@ -181,9 +182,9 @@ Module modOPCFunctions
                 ' address updates its variable. Write-group entries (variable index -1) have none.
                 For m = 1 To intOPC_NumberOf_Read_Items
                     If strOPC_Runtime_Read_Item_Address(m) = TempItemID And CInt(strOPC_Runtime_Read_Item_VariableIndex(m)) > 0 Then
-                        SetVarRunTimeValue(CInt(strOPC_Runtime_Read_Item_VariableIndex(m)), TempValue.ToString, 0, 0, "DataChangeHandler for OPC")
+                        SetVarRunTimeValue(CInt(strOPC_Runtime_Read_Item_VariableIndex(m)), Convert.ToString(TempValue), 0, 0, "DataChangeHandler for OPC")
                         'Log the OPC value change for timestamp reasons.
-                        LogRecord("OPC", "DataChangeHandler", "OPC Changed value-tag " & strVarName(CInt(strOPC_Runtime_Read_Item_VariableIndex(m))) & "=" & TempValue.ToString)
+                        LogRecord("OPC", "DataChangeHandler", "OPC Changed value-tag " & strVarName(CInt(strOPC_Runtime_Read_Item_VariableIndex(m))) & "=" & Convert.ToString(TempValue))
                     End If
                 Next m
             End If
