@@ -187,7 +187,7 @@ Partial Module modReadInConfig
         ' After a flag line and the group count, each PLC group takes four lines: name,
         ' description, device name and refresh rate.
         fileReader = New System.IO.StreamReader("c:\plantwatchconfig\pwPLCGroups.txt")
-        strOPCEnabled = fileReader.ReadLine()
+        strTempLine = fileReader.ReadLine()
         strTempLine = fileReader.ReadLine()
         intTemp = CInt(strTempLine)
         intCurrentNumberOfPLCGroups = 0
@@ -197,11 +197,13 @@ Partial Module modReadInConfig
             strPLC_Group_Description(intCurrentNumberOfPLCGroups) = fileReader.ReadLine()
             strPLC_Group_Device_Name(intCurrentNumberOfPLCGroups) = fileReader.ReadLine()
             strPLC_Group_Refreshrate(intCurrentNumberOfPLCGroups) = fileReader.ReadLine()
+            For j = 1 To intCurrentNumberOfPLCDevices
+                If strPLC_Device(j) = strPLC_Group_Device_Name(intCurrentNumberOfPLCGroups) Then strPLC_Group_Device_Index(intCurrentNumberOfPLCGroups) = j
+            Next
             intDataFound = 0
             For j = 1 To intCurrentNumberOfPLCDevices
                 If strPLC_Device_Group_Name(j) = strPLC_Group_Name(intCurrentNumberOfPLCGroups) Then
                     intDataFound = 1
-                    strPLC_Group_Device_Index(intCurrentNumberOfPLCGroups) = j
                     Exit For
                 End If
             Next
@@ -209,7 +211,6 @@ Partial Module modReadInConfig
                 intPLC_NumberOf_PLCGroups = intPLC_NumberOf_PLCGroups + 1
                 strPLC_Device_Group_Name(intPLC_NumberOf_PLCGroups) = strPLC_Group_Name(intCurrentNumberOfPLCGroups)
                 strPLC_Device_Description(intPLC_NumberOf_PLCGroups) = strPLC_Group_Device_Description(intCurrentNumberOfPLCGroups)
-                strPLC_Group_Device_Index(intPLC_NumberOf_PLCGroups) = intCurrentNumberOfPLCDevices
             End If
         Next
         fileReader.Close()
@@ -1415,13 +1416,15 @@ Partial Module modReadInConfig
                     strLogicCell_DBBrowser_AssociatedLogicCell(CurrentNumberOfDBBrowsers) = CStr(j)
                     strLogicCell_DBBrowser_DatabaseConnection(intCurrentNumberOfLogics, j) = fileReader.ReadLine()
                     strLogicCell_DBBrowser_Database(intCurrentNumberOfLogics, j) = fileReader.ReadLine()
-                    ' Only the first three DB browser databases are matched by name. A connection
-                    ' naming the fourth or a later database sets no index here. If two of the
-                    ' first three share a name, the later check wins. The databases file is read
+                    ' Every configured DB browser database is matched by name. If two share a
+                    ' name, the later check wins. The databases file is read
                     ' earlier, so these names are already loaded.
                     If strLogicCell_DBBrowser_DatabaseConnection(intCurrentNumberOfLogics, j) = strDBBrowseDatabase_Name(1) Then intLogicCell_DBBrowser_DatabaseIndex(intCurrentNumberOfLogics, j) = 1
                     If strLogicCell_DBBrowser_DatabaseConnection(intCurrentNumberOfLogics, j) = strDBBrowseDatabase_Name(2) Then intLogicCell_DBBrowser_DatabaseIndex(intCurrentNumberOfLogics, j) = 2
                     If strLogicCell_DBBrowser_DatabaseConnection(intCurrentNumberOfLogics, j) = strDBBrowseDatabase_Name(3) Then intLogicCell_DBBrowser_DatabaseIndex(intCurrentNumberOfLogics, j) = 3
+                    For k = 4 To intCurrentNumberOfDBBrowserDatabases
+                        If strLogicCell_DBBrowser_DatabaseConnection(intCurrentNumberOfLogics, j) = strDBBrowseDatabase_Name(k) Then intLogicCell_DBBrowser_DatabaseIndex(intCurrentNumberOfLogics, j) = k
+                    Next
                     strLogicCell_DBBrowser_Table(intCurrentNumberOfLogics, j) = fileReader.ReadLine()
                     strLogicCell_DBBrowser_Command(intCurrentNumberOfLogics, j) = fileReader.ReadLine()
                     strLogicCell_DBBrowser_ArraysAreUsed(intCurrentNumberOfLogics, j) = fileReader.ReadLine()
@@ -1471,6 +1474,9 @@ Partial Module modReadInConfig
                     If strLogicCell_StoredProcedure_DatabaseConnection(intCurrentNumberOfLogics, j) = strDBBrowseDatabase_Name(1) Then intLogicCell_StoredProcedure_DatabaseIndex(intCurrentNumberOfLogics, j) = 1
                     If strLogicCell_StoredProcedure_DatabaseConnection(intCurrentNumberOfLogics, j) = strDBBrowseDatabase_Name(2) Then intLogicCell_StoredProcedure_DatabaseIndex(intCurrentNumberOfLogics, j) = 2
                     If strLogicCell_StoredProcedure_DatabaseConnection(intCurrentNumberOfLogics, j) = strDBBrowseDatabase_Name(3) Then intLogicCell_StoredProcedure_DatabaseIndex(intCurrentNumberOfLogics, j) = 3
+                    For k = 4 To intCurrentNumberOfDBBrowserDatabases
+                        If strLogicCell_StoredProcedure_DatabaseConnection(intCurrentNumberOfLogics, j) = strDBBrowseDatabase_Name(k) Then intLogicCell_StoredProcedure_DatabaseIndex(intCurrentNumberOfLogics, j) = k
+                    Next
                     strLogicCell_StoredProcedure_Name(intCurrentNumberOfLogics, j) = fileReader.ReadLine()
                     strLogicCell_StoredProcedure_NumberOfInputs(intCurrentNumberOfLogics, j) = fileReader.ReadLine()
                     strLogicCell_StoredProcedure_NumberOfResults(intCurrentNumberOfLogics, j) = fileReader.ReadLine()
