@@ -1415,7 +1415,7 @@ Friend Module modVariables
     Public strGUI_BackGroundColor(MaxCount_GUI) As String
 
     'GUI button definitions
-    Public intGUI_NumberOf_Used_Buttons(50) As Integer
+    Public intGUI_NumberOf_Used_Buttons(MaxCount_GUI) As Integer
     ''' <summary>
     ''' Button arrays are 61 screens by 51 buttons, 3,111 entries each.
     ''' </summary>
