@@ -346,8 +346,9 @@ Friend Class dlgChangeCellType
 
     Private Sub lstType_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstType.MouseClick
 
-        ' The selected index selects the icon because both lists share the same order.
-        pbIconImage.Image = iconImages.Images(lstType.SelectedIndex)
+        ' The selected index selects the icon because both lists share the same order; it is -1
+        ' when no item is selected.
+        If lstType.SelectedIndex >= 0 Then pbIconImage.Image = iconImages.Images(lstType.SelectedIndex)
     End Sub
 
     Private Sub lstType_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstType.SelectedValueChanged

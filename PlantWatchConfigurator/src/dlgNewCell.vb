@@ -227,10 +227,6 @@ Friend Class dlgNewCell
         rtvalA = SearchForActionCellType(strX)
 
 
-        okClicked = True
-        cancelCLicked = Not okClicked
-
-
         ' The third row is cell indexes 21 to 30. The check reads the shared
         ' intCurrentLogicCellIndex, not this dialog's cellIndex, so both must refer to the same
         ' cell. On refusal the dialog stays open and nothing is written.
@@ -244,6 +240,9 @@ Friend Class dlgNewCell
 
             End If
         End If
+
+        okClicked = True
+        cancelCLicked = Not okClicked
 		
 		
 		
