@@ -182,6 +182,7 @@ Friend Class dlgBirthCell
         cboPartProducerVariable.Items.Clear()
         cboPartProducerConstant.Items.Clear()
         cboSerialNumberVariable.Items.Clear()
+        cboLotQuantityVariable.Items.Clear()
         txtArrayStartConstant.Text = ""
         cboArrayStartVariable.Items.Clear()
         cboArrayLengthVariable.Items.Clear()

@@ -415,7 +415,7 @@ Friend Class dlgCollectDataPointCell
         Me.optSerialNumberDevice.Checked = False
         Me.optSerialNumberVariable.Checked = False
         Me.optValueArrayVariable.Checked = True
-        If intCurrentNumberOfVars > 0 Then
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             ' The scan runs over the user count plus the system count in the same 1-based arrays.
             ' For example, 10 user and 4 system variables give indices 1 to 14.
             For intloop = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars

@@ -230,6 +230,10 @@ Friend Class dlgConsumeMaterialCell
 		cboParentPartNumberVariable.Items.Clear()
 		cboParentSerialNumberVariable.Items.Clear()
 		cboStatusVariable.Items.Clear()
+		cboArrayStartVariable.Items.Clear()
+		cboArrayLengthVariable.Items.Clear()
+		cboConsumedMaterialPartNumberConstant.Items.Clear()
+		cboParentPartNumberConstant.Items.Clear()
 		
 		' Owner drawing means the DrawItem handlers below must render every item. Without them the
 		' lists would show no text.
@@ -242,7 +246,7 @@ Friend Class dlgConsumeMaterialCell
 		cboStatusVariable.DrawMode = DrawMode.OwnerDrawVariable
 		
 		' add the variables to the apropriate vars listboxes
-		If intCurrentNumberOfVars > 0 Then
+		If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
 			Dim intItemCounter As Short
 			For intItemCounter = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars Step 1
 				' add the variables to the apropriate components
@@ -265,8 +269,6 @@ Friend Class dlgConsumeMaterialCell
 			Next 
 		End If
 		
-		' The part number constant combo boxes are not cleared above, so each LoadData call adds
-		' the names again.
 		If intCurrentNumberOfPartnumbers > 0 Then
 			For intItemCount = 1 To intCurrentNumberOfPartnumbers Step 1
 				cboConsumedMaterialPartNumberConstant.Items.Add(strPartnumberName(intItemCount))

@@ -317,9 +317,8 @@ Friend Class dlgDBBrowserCell
         cboResult.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
         cboArrayStartVariable.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
         cboArrayLengthVariable.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
-        If intCurrentNumberOfVars > 0 Then
-            ' Variables of type "Array" are left out of all three lists. System variables are
-            ' listed only when at least one user variable exists.
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
+            ' Variables of type "Array" are left out of all three lists.
             For I = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
                 If strVarType(I) <> "Array" Then
                     cboResult.Items.Add(strVarName(I))

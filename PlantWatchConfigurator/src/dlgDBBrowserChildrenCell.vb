@@ -359,9 +359,8 @@ Friend Class dlgDBBrowserChildrenCell
 
             lblRowIndex(k).Text = CStr(k)
 
-            ' The variable list covers user and system variables counted together. It stays empty
-            ' when there are no user variables, even if system variables exist.
-            If intCurrentNumberOfVars > 0 Then
+            ' The variable list covers user and system variables counted together.
+            If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
                 UpperBound = intCurrentNumberOfVars + intCurrentNumberOfSystemVars
                 For j = 1 To UpperBound
                     ' In array mode only Array variables are offered; otherwise only non-array

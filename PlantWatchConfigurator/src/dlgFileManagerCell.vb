@@ -327,9 +327,7 @@ Friend Class dlgFileManagerCell
 
         Dim intCounter As Short
 
-        ' If there are no user variables, the system variables are not listed either, even when
-        ' some exist.
-        If intCurrentNumberOfVars > 0 Then
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             ' Variable numbering starts at 1 and covers user and system variables together. For
             ' example, 5 user and 3 system variables give 1 to 8. The sum must fit in a Short, or
             ' CShort throws.

@@ -141,6 +141,8 @@ Friend Class dlgIfCell
         'load up variables into comboboxes
         cboSourceVariable.Items.Clear()
         cboComparedToVariable.Items.Clear()
+        cboContainsStartpositionVariable.Items.Clear()
+        cboContainsInstancecountVariable.Items.Clear()
         cboCompareOperator.Items.Clear()
         ' Indexes run from 1 over the user variables and then the system variables. Array
         ' variables are left out because they are not offered as a single value here.

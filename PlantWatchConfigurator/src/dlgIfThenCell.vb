@@ -204,13 +204,14 @@ Friend Class dlgIfThenCell
 		SetDefaultValues()
 		cboSourceVariable.Items.Clear()
 		cboComparedToVariable.Items.Clear()
+		cboResultSourceVariable.Items.Clear()
+		cboResultOutputVariable.Items.Clear()
 		cboCompareOperator.Items.Clear()
 		cboResultOperator.Items.Clear()
 
-		' The list is filled only when there is at least one user variable. It then covers user
-		' and system variables together, from 1 to their sum; for example 5 user and 3 system
-		' variables give indices 1 to 8.
-		If intCurrentNumberOfVars > 0 Then
+		' The list covers user and system variables together, from 1 to their sum; for example 5
+		' user and 3 system variables give indices 1 to 8.
+		If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
 			intEndIndex = intCurrentNumberOfVars + intCurrentNumberOfSystemVars
 			For i = 1 To intEndIndex
 				' Array variables are left out of every variable list.

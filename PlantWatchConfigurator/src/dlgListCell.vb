@@ -81,7 +81,7 @@ Friend Class dlgListCell
         cboDefaultValueVariable.Items.Clear()
         cboArrayVariable.Items.Clear()
         cboOutputVariable.Items.Clear()
-        If intCurrentNumberOfVars > 0 Then
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             ' The list itself is an Array variable; the other fields take single values.
             For i = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
                 If strVarType(i) = "Array" Then

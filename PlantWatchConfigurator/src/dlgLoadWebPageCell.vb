@@ -111,9 +111,8 @@ Friend Class dlgLoadWebPageCell
 		cboArgument.Items.Clear()
 		cboResult.Items.Clear()
 
-		' System variables are listed only when at least one user variable exists. Array variables
-		' are left out of both lists.
-		If intCurrentNumberOfVars > 0 Then
+		' Array variables are left out of both lists.
+		If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
 			'Step through the variable list and add all valid variables to the arguments list
 
 			For w = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars

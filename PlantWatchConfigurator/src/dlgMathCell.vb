@@ -66,7 +66,7 @@ Friend Class dlgMathCell
             ' For ClearArrayVariable, this non-array list is replaced by the array list below. For
             ' the other non-array operators it is built again further down with the same result.
             cboOutputVariable.Items.Clear()
-            If intCurrentNumberOfVars > 0 Then
+            If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
                 For OutputVariableIndex = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
                     If strVarType(OutputVariableIndex) <> "Array" Then
                         cboOutputVariable.Items.Add(strVarName(OutputVariableIndex))
@@ -103,7 +103,7 @@ Friend Class dlgMathCell
             'keep the array variable list when "SetArrayVariableToValue" is selected
             If cboOperator.Text <> "SetArrayVariableToValue" Then
                 cboOutputVariable.Items.Clear()
-                If intCurrentNumberOfVars > 0 Then
+                If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
                     For OutputVariableIndex = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
                         If strVarType(OutputVariableIndex) <> "Array" Then
                             cboOutputVariable.Items.Add(strVarName(OutputVariableIndex))
@@ -271,7 +271,7 @@ Friend Class dlgMathCell
         ' character, spelling included.
         cboOperator.Items.Clear()
 
-        If intCurrentNumberOfVars > 0 Then
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             For VarListIndex = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
                 If strVarType(VarListIndex) <> "Array" Then
                     cboSourceVariable.Items.Add(strVarName(VarListIndex))

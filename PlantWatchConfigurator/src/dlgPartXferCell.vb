@@ -67,7 +67,7 @@ Friend Class dlgPartXferCell
         For Each cbo As ComboBox In lists
             cbo.DrawMode = DrawMode.OwnerDrawVariable
             cbo.Items.Clear()
-            If intCurrentNumberOfVars > 0 Then
+            If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
                 For i = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
                     If strVarType(i) <> "Array" Then cbo.Items.Add(strVarName(i))
                 Next i

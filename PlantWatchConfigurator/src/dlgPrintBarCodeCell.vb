@@ -383,9 +383,8 @@ Friend Class dlgPrintBarCodeCell
 		cboFieldType.Items.Add("Code 39")
 		cboFieldType.Items.Add("Box")
 		
-		' System variables are listed only when there is at least one user variable. Array
-		' variables are never offered as a source.
-		If intCurrentNumberOfVars > 0 Then
+		' User and system variables are listed. Array variables are never offered as a source.
+		If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
 			For i = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
 				If strVarType(i) <> "Array" Then
 					cboSource.Items.Add(strVarName(i))

@@ -51,10 +51,9 @@ Public Class dlgPrintNetworkCell
                 cboPrinter.Items.Add(strNetworkPrinter_Name(X))
             Next
         End If
-        If intCurrentNumberOfVars > 0 Then
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             ' System variables follow the user variables in the same arrays, so one loop covers
-            ' both, e.g. 5 user plus 3 system gives indexes 1 to 8. They are listed only when at
-            ' least one user variable exists. Array variables are left out.
+            ' both, e.g. 5 user plus 3 system gives indexes 1 to 8. Array variables are left out.
             C = intCurrentNumberOfVars + intCurrentNumberOfSystemVars
             For X = 1 To C
                 If strVarType(X) <> "Array" Then cboSource.Items.Add(strVarName(X))

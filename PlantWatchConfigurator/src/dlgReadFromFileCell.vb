@@ -240,9 +240,8 @@ Partial Friend Class dlgReadFromFileCell
         cboFileSpecFileExtensionVariable.Items.Clear()
 
         ' The list covers user variables followed by system variables, indexed from 1. For
-        ' example, 10 user and 5 system variables give indexes 1 to 15. With no user variables, no
-        ' lists are filled, even when system variables exist.
-        If modDeclaration.intCurrentNumberOfVars > 0 Then
+        ' example, 10 user and 5 system variables give indexes 1 to 15.
+        If modDeclaration.intCurrentNumberOfVars + modDeclaration.intCurrentNumberOfSystemVars > 0 Then
             intMaxVariables = modDeclaration.intCurrentNumberOfVars + modDeclaration.intCurrentNumberOfSystemVars
             For i = 1 To intMaxVariables
                 ' Array variables never feed the path, name or extension lists. The result list
@@ -403,7 +402,7 @@ Partial Friend Class dlgReadFromFileCell
 
         ' Uses the same range as LoadData. The sum of user and system variable counts is the last
         ' index, starting from 1.
-        If modDeclaration.intCurrentNumberOfVars > 0 Then
+        If modDeclaration.intCurrentNumberOfVars + modDeclaration.intCurrentNumberOfSystemVars > 0 Then
             intMaxVariables = modDeclaration.intCurrentNumberOfVars + modDeclaration.intCurrentNumberOfSystemVars
             For i = 1 To intMaxVariables
                 If modDeclaration.strVarType(i) = "Array" Then

@@ -211,9 +211,9 @@ Friend Class dlgStoredProcedureCell
 		
 		Call SetDefaultValues()
 		
-		' The loop covers user and system variables, but it runs only when at least one user
-		' variable exists. Array variables never appear in the status or variable lists.
-		If intCurrentNumberOfVars > 0 Then
+		' The loop covers user and system variables. Array variables never appear in the status or
+		' variable lists.
+		If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
 			For i = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
 				If strVarType(i) <> "Array" Then
 					cboStatus.Items.Add(strVarName(i))

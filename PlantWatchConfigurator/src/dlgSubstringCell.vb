@@ -169,9 +169,8 @@ Friend Class dlgSubstringCell
         cboStartCharVariable.Items.Clear()
         cboLengthVariable.Items.Clear()
 
-        If intCurrentNumberOfVars > 0 Then
-            ' The loop runs only when user variables exist, and then also covers the system
-            ' variables counted after them.
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
+            ' The loop covers the user variables and the system variables counted after them.
             For i = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
                 ' Array variables are left out of all four lists.
                 If strVarType(i) <> "Array" Then

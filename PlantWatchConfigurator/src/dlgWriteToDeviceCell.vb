@@ -210,9 +210,7 @@ Friend Class dlgWriteToDeviceCell
 		cboDestDevice.Items.Clear()
 		
 		'---fill the forms combo boxes with variable values
-		If intCurrentNumberOfVars > 0 Then
-			' The upper bound counts system variables, but the guard checks only user variables,
-			' so system variables are listed only when at least one user variable exists.
+		If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
 			For intFillCounter = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
 				' Array variables are left out of all three lists.
 				If strVarType(intFillCounter) <> "Array" Then

@@ -311,10 +311,9 @@ Friend Class dlgWriteToIOCell
 
         ' *******************************************************************************************
         ' Load the Source Info (Variables)
-        If intCurrentNumberOfVars > 0 Then
+        If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
             ' System variables follow the user variables in the same arrays, so one range covers
-            ' both. When there are no user variables, system variables are not listed either.
-            ' Array variables are left out.
+            ' both. Array variables are left out.
             For i = 1 To CShort(intCurrentNumberOfVars + intCurrentNumberOfSystemVars)
                 ' Make this combobox only hold non-array variables
                 If strVarType(i) <> "Array" Then

@@ -197,10 +197,9 @@ Friend Class dlgWriteToOPCCell
 		'INITIALIZE
 		txtServerDesc.Text = ""
 		
-		If intCurrentNumberOfVars > 0 Then
-			' System variables follow the user variables in the same 1-based arrays. They are
-			' listed only when at least one user variable exists. Arrays are left out, so all
-			' three lists always hold the same names.
+		If intCurrentNumberOfVars + intCurrentNumberOfSystemVars > 0 Then
+			' System variables follow the user variables in the same 1-based arrays. Arrays are
+			' left out, so all three lists always hold the same names.
 			For intCount = 1 To intCurrentNumberOfVars + intCurrentNumberOfSystemVars
 				
 				'ONLY LOAD VARIABLE (NOT ARRAYS)
