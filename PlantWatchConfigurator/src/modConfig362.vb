@@ -22,6 +22,11 @@ Partial Module modConfig362
         Dim k As Integer
         Dim g As Integer
         Dim h As Integer
+        Dim temp_entityname As String = strEntityName(intCurrentEntityIndex)
+        Dim temp_locationname As String = strLocationName(intCurrentLocationIndex)
+        Dim temp_plantname As String = strPlantName(intCurrentPlantIndex)
+        Dim temp_linename As String = strLineName(intCurrentLineIndex)
+        Dim temp_stationname As String = strStationName(intCurrentStationIndex)
 
         Dim Entityname As String = "c:\PlantWatchConfig\pwEntity.txt"
         ' Set before the reader opens, so the error message names the file in progress even
@@ -117,12 +122,6 @@ Partial Module modConfig362
         Loop
         file.Close()
 
-
-        Dim temp_entityname As String
-        Dim temp_locationname As String
-        Dim temp_plantname As String
-        Dim temp_linename As String
-        Dim temp_stationname As String
 
         For i = 0 To intCurrentNumberOfEntitys
             If strEntityName(i) = temp_entityname Then
@@ -276,9 +275,9 @@ Partial Module modConfig362
         Loop
         file.Close()
 
+        Entityname = "c:\PlantWatchConfig\pwServerConnections.txt"
         If Dir(Entityname, vbNormal) <> "" Then
 
-            Entityname = "c:\PlantWatchConfig\pwServerConnections.txt"
             ReadInConfig_DebugData = "Opening " & Entityname
             file = New System.IO.StreamReader(Entityname)
 
@@ -292,9 +291,9 @@ Partial Module modConfig362
         End If
 
 
+        Entityname = "c:\PlantWatchConfig\pwDebugLoggingSetup.txt"
         If Dir(Entityname, vbNormal) <> "" Then
 
-            Entityname = "c:\PlantWatchConfig\pwDebugLoggingSetup.txt"
             ReadInConfig_DebugData = "Opening " & Entityname
             file = New System.IO.StreamReader(Entityname)
 
@@ -360,9 +359,9 @@ Partial Module modConfig362
         Next
         file.Close()
 
+        Entityname = "c:\PlantWatchConfig\pwScreenDefaults.txt"
         If Dir(Entityname, vbNormal) <> "" Then
 
-            Entityname = "c:\PlantWatchConfig\pwScreenDefaults.txt"
             ReadInConfig_DebugData = "Opening " & Entityname
             file = New System.IO.StreamReader(Entityname)
 
@@ -1021,14 +1020,13 @@ Partial Module modConfig362
                 End If
 
 
-                If CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics)) Then
-                    MsgBox("Duplicate Logic Chart Name: {" & strLogicName(intCurrentNumberOfLogics) & "}")
-                    intCurrentNumberOfLogics = intCurrentNumberOfLogics - 1
-
-                End If
-
-
             Next
+
+            If CheckForDuplicateLogicChartOnLoad(intCurrentNumberOfLogics, strLogicName(intCurrentNumberOfLogics)) Then
+                MsgBox("Duplicate Logic Chart Name: {" & strLogicName(intCurrentNumberOfLogics) & "}")
+                intCurrentNumberOfLogics = intCurrentNumberOfLogics - 1
+
+            End If
 
 
             line = file.ReadLine
@@ -1780,7 +1778,7 @@ Partial Module modConfig362
 PROC_ERR:
         Dim Discard As Boolean = True
         MsgBox("Error on load of configuration = " & ReadInConfig_DebugData)
-        file.Close()
+        If file IsNot Nothing Then file.Close()
 
 
     End Sub

@@ -26,11 +26,11 @@ Partial Module modFunctions
         Dim temp As Integer
         Dim LayerNum As Integer
 
-        Dim PossibleEntityName As String
-        Dim PossibleLocationName As String
-        Dim PossiblePlantName As String
-        Dim PossibleLineName As String
-        Dim PossibleStationName As String
+        Dim PossibleEntityName As String = strEntityName(intCurrentEntityIndex)
+        Dim PossibleLocationName As String = strLocationName(intCurrentLocationIndex)
+        Dim PossiblePlantName As String = strPlantName(intCurrentPlantIndex)
+        Dim PossibleLineName As String = strLineName(intCurrentLineIndex)
+        Dim PossibleStationName As String = strStationName(intCurrentStationIndex)
 
         FileLocation = "c:\PlantWatchConfig\pwEntity.txt"
         ' Set before the file is opened, so an error while opening or reading reports this file.

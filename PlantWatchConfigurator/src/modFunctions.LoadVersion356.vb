@@ -35,11 +35,11 @@ Partial Module modFunctions
         Dim FileName As String
         Dim LoadString As String
         Dim I As Integer
-        Dim CurrentEntity As String
-        Dim CurrentLocation As String
-        Dim CurrentPlant As String
-        Dim CurrentLine As String
-        Dim CurrentStation As String
+        Dim CurrentEntity As String = strEntityName(intCurrentEntityIndex)
+        Dim CurrentLocation As String = strLocationName(intCurrentLocationIndex)
+        Dim CurrentPlant As String = strPlantName(intCurrentPlantIndex)
+        Dim CurrentLine As String = strLineName(intCurrentLineIndex)
+        Dim CurrentStation As String = strStationName(intCurrentStationIndex)
         FileName = "c:\PlantWatchConfig\pwEntity.txt"
         ReadInConfig_DebugData = "Opening " & FileName
         ' This file is required. If it is missing, the constructor throws and the handler ends the

@@ -20,11 +20,11 @@ Partial Module modFunctions
         Dim LoadFileName As String
         Dim DataString As String
         Dim OPCFound As Integer
-        Dim FoundEntityNum As String
-        Dim FoundLocationNum As String
-        Dim FoundPlantNum As String
-        Dim FoundLineNum As String
-        Dim FoundStationNum As String
+        Dim FoundEntityNum As String = strEntityName(intCurrentEntityIndex)
+        Dim FoundLocationNum As String = strLocationName(intCurrentLocationIndex)
+        Dim FoundPlantNum As String = strPlantName(intCurrentPlantIndex)
+        Dim FoundLineNum As String = strLineName(intCurrentLineIndex)
+        Dim FoundStationNum As String = strStationName(intCurrentStationIndex)
         Dim NumberOfUsedSecurityLevels As Integer
         Dim Temp As String
         Dim objReader As StreamReader

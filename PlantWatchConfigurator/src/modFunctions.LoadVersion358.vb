@@ -18,6 +18,11 @@ Partial Module modFunctions
 
         Dim FileName As String
         Dim strTemp As String
+        Dim strEntityNameSaved As String = strEntityName(intCurrentEntityIndex)
+        Dim strLocationNameSaved As String = strLocationName(intCurrentLocationIndex)
+        Dim strPlantNameSaved As String = strPlantName(intCurrentPlantIndex)
+        Dim strLineNameSaved As String = strLineName(intCurrentLineIndex)
+        Dim strStationNameSaved As String = strStationName(intCurrentStationIndex)
 
         Dim intCounter As Integer
         Dim intCounter2 As Integer
@@ -129,31 +134,31 @@ Partial Module modFunctions
 
         'Set current Entity, LocationPlant, Line and station indexes
         For intCounter = 0 To intCurrentNumberOfEntitys
-            If strEntityName(intCounter) = strTemp Then
+            If strEntityName(intCounter) = strEntityNameSaved Then
                 intCurrentEntityIndex = intCounter
                 Exit For
             End If
         Next
         For intCounter = 0 To intCurrentNumberOfLocations
-            If strLocationName(intCounter) = strTemp Then
+            If strLocationName(intCounter) = strLocationNameSaved Then
                 intCurrentLocationIndex = intCounter
                 Exit For
             End If
         Next
         For intCounter = 0 To intCurrentNumberOfPlants
-            If strPlantName(intCounter) = strTemp Then
+            If strPlantName(intCounter) = strPlantNameSaved Then
                 intCurrentPlantIndex = intCounter
                 Exit For
             End If
         Next
         For intCounter = 0 To intCurrentNumberOfLines
-            If strLineName(intCounter) = strTemp Then
+            If strLineName(intCounter) = strLineNameSaved Then
                 intCurrentLineIndex = intCounter
                 Exit For
             End If
         Next
         For intCounter = 0 To intCurrentNumberOfStations
-            If strStationName(intCounter) = strTemp Then
+            If strStationName(intCounter) = strStationNameSaved Then
                 intCurrentStationIndex = intCounter
                 Exit For
             End If

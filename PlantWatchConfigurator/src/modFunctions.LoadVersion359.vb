@@ -21,11 +21,11 @@ Partial Module modFunctions
         Dim w As Integer
         Dim y As Integer
         Dim strTempString As String
-        Dim ParseLOCATION_Entity As String
-        Dim ParseLOCATION_Location As String
-        Dim ParseLOCATION_Plant As String
-        Dim ParseLOCATION_Line As String
-        Dim ParseLOCATION_Station As String
+        Dim ParseLOCATION_Entity As String = strEntityName(intCurrentEntityIndex)
+        Dim ParseLOCATION_Location As String = strLocationName(intCurrentLocationIndex)
+        Dim ParseLOCATION_Plant As String = strPlantName(intCurrentPlantIndex)
+        Dim ParseLOCATION_Line As String = strLineName(intCurrentLineIndex)
+        Dim ParseLOCATION_Station As String = strStationName(intCurrentStationIndex)
         ' Any failure, such as a missing required file, a non-numeric count, or a record past the
         ' end of an array, jumps to ErrHandler. Files read before the failure stay loaded, and
         ' later ones keep whatever values they held before.

@@ -26,11 +26,11 @@ Partial Module modFunctions
         Dim strFileReadingLine As String
         Dim c, b, a As Integer
         Dim fileexists As String
-        Dim strSelectedEntityName As String
-        Dim strSelectedLocationName As String
-        Dim strSelectedPlantName As String
-        Dim strSelectedLineName As String
-        Dim strSelectedStationName As String
+        Dim strSelectedEntityName As String = strEntityName(intCurrentEntityIndex)
+        Dim strSelectedLocationName As String = strLocationName(intCurrentLocationIndex)
+        Dim strSelectedPlantName As String = strPlantName(intCurrentPlantIndex)
+        Dim strSelectedLineName As String = strLineName(intCurrentLineIndex)
+        Dim strSelectedStationName As String = strStationName(intCurrentStationIndex)
 
         strFileSpec = "c:\PlantWatchConfig\pwEntity.txt"
         ' Set before the file is opened, so that an exception while opening or reading names this
@@ -1086,8 +1086,8 @@ Partial Module modFunctions
             strDBB_Database_StatusVariable(intCurrentNumberOfDBBDatabases) = dbbdatabase_reader.ReadLine
             strDBB_Database_LastErrorMsgVariable(intCurrentNumberOfDBBDatabases) = dbbdatabase_reader.ReadLine
             If strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "" Then
+                strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "NativeSQL"
             End If
-            strDBB_Database_SQLorODBCType(intCurrentNumberOfDBBDatabases) = "NativeSQL"
             strFileReadingLine = dbbdatabase_reader.ReadLine
 
         Loop
@@ -1385,7 +1385,7 @@ errorhandler:
         general2 = True
         ' The message names the file that was last being opened, not the exact line that failed.
         MsgBox("Error on load of configuration = " & ReadInConfig_DebugData)
-        dbbdatabase_reader.Close()
+        If dbbdatabase_reader IsNot Nothing Then dbbdatabase_reader.Close()
 
 
     End Sub

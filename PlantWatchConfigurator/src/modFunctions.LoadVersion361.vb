@@ -23,11 +23,11 @@ Partial Module modFunctions
 
         Dim TmpStr As String
         Dim strFileName As String
-        Dim strCurrentEntityName As String
-        Dim strCurrentLocationName As String
-        Dim strCurrentPlantName As String
-        Dim strCurrentLineName As String
-        Dim strCurrentStationName As String
+        Dim strCurrentEntityName As String = strEntityName(intCurrentEntityIndex)
+        Dim strCurrentLocationName As String = strLocationName(intCurrentLocationIndex)
+        Dim strCurrentPlantName As String = strPlantName(intCurrentPlantIndex)
+        Dim strCurrentLineName As String = strLineName(intCurrentLineIndex)
+        Dim strCurrentStationName As String = strStationName(intCurrentStationIndex)
         Dim c As Integer
         Dim d As Integer
         Dim e As Integer
