@@ -96,15 +96,16 @@ Public Class uclVariableEditor
 
         If cboType.Text = "Array" Then
             If IsNumeric(txtArrayLength.Text) Then
-                ' Length is checked as numeric before CShort is applied to it.
-                ErrCodeNewArray = ArrayVar_CheckIfNewArrayVarExceedsMaxVariableCount(CShort(txtArrayLength.Text))
+                ' Length is checked as numeric before it is rounded; a length over the limit below is
+                ' passed as 1000, which the limit check then refuses.
+                ErrCodeNewArray = ArrayVar_CheckIfNewArrayVarExceedsMaxVariableCount(Math.Min(Math.Round(CDbl(txtArrayLength.Text)), 1000))
             Else
                 MsgBox("Array Length must be numeric")
                 Exit Sub
             End If
             If IsNumeric(txtArrayLength.Text) Then
                 ' 999 is accepted; 1000 is rejected.
-                If CShort(txtArrayLength.Text) > 999 Then
+                If Math.Round(CDbl(txtArrayLength.Text)) > 999 Then
                     MsgBox("Array length exceeds the limit of 999")
                     Exit Sub
                 End If
