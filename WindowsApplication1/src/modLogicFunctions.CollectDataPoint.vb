@@ -117,9 +117,10 @@ Partial Module modLogicFunctions
                 If varIndex > 0 Then 'let's make sure the variable is defined
                     strName2 = modGeneralFunctions.GetVarRunTimeValue(varIndex, ChartIndex, CellIndex, "")
                 Else
-                    ' The insert below still runs, using the name last held.
+                    ' The missing element is skipped, so no insert runs for it.
                     strLogData = "Failed to find " & strVarName & "for Name array variable"
                     modGeneralFunctions.LogRecord("Error", "ExecuteActionCollectDataPoint", strLogData)
+                    Continue For
                 End If
             End If
             For nLoopIndex = iPNarrayStart To iPNarrayEnd
@@ -130,9 +131,10 @@ Partial Module modLogicFunctions
                     If varIndex > 0 Then 'let's make sure the variable is defined
                         strValue2 = modGeneralFunctions.GetVarRunTimeValue(varIndex, ChartIndex, CellIndex, "")
                     Else
-                        ' The insert below still runs, using the value last held.
+                        ' The missing element is skipped, so no insert runs for it.
                         strLogData = "Failed to find " & strVarName & "for Value array variable"
                         modGeneralFunctions.LogRecord("Error", "ExecuteActionCollectDataPoint", strLogData)
+                        Continue For
                     End If
                 End If
 

@@ -90,6 +90,7 @@ Partial Module modLogicFunctions
                 ' catch the same way as a failed call.
                 intResult = CInt(myCommand.Parameters("@SP_Result").Value)
             Catch ex As Exception
+                intResult = -1
                 strActivity = "Exception Error - Unconsumed:PN=" + strUnconsumedMaterial_PartNumber + ", SN=" + strUnconsumedMaterial_SerialNumber
                 strActivity = strActivity + "Parent:PN=" + strUnconsumedMaterial_Parent_PartNumber + ", SN=" + strUnconsumedMaterial_Parent_SerialNumber
                 strActivity = strActivity + ", Error="
@@ -128,6 +129,7 @@ Partial Module modLogicFunctions
                 myCommand.ExecuteNonQuery()
                 intResult = CInt(myCommand.Parameters("@SP_Result").Value)
             Catch ex As Exception
+                intResult = -1
                 strActivity = "Exception Error - Unconsumed:PN=" + strUnconsumedMaterial_PartNumber + ", SN=" + strUnconsumedMaterial_SerialNumber
                 strActivity = strActivity + "Parent:PN=" + strUnconsumedMaterial_Parent_PartNumber + ", SN=" + strUnconsumedMaterial_Parent_SerialNumber
                 strActivity = strActivity + ", Error="
@@ -323,6 +325,7 @@ Partial Module modLogicFunctions
                     ' the permission check.
                     iResult = CInt(myCommand.Parameters("@SP_Result").Value)
                 Catch ex As Exception
+                    iResult = -1
                     strActivity = "Exception Error - PN=" + strPartXfer_PartNumber + ", SN=" + strPartXfer_SerialNumber
                     strActivity = strActivity + ", Error="
                     LogRecord("Error", "ActionPartXfer", "Failed-Exception, " + strActivity)
