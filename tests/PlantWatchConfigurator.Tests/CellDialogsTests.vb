@@ -312,4 +312,62 @@ Public Class CellDialogsTests
         dlg.optSourceTypeConstant.Checked = True : dlg.cboSourceConstant.Text = strGUI_Name(1)
         OkAndReload(dlg, dlg.cmdOk, {"ChangeScreen", "Constant", strGUI_Name(1)}, "ScreenControl_Action", "ScreenControl_Source_Type", "ScreenControl_Source")
     End Sub
+
+    <Fact>
+    Public Sub MathCell_ClearStartAboveShortRange_IsRefusedWithAMessage()
+        intCurrentNumberOfVars += 1 : strVarName(intCurrentNumberOfVars) = "Buffer" : strVarType(intCurrentNumberOfVars) = "Array" : strVarArrayLength(intCurrentNumberOfVars) = "5"
+        AddSystemVariables()
+        Dim dlg As dlgMathCell = Open("Math")
+        dlg.cboOperator.Text = "ClearArrayVariable"
+        dlg.optSourceTypeConstant.Checked = True : dlg.cboOutputVariable.Text = "Buffer"
+        dlg.txtClearStartIndex.Text = "40000" : dlg.txtClearLength.Text = "1"
+        Assert.Contains("Clear Start", RunAndCloseMessage(Sub() Click(dlg.cmdOK)))
+        Assert.False(dlg.IsDisposed)
+        dlg.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DBBrowserCell_ArrayStartAboveShortRange_IsRefusedWithAMessage()
+        intCurrentNumberOfDBBDatabases = 1 : strDBB_Database_Name(1) = "Plant"
+        strDBB_Database_ConnectionString(1) = "Server=127.0.0.1,1;Database=Plant;User ID=pw;Password=pw;Connect Timeout=2"
+        Dim dlg As dlgDBBrowserCell = Nothing
+        RunAndCloseMessage(Sub() dlg = Open("DBBrowser"))
+        dlg.cboTableNames.Text = "Orders" : dlg.cboCommand.Text = "Select"
+        dlg.optTagIndexingUsed.Checked = True
+        dlg.optArrayStartConstant.Checked = True : dlg.txtArrayStartConstant.Text = "40000"
+        dlg.optArrayLengthConstant.Checked = True : dlg.txtArrayLengthConstant.Text = "1"
+        Assert.Contains("Array Start", RunAndCloseMessage(Sub() Click(dlg.cmdNext)))
+        Assert.False(dlg.IsDisposed)
+        dlg.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NewCell_ClickOnTheTypeListWithNothingSelected_KeepsTheDialogUsable()
+        Dim dlg As dlgNewCell = Open("Split")
+        Assert.Equal(-1, dlg.lstType.SelectedIndex)
+        dlg.lstType.GetType().GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dlg.lstType, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Assert.Null(dlg.pbIconImage.Image)
+        dlg.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LoadWebPageCell_BlankUrlRefusedThenCancelled_KeepsTheStoredCell()
+        Dim dlg As dlgLoadWebPageCell = Open("LoadWebPage")
+        strLogicCell_LoadWebPage_Name(1, 2) = "http://localhost/report" : strLogicCell_LoadWebPage_Argument_Type(1, 2) = "None"
+        dlg.LoadData()
+        dlg.txtWebURL.Text = ""
+        dlg.optArgumentTypeConstant.Checked = True : dlg.txtArgument.Text = "x"
+        Assert.Contains("Web URL", RunAndCloseMessage(Sub() Click(dlg.cmdOk)))
+        Click(dlg.cmdCancel)
+        Kept({"http://localhost/report", "None"}, "LoadWebPage_Name", "LoadWebPage_Argument_Type")
+    End Sub
+
+    <Fact>
+    Public Sub IfCell_NoUserVariables_ListsTheSystemVariables()
+        intCurrentNumberOfVars = 0
+        AddSystemVariables()
+        Dim dlg As dlgIfCell = Open("If")
+        Assert.Contains("Date", dlg.cboSourceVariable.Items.Cast(Of String))
+        dlg.Close()
+    End Sub
 End Class

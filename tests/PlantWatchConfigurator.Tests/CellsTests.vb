@@ -306,4 +306,60 @@ Public Class CellsTests
         Assert.Equal(all, x.xrFlexGrid.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Visible))
         x.Close()
     End Sub
+
+    <Fact>
+    Public Sub StoredProcedureCell_WithSixInputs_OkChecksAndSavesTheRowsShown()
+        intCurrentNumberOfDBBDatabases = 1 : strDBB_Database_Name(1) = "Plant"
+        PutCell("StoredProcedure")
+        Dim dlg As dlgStoredProcedureCell = ChartEditorCell().ChooseActionForm()
+        dlg.Show()
+        dlg.cboDatabaseConnection.Text = "Plant"
+        dlg.txtName.Text = "GetOrder"
+        dlg.cboNumberOfInputs.Text = "6"
+        For r As Short = 1 To 5
+            dlg.txtInputName(r).Text = "in" & r : dlg.cboInputDataSourceType(r).Text = "Constant" : dlg.txtInputConstantSource(r).Text = CStr(r) : dlg.cboInputDataType(r).Text = "Numeric"
+        Next
+        dlg.cboStatus.Text = "Greeting"
+        Assert.Equal("", ClickAndCloseMessage(dlg.cmdOK))
+        Assert.True(dlg.IsDisposed)
+        Assert.Equal("in5", strLogicCell_StoredProcedureChild_Input_Name(CInt(strLogicCell_StoredProcedure_ChildIndex(1, 2)), 5))
+    End Sub
+
+    <Fact>
+    Public Sub PrintBarcodeCell_PagingToAFieldWithNoSource_ShowsAndSavesItsDefault()
+        PutCell("PrintBarcode", "strLogicCell_PrintBarcode_NumberOfFields", "2")
+        intCurrentNumberOfPrintBarCodes = 1
+        strLogicCell_PrintBarcode_ChildIndex(1, 2) = "1"
+        strLogicCell_PrintBarcodeChild_FieldType(1, 1) = "Text"
+        strLogicCell_PrintBarcodeChild_SourceType(1, 1) = "Variable"
+        strLogicCell_PrintBarcodeChild_Source(1, 1) = "Greeting"
+        Dim dlg As dlgPrintBarCodeCell = ChartEditorCell().ChooseActionForm()
+        dlg.Show()
+        Assert.True(dlg.optSourceTypeVariable.Checked)
+        dlg.CheckForChangedIndexes()   ' what the housekeeping timer does: the field count takes effect
+        Click(dlg.cmdPageDown)
+        Assert.Equal("2", dlg.lblCurrentFieldIndex.Text)
+        Assert.True(dlg.optSourceTypeConstant.Checked)
+        Assert.Equal("", dlg.cboSource.Text)
+        Click(dlg.cmdOk)
+        Assert.Equal({"Constant", ""}, {strLogicCell_PrintBarcodeChild_SourceType(1, 2), strLogicCell_PrintBarcodeChild_Source(1, 2)})
+        Assert.Equal("Variable", strLogicCell_PrintBarcodeChild_SourceType(1, 1))
+    End Sub
+
+    <Fact>
+    Public Sub WriteToPLCCell_StoredAsConstant_OkAgainKeepsTheCell()
+        intCurrentNumberOf_PLC_Devices = 1 : strPLC_Device(1) = "PLC1"
+        intCurrentNumberOfVars += 1 : strVarName(intCurrentNumberOfVars) = "Speed" : strVarType(intCurrentNumberOfVars) = "PLC Tag" : strVarPLCItemAddress(intCurrentNumberOfVars) = "N7:0"
+        AddSystemVariables()
+        PutCell("ActionWriteToPLC", "strLogicCell_WriteToPLC_Data_Type", "Constant", "strLogicCell_WriteToPLC_Data", "5", "strLogicCell_WriteToPLC_DeviceName", "PLC1",
+                "strLogicCell_WriteToPLC_ItemAddress", "N7:0", "strLogicCell_WriteToPLC_VarIndex", CStr(intCurrentNumberOfVars))
+        Dim dlg As dlgWriteToPLCCell = ChartEditorCell().ChooseActionForm()
+        dlg.Show()
+        Assert.True(dlg.plcDataTypeConstant.Checked)
+        dlg.txtConstantValue.Text = "7"
+        Assert.Equal("", ClickAndCloseMessage(dlg.cmdOk))
+        Assert.True(dlg.IsDisposed)
+        Assert.Equal({"Constant", "7", "N7:0", CStr(intCurrentNumberOfVars)}, {strLogicCell_WriteToPLC_Data_Type(1, 2), strLogicCell_WriteToPLC_Data(1, 2),
+                     strLogicCell_WriteToPLC_ItemAddress(1, 2), strLogicCell_WriteToPLC_VarIndex(1, 2)})
+    End Sub
 End Class

@@ -67,4 +67,58 @@ Public Class CoreLoadSaveTests
         Return cfg
     End Function
 
+    <Fact>
+    Public Sub SaveAllConfig363_KeepsTheResultsOfAStoredProcedureWithoutInputs()
+        UseSampleConfig()
+        LoadAllConfig()
+        strLogicCellType(1, 2) = "StoredProcedure" : strLogicCellName(1, 2) = "GetOrder"
+        strLogicCell_StoredProcedure_NumberOfInputs(1, 2) = "0" : strLogicCell_StoredProcedure_NumberOfResults(1, 2) = "1"
+        intCurrentNumberOfStoredProcedures += 1
+        Dim child As Integer = intCurrentNumberOfStoredProcedures
+        strLogicCell_StoredProcedure_ChildIndex(1, 2) = CStr(child)
+        strLogicCell_StoredProcedureChild_Result_Name(child, 1) = "OrderNo"
+        strLogicCell_StoredProcedureChild_Result_DataType(child, 1) = "Numeric"
+        strLogicCell_StoredProcedureChild_Result_Variable(child, 1) = "Greeting"
+        SaveAllConfig363()
+
+        Assert.Equal("", RunAndCloseMessage(Sub() LoadAllConfig()))
+        child = CInt(strLogicCell_StoredProcedure_ChildIndex(1, 2))
+        Assert.Equal({"OrderNo", "Numeric", "Greeting"}, {strLogicCell_StoredProcedureChild_Result_Name(child, 1),
+                     strLogicCell_StoredProcedureChild_Result_DataType(child, 1), strLogicCell_StoredProcedureChild_Result_Variable(child, 1)})
+        Assert.Equal({"GetOrder", "", "SetGreeting"}, {strLogicCellName(1, 2), strLogicCellType(1, 3), strLogicName(intCurrentNumberOfLogics)})
+    End Sub
+
+    <Fact>
+    Public Sub LoadAllConfig_SkipsAbsentOptionalFiles_AndReadsTheFilesAfterThem()
+        Dim cfg As String = UseSampleConfig()
+        For Each f In {"pwServerConnections.txt", "pwDebugLoggingSetup.txt", "pwScreenDefaults.txt"}
+            File.Delete(Path.Combine(cfg, f))
+        Next
+        intCurrentNumberOfLogics = 0 : intCurrentNumberOfDevices = 0
+        Assert.False(ShowsMessageBox(Sub() LoadAllConfig()))
+        Assert.Equal({1, 1}, {intCurrentNumberOfLogics, intCurrentNumberOfDevices})
+        Assert.Equal("SetGreeting", strLogicName(1))
+    End Sub
+
+    <Fact>
+    Public Sub LoadAllConfig_DropsADuplicateChart_AndLeavesTheChartBeforeItWhole()
+        Dim cfg As String = UseSampleConfig()
+        Dim logic As String() = File.ReadAllLines(Path.Combine(cfg, "pwLogic.txt"))
+        ' The sample chart's header and its Math cell (cell 1), placed at mathAt; every other cell empty.
+        Dim chart = Function(name As String, mathAt As Integer) {name}.Concat(logic.Skip(1).Take(6)).Concat(
+            Enumerable.Range(1, 30).SelectMany(Function(c) If(c = mathAt, {"Cell" & c}.Concat(logic.Skip(8).Take(15)), {"Cell" & c, "", "", ""})))
+        File.WriteAllLines(Path.Combine(cfg, "pwLogic.txt"), chart("SetGreeting", 1).Concat(chart("Second", 0)).Concat(chart("SetGreeting", 2)))
+        Assert.True(ShowsMessageBox(Sub() LoadAllConfig()))
+        Assert.Equal(2, intCurrentNumberOfLogics)
+        Assert.Equal({"SetGreeting", "Math", "Second", "", ""},
+                     {strLogicName(1), strLogicCellType(1, 1), strLogicName(2), strLogicCellType(2, 1), strLogicCellType(2, 2)})
+    End Sub
+
+    <Fact>
+    Public Sub LoadAllConfig_WithoutTheEntityFile_ReportsTheError()
+        Dim cfg As String = UseSampleConfig()
+        File.Delete(Path.Combine(cfg, "pwEntity.txt"))
+        Assert.True(ShowsMessageBox(Sub() LoadAllConfig()))
+    End Sub
+
 End Class

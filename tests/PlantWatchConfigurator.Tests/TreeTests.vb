@@ -266,4 +266,34 @@ Public Class TreeTests
         Assert.Equal({"no", "yes"}, {strNetworkClient_Enabled, strTraceabilityEnabled})
     End Sub
 
+    <Fact>
+    Public Sub Variables_DeleteIsRefusedForTheVariableAMathCellWrites()
+        ' The sample chart's Math cell sets Greeting; its array index is a constant.
+        ClickNode(Node("Variables", "Greeting"))
+        Assert.True(ShowsMessageBox(Sub() Click(Main.UclVariableEditor.cmdDelete)))
+        Assert.Equal("Greeting", strVarName(1))
+        Assert.Contains("Greeting", ChildTexts(Node("Variables")))
+    End Sub
+
+    <Fact>
+    Public Sub LogicCharts_MoveUpKeepsEachStoredProcedureCellWithItsOwnRecord()
+        intCurrentNumberOfStations = 1 : strStationName(1) = "Station1" : intCurrentStationIndex = 1
+        strLogicCellType(1, 2) = "StoredProcedure" : strLogicCell_StoredProcedure_NumberOfInputs(1, 2) = "0" : strLogicCell_StoredProcedure_NumberOfResults(1, 2) = "1"
+        intCurrentNumberOfStoredProcedures = 1 : strLogicCell_StoredProcedure_ChildIndex(1, 2) = "1" : strLogicCell_StoredProcedure_AssociatedLogicChart(1) = " 1"
+        ClickNode(Node("Devices", "Tick1s"))
+        ClickNode(Node("Devices", "Tick1s"), rightButton:=True)
+        Main.DeleteCopyRenameMoveOrReorderLogicChartToolStripMenuItem.PerformClick()
+        With Main.UclCpyRenReorderLCharts
+            .lstName.SelectedIndex = 0 : Click(.cmdCopy)
+            .lstName.SelectedIndex = 0 : Click(.cmdRename)
+            .txtRenameNewName.Text = "SetGreetingB" : Click(.cmdConfirmNewName)
+            .lstName.SelectedIndex = 1 : Click(.cmdMoveUp)
+            Assert.Equal({"SetGreeting", "SetGreetingB"}, .lstName.Items.Cast(Of String))
+            Click(.cmdExit)
+        End With
+        ' The copy (record 2) is now chart 1 and the original (record 1) chart 2; each record points back at its chart.
+        Assert.Equal({2, 1}, {CInt(strLogicCell_StoredProcedure_ChildIndex(1, 2)), CInt(strLogicCell_StoredProcedure_ChildIndex(2, 2))})
+        Assert.Equal({1, 2}, {CInt(strLogicCell_StoredProcedure_AssociatedLogicChart(2)), CInt(strLogicCell_StoredProcedure_AssociatedLogicChart(1))})
+    End Sub
+
 End Class
