@@ -114,4 +114,81 @@ Public Class CellsLogicTests
         Assert.True(WaitFor(Function() File.Exists(ran) AndAlso File.ReadAllText(ran) = "lot" & vbLf, 5))
     End Sub
 
+    ''' <summary>LogicalOr2Tags takes an empty value as not set: the other tag's 1 passes the cell and the chart goes on.</summary>
+    <Fact>
+    Public Sub IfLogicalOrTakesAnEmptyTagAsNotSet()
+        ReadChart({"Alarm1", "Alarm2", "Either"}, "OrTags",
+            {"1", "AnyAlarm", "", "If", "Variable", "Alarm1", "LogicalOr2Tags", "", "", "Variable", "Alarm2"},
+            {"2", "Raise", "", "Math", "Constant", "raised", "", "", "Constant", "", "SetVariableToValue", "Either", "Constant", "0", "", ""})
+        Ui(Sub()
+               SetVarRunTimeValue(GetVariableIndex("Alarm1"), "", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Alarm2"), "1", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Either"), "-", 0, 0)
+           End Sub)
+
+        Run("OrTags", "")
+
+        Assert.Equal("raised", VarValue("Either"))
+    End Sub
+
+    ''' <summary>A Dir with one result variable writes its status: Pass when a file matches, Fail when none does.</summary>
+    <Fact>
+    Public Sub FileManagerDirWritesItsStatus()
+        ReadChart({"Found", "DirStatus"}, "Dir",
+            {"1", "Find", "", "FileManager", "Constant", "c:/PlantWatchTemp/", "Constant", "dirjob", "Constant", "", "Constant", "", "Constant", "", "Constant", "",
+                "Dir", "*.csv", "DirStatus", "Variable", "Found", "Constant", "1", "Constant", "1"})
+        Dim folder As String = Path.Combine("c:", "PlantWatchTemp", "dirjob")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(Path.Combine(folder, "lot42.csv"), "42")
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("DirStatus"), "Fail", 0, 0))
+
+        Run("Dir", "")
+        Assert.Equal("Pass", VarValue("DirStatus"))
+        Assert.EndsWith("lot42.csv", VarValue("Found"))
+
+        File.Delete(Path.Combine(folder, "lot42.csv"))
+        Run("Dir", "")
+        Assert.Equal("Fail", VarValue("DirStatus"))
+    End Sub
+
+    ''' <summary>A Dir into an array fills the slots from the start for the length, and clears the slots that no file fills.</summary>
+    <Fact>
+    Public Sub FileManagerDirToAnArrayFillsItsSlots()
+        ReadChart({"Files", "Files_1", "Files_2", "Files_3", "DirCount"}, "DirArray",
+            {"1", "Find", "", "FileManager", "Constant", "c:/PlantWatchTemp/", "Constant", "dirarray", "Constant", "", "Constant", "", "Constant", "", "Constant", "",
+                "Dir", "*.csv", "DirCount", "Array", "Files", "Constant", "1", "Constant", "2"})
+        Dim folder As String = Path.Combine("c:", "PlantWatchTemp", "dirarray")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Directory.CreateDirectory(folder)
+        For Each f In {"a.csv", "b.csv", "c.csv"}
+            File.WriteAllText(Path.Combine(folder, f), f)
+        Next
+        Ui(Sub()
+               For Each v In {"Files", "Files_1", "Files_2", "Files_3"}
+                   SetVarRunTimeValue(GetVariableIndex(v), "-", 0, 0)
+               Next
+           End Sub)
+
+        Run("DirArray", "")
+        Assert.Equal({"-", "-"}, {VarValue("Files"), VarValue("Files_3")})
+        Assert.Equal({True, True}, {VarValue("Files_1").EndsWith(".csv"), VarValue("Files_2").EndsWith(".csv")})
+        Assert.Equal("3", VarValue("DirCount"))
+
+        File.Delete(Path.Combine(folder, "b.csv")) : File.Delete(Path.Combine(folder, "c.csv"))
+        Run("DirArray", "")
+        Assert.Equal({"a.csv", ""}, {Path.GetFileName(VarValue("Files_1")), VarValue("Files_2")})
+    End Sub
+
+    ''' <summary>ChangeScreen to a name that no screen has keeps the current screen.</summary>
+    <Fact>
+    Public Sub ChangeScreenToAnUnknownNameKeepsTheScreen()
+        ReadChart({}, "Goto", {"1", "Go", "", "ScreenControl", "ChangeScreen", "Constant", "Nowhere"})
+        Ui(Sub() ScreenChange("1"))
+
+        Run("Goto", "")
+
+        Assert.Equal("Main", Ui(Function() strGUI_Name(intCurrentGUIIndex)))
+    End Sub
+
 End Class

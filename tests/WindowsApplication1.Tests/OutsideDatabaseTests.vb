@@ -125,4 +125,20 @@ Public Class OutsideDatabaseTests
         WaitFor(Function() VarValue("QtyRead") = "9", 5)
         Assert.Equal("9", VarValue("QtyRead"))
     End Sub
+
+    ''' <summary>An array select from index 3 for 2 of 3 rows (a table of its own) fills Arr_3 and Arr_4 with the first two, and no element outside them.</summary>
+    <Fact>
+    Public Sub ArraySelectFromAStartAboveOneFillsItsElements()
+        Sql("CREATE TABLE IF NOT EXISTS lots (lot integer)", "DELETE FROM lots", "INSERT INTO lots VALUES (1), (2), (3)")
+        For Each v In {"Arr", "Arr_1", "Arr_2", "Arr_3", "Arr_4", "Arr_5"}
+            OutsideConfig.Lines(cfg, "pwVariable.txt", True, v, "", "Local", "0", "", "", "", "", "", "", "", "", "")
+        Next
+        Dim selectLots As String() = Cell("Select", {"True", "Constant", "3", "Constant", "2", "False", ""}, {"Arr", "lot", "Numeric", "", "", ""}, {"", "", "", "", "", "ORDER BY lot"})
+        selectLots(3) = "lots"
+        OutsideConfig.Chart(cfg, "Lots", selectLots)
+        Start(Odbc)
+
+        Assert.True(WaitFor(Function() VarValue("Arr_4") = "2", 5))
+        Assert.Equal({"0", "0", "1", "2", "0"}, {VarValue("Arr_1"), VarValue("Arr_2"), VarValue("Arr_3"), VarValue("Arr_4"), VarValue("Arr_5")})
+    End Sub
 End Class

@@ -249,4 +249,74 @@ Public Class RuntimeStartTests
                Next
            End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Reads a fresh copy of the sample, changed by the step, and returns what the reading gave;
+    ''' then reads the runtime's own configuration back in, as Begin does.
+    ''' </summary>
+    Private Shared Function ReadInSampleConfig(Of T)(ByVal change As Action(Of String), ByVal result As Func(Of T)) As T
+        Dim runtimeFolder As String = Environment.CurrentDirectory
+        change(SampleConfig.UseSampleConfig())
+        Try
+            Return Ui(Function()
+                          MainForm.tmrMainLoop.Enabled = False
+                          ReadInConfig()
+                          Return result()
+                      End Function)
+        Finally
+            Environment.CurrentDirectory = runtimeFolder
+            Ui(Sub()
+                   ReadInConfig()
+                   MainForm.ShowScreen()
+               End Sub)
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub ReadInConfig_ADbBrowserCellNamingTheFourthDatabaseGetsItsIndex()
+        Dim index As Integer = ReadInSampleConfig(
+            Sub(cfg)
+                Dim databases As New List(Of String) From {"4"}
+                For i As Integer = 1 To 4
+                    databases.AddRange({"DB" & i.ToString, "", "", "30", "ODBC", "select 1", "60", "No", "no", "", "", "", ""})
+                Next
+                File.WriteAllLines(Path.Combine(cfg, "pwDBBDatabase.txt"), databases)
+                OutsideConfig.Chart(cfg, "Lookup", {"DBBrowser", "DB4", "plantwatch", "parts", "Select", "False", "", "", "", "", "False", "", "0"})
+            End Sub,
+            Function() intLogicCell_DBBrowser_DatabaseIndex(GetLogicIndex("Lookup", 1, 1), 1))
+        Assert.Equal(4, index)
+    End Sub
+
+    <Fact>
+    Public Sub ReadInConfig_ReadsFiftyOneScreens()
+        Dim lastScreen As String = ReadInSampleConfig(
+            Sub(cfg)
+                Dim gui As New List(Of String) From {"Main", "Screens, count is next line", "51"}
+                For s As Integer = 1 To 51
+                    gui.AddRange({If(s = 1, "Main", "Screen" & s.ToString), "", "Gray"})
+                    For Each section In {"Buttons", "Labels", "Inputs", "Images", "Listboxes", "Dropdowns", "WebPages"}
+                        gui.AddRange({section & ", count is next line", "0"})
+                    Next
+                Next
+                File.WriteAllLines(Path.Combine(cfg, "pwGui.txt"), gui)
+            End Sub,
+            Function() strGUI_Name(intCurrentNumberOfGUIs))
+        Assert.Equal("Screen51", lastScreen)
+    End Sub
+
+    <Fact>
+    Public Sub LiveMonitor_ACellNumberBeyondTheIntegerRangeWatchesCellOne()
+        Dim monitor As frmLiveMonitor = Ui(Function() New frmLiveMonitor())
+        Try
+            Ui(Sub()
+                   monitor.Show()
+                   monitor.txtCellNumberToWatch.Text = "5"
+                   monitor.txtCellNumberToWatch.Text = "99999999999"
+               End Sub)
+            Assert.Equal(1, debugLiveMonitor_SelectedCell)
+            Assert.Equal("1", Ui(Function() monitor.txtCellNumberToWatch.Text))
+        Finally
+            Ui(Sub() monitor.Close())
+        End Try
+    End Sub
 End Class
