@@ -39,9 +39,6 @@ namespace PWUIEditorApplication
 			
 			// debug mode end
 			
-			string screenSizeWidth = "";
-			string screenSizeHeight = "";
-			string screenSizeFinal = "";
 			//preload configuration for System, GUI, Variables, and fonts
 			PWV5SystemReader systemReader = new PWV5SystemReader();
 			systemReader.LoadConfig(PWConfig.currentLocation + @"\" + "pwsystem.txt");
@@ -59,12 +56,6 @@ namespace PWUIEditorApplication
 				screenDefaultReader.LoadConfig(PWConfig.currentLocation + @"\" + "pwScreenDefaults.txt");
 				PWSecurityLevelReader securityReader = new PWSecurityLevelReader();
 				securityReader.LoadConfig(PWConfig.currentLocation + @"\" + "pwSecurityLevels.txt");
-				
-				// These copies are read only after the readers have run, so they hold the loaded
-				// values.
-				screenSizeWidth = PWConfig.screenResolutionWidth;
-				screenSizeHeight = PWConfig.screenResolutionHeight;
-				screenSizeFinal = PWConfig.FullScreenResolution;
 				
 				Application.Run(new MainForm());
 			}
