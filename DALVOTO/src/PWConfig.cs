@@ -105,7 +105,6 @@ namespace DALVOTO {
         public List<String> getVariableNamesNotArray() {
 
             var i = 0;
-            var j = 0;
             var name = "";
             var var = getVariableNames();
             var out1 = new List<String>();
