@@ -28,10 +28,9 @@ namespace DALVOTO.IO
                 string tmp_length = ReadText();
                 variable.PLCItem = ReadText();
                 variable.PLCIDataType = ReadText();
-                // These three fields are read and kept, with no meaning assigned here.
-                variable.Unknown1 = ReadText();
-                variable.Unknown2 = ReadText();
-                variable.Unknown3 = ReadText();
+                variable.IORack = ReadText();
+                variable.IOSlot = ReadText();
+                variable.IOInput = ReadText();
                                                 
                 pwConfig.AddVariable(variable);
                 if (PWConfig.debug) System.Console.WriteLine("Line:   {0} PWConfig.AddVariable [{1}] ", Line, variable.Name);

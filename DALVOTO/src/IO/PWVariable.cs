@@ -47,8 +47,8 @@ namespace DALVOTO.IO
         /// </summary>
         public string PLCIDataType { get; set; }
 
-        public string Unknown1 { get; set; }
-        public string Unknown2 { get; set; }
-        public string Unknown3 { get; set; }
+        public string IORack { get; set; }
+        public string IOSlot { get; set; }
+        public string IOInput { get; set; }
     }
 }
