@@ -324,15 +324,15 @@ namespace DALVOTO.IO
                     if (chgBtn.ScreenName == "")
                     {
                         sRc = "You must select a ScreenName";
-                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
-                        MainForm.ValidateConfigErrorCode_ItemType = "Change Screen"; ;
+                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
+                        MainForm.ValidateConfigErrorCode_ItemType = "Change Screen";
                     }
                 }
                 else
                 {
                     sRc = "You must select a ScreenName";
-                    MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
-                    MainForm.ValidateConfigErrorCode_ItemType = "Change Screen"; ;
+                    MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
+                    MainForm.ValidateConfigErrorCode_ItemType = "Change Screen";
                 }
             }
 
@@ -345,14 +345,14 @@ namespace DALVOTO.IO
                     if (logBtn.LogicChart == "")
                     {
                         sRc = "You must select a Logic Chart";
-                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
+                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
                         MainForm.ValidateConfigErrorCode_ItemType = "Execute Logic";
                     }
                 }
                 else
                 {
                     sRc = "You must select a Logic Chart";
-                    MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Execute Logic";
                 }
 
@@ -369,7 +369,7 @@ namespace DALVOTO.IO
                     else
                     {
                         sRc = "You must select a Constant Value";
-                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
+                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
                         MainForm.ValidateConfigErrorCode_ItemType = "Execute Logic";
                     }
                 }
@@ -381,7 +381,7 @@ namespace DALVOTO.IO
                         if (logBtn.Variable == "")
                         {
                             sRc = "You must select a Variable";
-                            MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
+                            MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
                             MainForm.ValidateConfigErrorCode_ItemType = "Execute Logic";
                         }
                     }
@@ -405,14 +405,14 @@ namespace DALVOTO.IO
                     {
                         sRc = "You must select a Variable";
                         MainForm.ValidateConfigErrorCode_ItemType = "Set Variable";
-                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
+                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
                     }
                 }
                 else
                 {
                     sRc = "You must select a Variable";
                     MainForm.ValidateConfigErrorCode_ItemType = "Set Variable";
-                    MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
                 }
 
                 if (setBtn.Value != null)
@@ -421,14 +421,14 @@ namespace DALVOTO.IO
                     {
                         sRc = "You must select a Value";
                         MainForm.ValidateConfigErrorCode_ItemType = "Set Variable";
-                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
+                        MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
                     }
                 }
                 else
                 {
                     sRc = "You must select a Value";
                     MainForm.ValidateConfigErrorCode_ItemType = "Set Variable";
-                    MainForm.ValidateConfigErrorCode_Item = btn.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = btn.control.Name;
                 }
             }
 
@@ -451,14 +451,14 @@ namespace DALVOTO.IO
                     if (lbl.Text == "")
                     {
                         sRc = "You must enter some Text";
-                        MainForm.ValidateConfigErrorCode_Item = lbl.control.Name.ToString();
+                        MainForm.ValidateConfigErrorCode_Item = lbl.control.Name;
                         MainForm.ValidateConfigErrorCode_ItemType = "Output Text";
                     }
                 }
                 else
                 {
                     sRc = "You must enter some Text";
-                    MainForm.ValidateConfigErrorCode_Item = lbl.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = lbl.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Output Text";
                 }
             }
@@ -469,14 +469,14 @@ namespace DALVOTO.IO
                     if (lbl.Variable == "")
                     {
                         sRc = "You must select a Variable";
-                        MainForm.ValidateConfigErrorCode_Item = lbl.control.Name.ToString();
+                        MainForm.ValidateConfigErrorCode_Item = lbl.control.Name;
                         MainForm.ValidateConfigErrorCode_ItemType = "Output Text";
                     }
                 }
                 else
                 {
                     sRc = "You must select a Variable";
-                    MainForm.ValidateConfigErrorCode_Item = lbl.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = lbl.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Output Text";
                 }
             }
@@ -494,14 +494,14 @@ namespace DALVOTO.IO
                 if (tbx.Variable == "")
                 {
                     sRc = "You must select a Variable";
-                    MainForm.ValidateConfigErrorCode_Item = tbx.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = tbx.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Input Text";
                 }
             }
             else
             {
                 sRc = "You must select a Variable";
-                MainForm.ValidateConfigErrorCode_Item = tbx.control.Name.ToString();
+                MainForm.ValidateConfigErrorCode_Item = tbx.control.Name;
                 MainForm.ValidateConfigErrorCode_ItemType = "Input Text";
             }
 
@@ -518,7 +518,7 @@ namespace DALVOTO.IO
                 if (vlist.Variable == "")
                 {
                     sRc = "You must select a array type Variable";
-                    MainForm.ValidateConfigErrorCode_Item = vlist.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = vlist.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Variable List";
                 }
             }
@@ -532,14 +532,14 @@ namespace DALVOTO.IO
                 if (vlist.OutputVariable == "")
                 {
                     sRc = "You must select a Output Variable";
-                    MainForm.ValidateConfigErrorCode_Item = vlist.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = vlist.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Variable List";
                 }
             }
             else
             {
                 sRc = "You must select a Output Variable";
-                MainForm.ValidateConfigErrorCode_Item = vlist.control.Name.ToString();
+                MainForm.ValidateConfigErrorCode_Item = vlist.control.Name;
                 MainForm.ValidateConfigErrorCode_ItemType = "Variable List";
             }
 
@@ -558,14 +558,14 @@ namespace DALVOTO.IO
                 if (ddown.Variable == "")
                 {
                     sRc = "You must select a array type Variable";
-                    MainForm.ValidateConfigErrorCode_Item = ddown.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = ddown.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Drop Down";
                 }
             }
             else
             {
                 sRc = "You must select a array type Variable";
-                MainForm.ValidateConfigErrorCode_Item = ddown.control.Name.ToString();
+                MainForm.ValidateConfigErrorCode_Item = ddown.control.Name;
                 MainForm.ValidateConfigErrorCode_ItemType = "Drop Down";
             }
 
@@ -574,14 +574,14 @@ namespace DALVOTO.IO
                 if (ddown.OutputVariable == "")
                 {
                     sRc = "You must select a Output Variable";
-                    MainForm.ValidateConfigErrorCode_Item = ddown.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = ddown.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Drop Down";
                 }
             }
             else
             {
                 sRc = "You must select a Output Variable";
-                MainForm.ValidateConfigErrorCode_Item = ddown.control.Name.ToString();
+                MainForm.ValidateConfigErrorCode_Item = ddown.control.Name;
                 MainForm.ValidateConfigErrorCode_ItemType = "Drop Down";
             }
 
@@ -598,7 +598,7 @@ namespace DALVOTO.IO
             if (_webPages.Count > 1)
             {
                 sRc = "Only one Web Browser control allowed per screen";
-                MainForm.ValidateConfigErrorCode_Item = wpage.control.Name.ToString();
+                MainForm.ValidateConfigErrorCode_Item = wpage.control.Name;
                 MainForm.ValidateConfigErrorCode_ItemType = "Web Control";
             }
 
@@ -617,14 +617,14 @@ namespace DALVOTO.IO
                     if (iCtrl.FixedImage == "")
                     {
                         sRc = "You must enter a fixed image path and filename";
-                        MainForm.ValidateConfigErrorCode_Item = iCtrl.control.Name.ToString();
+                        MainForm.ValidateConfigErrorCode_Item = iCtrl.control.Name;
                         MainForm.ValidateConfigErrorCode_ItemType = "Image";
                     }
                 }
                 else
                 {
                     sRc = "You must enter a fixed image path and filename";
-                    MainForm.ValidateConfigErrorCode_Item = iCtrl.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = iCtrl.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Image";
                 }
             }
@@ -635,14 +635,14 @@ namespace DALVOTO.IO
                     if (iCtrl.Variable == "")
                     {
                         sRc = "You must select a Variable";
-                        MainForm.ValidateConfigErrorCode_Item = iCtrl.control.Name.ToString();
+                        MainForm.ValidateConfigErrorCode_Item = iCtrl.control.Name;
                         MainForm.ValidateConfigErrorCode_ItemType = "Image";
                     }
                 }
                 else
                 {
                     sRc = "You must select a Variable";
-                    MainForm.ValidateConfigErrorCode_Item = iCtrl.control.Name.ToString();
+                    MainForm.ValidateConfigErrorCode_Item = iCtrl.control.Name;
                     MainForm.ValidateConfigErrorCode_ItemType = "Image";
                 }
             }
