@@ -71,7 +71,7 @@ Public Class OutsideDatabaseTests
     End Sub
 
     <Fact>
-    Public Sub Job6_TheDbBrowserCellsInsertUpdateSelectAndDelete()
+    Public Sub TheDbBrowserCellsInsertUpdateSelectAndDelete()
         Start(Odbc)
         WaitFor(Function() VarValue("DBStatus") = "Connected", 5)
         Assert.Equal("Connected", VarValue("DBStatus"))

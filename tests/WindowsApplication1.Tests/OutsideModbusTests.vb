@@ -35,7 +35,7 @@ Public Class OutsideModbusTests
     End Sub
 
     <Fact>
-    Public Sub Job5_InputsArePolledIntoVariablesAndTheWriteCellSetsTheOutput()
+    Public Sub InputsArePolledIntoVariablesAndTheWriteCellSetsTheOutput()
         Assert.True(tcpModbusClient_IsConnected)
         rack.Register(0) = 4   ' input 3 of slot 1 on
         Assert.True(WaitFor(Function() VarValue("Input3") = "1", 5), "input polled")

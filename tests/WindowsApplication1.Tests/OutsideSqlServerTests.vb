@@ -33,7 +33,7 @@ Public Class OutsideSqlServerTests
     End Sub
 
     <Fact>
-    Public Sub Job7_TheStoredProcedureCellAndTheTraceDatabaseRunUpToTheRefusedConnection()
+    Public Sub TheStoredProcedureCellAndTheTraceDatabaseRunUpToTheRefusedConnection()
         Assert.False(DBGenealogy_IsConnected)
         Assert.Contains(Ui(Function() MainForm.lstSysLog.Items.Cast(Of String)().ToArray()), Function(m) m.Contains("Genealogy DB Failed to connect"))
         WaitFor(Function() VarValue("SPStatus") = "FailedToConnect", 5)
