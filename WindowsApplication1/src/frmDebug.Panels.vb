@@ -267,7 +267,7 @@ Partial Public Class frmDebug
 
     End Sub
 
-    Private Sub pnlMath_Paint(sender As Object, e As PaintEventArgs) Handles pnlSingleStep.Paint
+    Private Sub pnlSingleStep_Paint(sender As Object, e As PaintEventArgs) Handles pnlSingleStep.Paint
 
     End Sub
 
@@ -275,7 +275,7 @@ Partial Public Class frmDebug
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles cmdExpandClient.Click
+    Private Sub cmdExpandClient_Click(sender As Object, e As EventArgs) Handles cmdExpandClient.Click
         ExpandRemoteClients()
     End Sub
 
@@ -702,7 +702,7 @@ Partial Public Class frmDebug
 
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles btnShowPLCComm.Click
+    Private Sub btnShowPLCComm_Click(sender As Object, e As EventArgs) Handles btnShowPLCComm.Click
         ' A Static local keeps its value across clicks, so each click alternates between showing
         ' and closing frmASCComm.
         Static fPLCDebuggerShown As Boolean
