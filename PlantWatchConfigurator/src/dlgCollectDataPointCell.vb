@@ -484,11 +484,11 @@ Friend Class dlgCollectDataPointCell
     ''' Every owner-drawn combo needs its own DrawItem handler. All of them route to
     ''' CommonComboBoxLogic so they draw alike.
     ''' </summary>
-    Private Sub cboArrayLengthVariable_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles cboValueArrayLengthVariable.DrawItem
+    Private Sub cboValueArrayLengthVariable_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles cboValueArrayLengthVariable.DrawItem
         CommonComboBoxLogic(sender, e)
     End Sub
 
-    Private Sub cboArrayStartVariable_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles cboValueArrayStartVariable.DrawItem
+    Private Sub cboValueArrayStartVariable_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles cboValueArrayStartVariable.DrawItem
         CommonComboBoxLogic(sender, e)
     End Sub
 
