@@ -2178,7 +2178,7 @@ Module modGeneralFunctions
             For intArrayLoop = 1 To intNumberOfListboxLoops ' intArrayLength
                 strTempArrayIndex = "_" & intArrayLoop.ToString
 
-                strTempVarIndexName = strTempVarName & strTempArrayIndex.ToString
+                strTempVarIndexName = strTempVarName & strTempArrayIndex
 
                 intVariableIndex = GetVariableIndex(strTempVarIndexName)
 
@@ -3314,7 +3314,7 @@ erep:
 
         If bolLogicChartLogDetail(ChartIndex) = True Then
 
-            strLogString = CStr(Now.Hour.ToString() & "_" & Now.Minute.ToString & "_" & Now.Second.ToString & "." & Now.Millisecond.ToString)
+            strLogString = Now.Hour.ToString() & "_" & Now.Minute.ToString & "_" & Now.Second.ToString & "." & Now.Millisecond.ToString
             strLogString = strLogString & ",Chartname =" & ChartName
             strLogString = strLogString & ",Cell Number =" & ChartCellNumber
             strLogString = strLogString & ",CellType =" & ChartCellType & "," & Detail

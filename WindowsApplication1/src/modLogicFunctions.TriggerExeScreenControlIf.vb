@@ -215,7 +215,7 @@ Partial Module modLogicFunctions
 
         If found = 0 Then ' Variable not found when starting up, report error
             If bolReadingInConfig_Logics = True Then
-                LogRecord("Error", "modLogicFunctions", "Error finding variable:  {" & VariableName & "} Chart=" & debugCurrentLogicChart_Name & " Cell#=" & CStr(debugCurrentLogicCell_Number) & " Cell Name=" & debugCurrentLogicCell_Name & " Cell Index =" & CStr(debugCurrentLogicCell_Index))
+                LogRecord("Error", "modLogicFunctions", "Error finding variable:  {" & VariableName & "} Chart=" & debugCurrentLogicChart_Name & " Cell#=" & CStr(debugCurrentLogicCell_Number) & " Cell Name=" & debugCurrentLogicCell_Name & " Cell Index =" & debugCurrentLogicCell_Index)
                 reported = True
             End If
             If bolReadingInConfig_DBBrowserChildren = True Then
