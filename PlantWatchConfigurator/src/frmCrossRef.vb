@@ -247,7 +247,7 @@ Public Class frmCrossRef
                 Next
                 ' A cell matches only when type, name and slot number all agree; slots 1 to 30 are
                 ' searched and, with no match, the previous cell index stays in place.
-                For i = 1 To 30
+                For i = 1 To MaxCount_LogicChartCells
                     If strLogicCellType(intCurrentLogicIndex, i) = xrFlexGrid.Rows(e.RowIndex).Cells(6).Value Then
                         If strLogicCellName(intCurrentLogicIndex, i) = xrFlexGrid.Rows(e.RowIndex).Cells(5).Value Then
                             If CStr(i) = xrFlexGrid.Rows(e.RowIndex).Cells(7).Value Then

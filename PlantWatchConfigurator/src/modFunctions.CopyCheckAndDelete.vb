@@ -12,7 +12,7 @@ Partial Module modFunctions
         strLogicControlCharsSuffix(DestLogicIndex) = strLogicControlCharsSuffix(SourceLogicIndex)
 
         ' Lines past 30 are not copied.
-        For a = 1 To 30 '                        Change maxnumberoflines here
+        For a = 1 To MaxCount_LogicChartCells '                        Change maxnumberoflines here
             LogicEditCopy(SourceLogicIndex, a, DestLogicIndex, a, False)
         Next
     End Sub

@@ -14,7 +14,7 @@ Partial Module modFunctions
 		Dim Answer As Boolean = True
 		If (intCurrentNumberOfLogics > 0) Then
 			For i = 1 To intCurrentNumberOfLogics
-				For j = 1 To 30
+				For j = 1 To MaxCount_LogicChartCells
 					If Not (strLogicCellType(i, j) = "") Then
 						If strLogicCellType(i, j) = "ActionBirth" Then
 							If strLogicCell_Birth_PartSerialNumber_Type(i, j) = "Device" Then
@@ -310,7 +310,7 @@ Partial Module modFunctions
 
 		If (intCurrentNumberOfLogics > 0) Then
 			For i = 1 To intCurrentNumberOfLogics
-				For j = 1 To 30
+				For j = 1 To MaxCount_LogicChartCells
 					If Not (strLogicCellType(i, j) = "") Then
 						If strLogicCellType(i, j) = "ActionBirth" Then
 

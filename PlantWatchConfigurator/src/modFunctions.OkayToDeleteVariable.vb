@@ -23,7 +23,7 @@ Partial Module modFunctions
             ' Each logic has a fixed 30 cell slots, indexed from 1, so the second dimension of
             ' every strLogicCell array must reach at least 30. With 4 logics, for example, 4 x 30
             ' = 120 slots are examined on each call.
-            For iCount2 = 1 To 30
+            For iCount2 = 1 To MaxCount_LogicChartCells
 
 
                 ' An empty cell type marks an unused slot, so none of its field arrays are read.

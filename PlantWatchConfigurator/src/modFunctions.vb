@@ -59,7 +59,7 @@ Partial Module modFunctions
         strLogicControlCharsSuffix(0) = strLogicControlCharsSuffix(LogicIndex1)
         ' Entries 1 to 30 of each chart are moved with LogicEditCopy along with the chart's own
         ' fields.
-        For index = 1 To 30
+        For index = 1 To MaxCount_LogicChartCells
             LogicEditCopy(LogicIndex1, index, 0, index, True)
         Next index
 
@@ -72,7 +72,7 @@ Partial Module modFunctions
         strLogicControlCharsEnabled(LogicIndex1) = strLogicControlCharsEnabled(LogicIndex2)
         strLogicControlCharsPrefix(LogicIndex1) = strLogicControlCharsPrefix(LogicIndex2)
         strLogicControlCharsSuffix(LogicIndex1) = strLogicControlCharsSuffix(LogicIndex2)
-        For index = 1 To 30
+        For index = 1 To MaxCount_LogicChartCells
             LogicEditCopy(LogicIndex2, index, LogicIndex1, index, True)
         Next index
 
@@ -85,7 +85,7 @@ Partial Module modFunctions
         strLogicControlCharsEnabled(LogicIndex2) = strLogicControlCharsEnabled(0)
         strLogicControlCharsPrefix(LogicIndex2) = strLogicControlCharsPrefix(0)
         strLogicControlCharsSuffix(LogicIndex2) = strLogicControlCharsSuffix(0)
-        For index = 1 To 30
+        For index = 1 To MaxCount_LogicChartCells
             LogicEditCopy(0, index, LogicIndex2, index, True)
         Next index
     End Sub

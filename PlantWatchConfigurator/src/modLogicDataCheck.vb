@@ -38,7 +38,7 @@ Module modLogicDataCheck
         'bad logic that could result in in PlantWatchServer crash.
         '=================================================================
         Dim intCellIndex As Integer
-        For intCellIndex = 1 To 30
+        For intCellIndex = 1 To MaxCount_LogicChartCells
             Dim bolResult As Boolean
             bolResult = Logic_DataCheck_CheckCell(ChartIndex, intCellIndex)
             If bolResult = False Then

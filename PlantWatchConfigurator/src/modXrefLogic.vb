@@ -225,7 +225,7 @@ Module modXrefLogic
             cellfound = False
             For r = 1 To intCurrentNumberOfLogics
                 ' Each chart is scanned across columns 1 to 30 only.
-                For c = 1 To 30
+                For c = 1 To MaxCount_LogicChartCells
                     ' Cells with an empty type are skipped. The type tests below are independent,
                     ' and one cell can add several rows, one for each field that names the
                     ' variable.

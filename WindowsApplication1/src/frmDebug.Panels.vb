@@ -158,7 +158,7 @@ Partial Public Class frmDebug
         'Refresh Chart and cell combo box
         cbodebugRunningTo_SpecificChartCell_CellName.Items.Clear()
         ' Only cell slots 1 to 30 are read, and empty cell names are skipped.
-        For x = 1 To 30
+        For x = 1 To MaxCount_LogicChartCells
 
             If strLogicCellName(intCurrentLogicIndex, x) <> "" Then
                 cbodebugRunningTo_SpecificChartCell_CellName.Items.Add(strLogicCellName(intCurrentLogicIndex, x))

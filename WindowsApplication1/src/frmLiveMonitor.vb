@@ -4,7 +4,7 @@
 ''' shared debugLiveMonitor variables.
 ''' </summary>
 Public Class frmLiveMonitor
-    Public tmpBolLogicChartLogDetail(1000) As Boolean
+    Public tmpBolLogicChartLogDetail(MaxCount_LogicCharts) As Boolean
 
     Private Sub frmLiveMonitor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

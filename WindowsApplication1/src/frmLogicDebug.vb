@@ -18,7 +18,7 @@ Public Class frmLogicDebug
     ''' Working copy of bolLogicChartLogDetail, indexed the same way as the chart number. Ticks land
     ''' here and reach the shared settings only through Save Settings.
     ''' </summary>
-    Public tmpBolLogicChartLogDetail(1000) As Boolean
+    Public tmpBolLogicChartLogDetail(MaxCount_LogicCharts) As Boolean
     Private Sub HitMe(ByVal Sender As Object, ByVal e As EventArgs)
 
         ' The Sender parameter tells you which control called this sub

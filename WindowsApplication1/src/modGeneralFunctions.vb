@@ -3388,7 +3388,7 @@ erep:
                 strTempString = strLogicName(i) & "," & debugLogicChartTracking_LastChartExecutionStartTime(i) & "," & debugLogicChartTracking_LastChartExecutionEndTime(i) & "," & debugLogicChartTracking_ChartExecutionCount(i).ToString
 
                 objLogCoreDumpFile_StreamWriter.WriteLine(strTempString)
-                For j = 1 To 30
+                For j = 1 To MaxCount_LogicChartCells
                     If i = 1 And j = 2 Then
 
                     End If

@@ -16,7 +16,7 @@ Partial Module modLogicFunctions
 
         ' Clearing every enable flag makes each run start fresh. Only cell 1 is switched on, and
         ' later cells run only when EnableNextCell reaches them.
-        For i = 1 To 30
+        For i = 1 To MaxCount_LogicChartCells
             intLogicCellEnabled(i) = False
             debugLogicChartTracking_CellExecuted(ChartIndex, i) = False
         Next i
