@@ -81,7 +81,7 @@ Partial Public Class frmMain
         End If
         If strClickedNodeType = "OPCServers" Then
             If LCase(strOPCEnabled) = "yes" Then
-                ContextMenuStrip.Items(8).Visible = True 'mnuTreeviewSetupDisableOPC
+                ContextMenuStrip.Items(8).Visible = True 'NewOPCServerToolStripMenuItem
                 ContextMenuStrip.Items(18).Visible = False
             Else
                 ContextMenuStrip.Items(17).Visible = False 'mnuTreeviewSetupEnableOPC
