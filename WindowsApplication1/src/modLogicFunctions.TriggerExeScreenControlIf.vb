@@ -3,7 +3,7 @@ Option Explicit On
 
 Partial Module modLogicFunctions
     Public Sub ExecuteActionTriggerExe(ByVal DeviceValue As String, ByVal ChartIndex As Integer, ByVal CellIndex As Integer, StationName As String)
-        Dim tempVar As String
+        Dim strDetail As String
         Dim ProgramPath As String = ""
         Dim ProgramName As String = ""
         Dim Extension As String = ""
@@ -61,18 +61,18 @@ Partial Module modLogicFunctions
             End If
             Dim p As Process = Process.Start(startInfo)
             If p IsNot Nothing Then p.Dispose()
-            tempVar = "File Path-" & FilePath & vbNewLine &
+            strDetail = "File Path-" & FilePath & vbNewLine &
               "Arguments passed-" & Arguments
-            LogLogicDetail(strLogicName(ChartIndex), ChartIndex, CStr(CellIndex), "TriggerExe", tempVar)
-            debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = tempVar
+            LogLogicDetail(strLogicName(ChartIndex), ChartIndex, CStr(CellIndex), "TriggerExe", strDetail)
+            debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = strDetail
         Catch ex As Exception
             LogRecord("Error", "modLogicFunctions", "ExecuteActionTriggerExe-Error-filespec was " & FilePath & ex.ToString)
         End Try
     End Sub
 
     Public Sub ExecuteScreenContol(ByVal DeviceValue As String, ByVal ChartIndex As Integer, ByVal CellIndex As Integer, StationName As String)
-        Dim tempVar4 As Integer
-        Dim tempVar6 As String
+        Dim intScreenIndex As Integer
+        Dim strDetail As String
         Dim found As Boolean = False
         Dim RetCode As String
         Dim GUISourceIndex As Integer
@@ -105,22 +105,22 @@ Partial Module modLogicFunctions
 
             ' find GUI index # for "name" of new screen
             If intCurrentNumberOfGUIs > 0 Then
-                For tempVar4 = 1 To intCurrentNumberOfGUIs
-                    If strGUI_Name(tempVar4) = NewScreenName Then
-                        GUISourceIndex = tempVar4
+                For intScreenIndex = 1 To intCurrentNumberOfGUIs
+                    If strGUI_Name(intScreenIndex) = NewScreenName Then
+                        GUISourceIndex = intScreenIndex
                         Exit For
                     End If
-                Next tempVar4
+                Next intScreenIndex
             End If
 
             GUIDestIndex = intCurrentGUIIndex
             Try
                 If GUISourceIndex = 0 Then Throw New ArgumentException(NewScreenName)
                 ScreenChange(CStr(GUISourceIndex))
-                tempVar6 = "Destination screen-" & strGUI_Name(GUISourceIndex) & vbNewLine &
+                strDetail = "Destination screen-" & strGUI_Name(GUISourceIndex) & vbNewLine &
                   "Original screen-" & strGUI_Name(GUIDestIndex)
-                debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = tempVar6
-                LogLogicDetail(strLogicName(ChartIndex), ChartIndex, CStr(CellIndex), "ScreenContol", tempVar6)
+                debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = strDetail
+                LogLogicDetail(strLogicName(ChartIndex), ChartIndex, CStr(CellIndex), "ScreenContol", strDetail)
             Catch ex As Exception
                 LogRecord("Error", "modLogicFunctions", "ExecuteScreenContol-Error-New screen name was " & NewScreenName)
             End Try
@@ -199,7 +199,7 @@ Partial Module modLogicFunctions
 
 
     Public Function GetVariableIndex(ByVal VariableName As String) As Integer
-        Dim tempVar As String
+        Dim strWhere As String
         Dim found As Integer = 0
         Dim i As Integer
         Dim VariableIndex As Integer
@@ -223,13 +223,13 @@ Partial Module modLogicFunctions
                 reported = True
             End If
             If bolReadingInConfig_Devices = True Then
-                tempVar = ", Device=" & debugCurrentDevice_Name
-                LogRecord("Error", "modLogicFunctions", "Error finding variable:  " & VariableName & tempVar)
+                strWhere = ", Device=" & debugCurrentDevice_Name
+                LogRecord("Error", "modLogicFunctions", "Error finding variable:  " & VariableName & strWhere)
                 reported = True
             End If
             If bolReadingInConfig_GUIs = True Then
-                tempVar = ", GUI=" & debugCurrentGUI_Name & ", Animation Type = " & debugCurrentGUI_AnimationType & ", Animation Name = " & debugCurrentGUI_AnimationName
-                LogRecord("Error", "modLogicFunctions", "Error finding variable:  " & VariableName & tempVar)
+                strWhere = ", GUI=" & debugCurrentGUI_Name & ", Animation Type = " & debugCurrentGUI_AnimationType & ", Animation Name = " & debugCurrentGUI_AnimationName
+                LogRecord("Error", "modLogicFunctions", "Error finding variable:  " & VariableName & strWhere)
                 reported = True
             End If
             If reported = False Then LogRecord("Error", "modLogicFunctions", "Error finding variable:  " & VariableName)
@@ -246,18 +246,18 @@ Partial Module modLogicFunctions
     End Function
 
     Public Sub ExecuteIf(ByVal DeviceValue As String, ByVal ChartIndex As Integer, ByVal CellIndex As Integer)
-        Dim tempVar2 As Double
-        Dim tempVar As Double
+        Dim dblSourceTwo As Double
+        Dim dblSourceOne As Double
         Dim SourceOneString As String = ""
         Dim SourceTwoString As String = ""
         Dim FoundStartPos As Integer
         Dim StartPosVarIndex As Integer
         Dim InstanceCountVarIndex As Integer
-        Dim tempVar4 As Integer
-        Dim tempVar5 As Integer
-        Dim tempVar6 As String
-        Dim tempVar3 As Integer
-        Dim tempVar7 As Integer
+        Dim intTagTwo As Integer
+        Dim intNextStart As Integer
+        Dim strInstanceCount As String
+        Dim intInstanceCount As Integer
+        Dim intTagOne As Integer
         Dim temp_ContainsFoundLocation As String
 
         If strLogicCell_If_Source_Type(ChartIndex, CellIndex) = "Constant" Then
@@ -302,9 +302,9 @@ Partial Module modLogicFunctions
 
         If strLogicCell_If_Compare_Operator(ChartIndex, CellIndex) = ">" Then
             If IsNumeric(SourceOneString) And IsNumeric(SourceTwoString) Then
-                tempVar = CDbl(SourceOneString) ' convert string to number, to be safe
-                tempVar2 = CDbl(SourceTwoString)
-                If tempVar > tempVar2 Then
+                dblSourceOne = CDbl(SourceOneString) ' convert string to number, to be safe
+                dblSourceTwo = CDbl(SourceTwoString)
+                If dblSourceOne > dblSourceTwo Then
                     strLogicCell_If_Passed = True
                 Else
                     strLogicCell_If_Passed = False
@@ -316,9 +316,9 @@ Partial Module modLogicFunctions
 
         If strLogicCell_If_Compare_Operator(ChartIndex, CellIndex) = "<" Then
             If IsNumeric(SourceOneString) And IsNumeric(SourceTwoString) Then
-                tempVar = CDbl(SourceOneString) ' convert string to number, to be safe
-                tempVar2 = CDbl(SourceTwoString)
-                If tempVar < tempVar2 Then
+                dblSourceOne = CDbl(SourceOneString) ' convert string to number, to be safe
+                dblSourceTwo = CDbl(SourceTwoString)
+                If dblSourceOne < dblSourceTwo Then
                     strLogicCell_If_Passed = True
                 Else
                     strLogicCell_If_Passed = False
@@ -345,24 +345,24 @@ Partial Module modLogicFunctions
                 SetVarRunTimeValue(StartPosVarIndex, FoundStartPos.ToString, ChartIndex, CellIndex, "")
 
                 If strLogicCell_If_ContainsInstanceCountVariable(ChartIndex, CellIndex) <> "" Then
-                    tempVar3 = 1
-                    Do While ((SourceOneString.Length - FoundStartPos) >= SourceTwoString.Length) And (tempVar3 < 50) ' while the number of search chars left from found position is >= search. length AND less than 50 instances
-                        tempVar5 = FoundStartPos + SourceTwoString.Length
-                        SourceOneString = Mid(SourceOneString, tempVar5) ' truncate at prior found position
+                    intInstanceCount = 1
+                    Do While ((SourceOneString.Length - FoundStartPos) >= SourceTwoString.Length) And (intInstanceCount < 50) ' while the number of search chars left from found position is >= search. length AND less than 50 instances
+                        intNextStart = FoundStartPos + SourceTwoString.Length
+                        SourceOneString = Mid(SourceOneString, intNextStart) ' truncate at prior found position
                         FoundStartPos = InStr(SourceOneString, SourceTwoString) ' InStr needs to start from beginning of string
                         If FoundStartPos > 0 Then ' search string still present
-                            tempVar3 = tempVar3 + 1
+                            intInstanceCount = intInstanceCount + 1
                         Else
                             Exit Do ' quit loop if we could not find search string
                         End If
 
                     Loop ' continue at top of loop until chars left in Sourceone are < chars left in search or max instances reached
 
-                    SetVarRunTimeValue(InstanceCountVarIndex, tempVar3.ToString, ChartIndex, CellIndex, "")
+                    SetVarRunTimeValue(InstanceCountVarIndex, intInstanceCount.ToString, ChartIndex, CellIndex, "")
 
                 End If
 
-                tempVar6 = tempVar3.ToString
+                strInstanceCount = intInstanceCount.ToString
             Else ' not found
                 strLogicCell_If_Passed = False
             End If
@@ -378,9 +378,9 @@ Partial Module modLogicFunctions
         End If
 
         If strLogicCell_If_Compare_Operator(ChartIndex, CellIndex) = "LogicalOr2Tags" Then
-            tempVar7 = If(IsNumeric(SourceOneString), CInt(SourceOneString), 0)
-            tempVar4 = If(IsNumeric(SourceTwoString), CInt(SourceTwoString), 0)
-            If tempVar7 = 1 Or tempVar4 = 1 Then
+            intTagOne = If(IsNumeric(SourceOneString), CInt(SourceOneString), 0)
+            intTagTwo = If(IsNumeric(SourceTwoString), CInt(SourceTwoString), 0)
+            If intTagOne = 1 Or intTagTwo = 1 Then
                 strLogicCell_If_Passed = True
             Else
                 strLogicCell_If_Passed = False
@@ -388,9 +388,9 @@ Partial Module modLogicFunctions
         End If
 
         If strLogicCell_If_Compare_Operator(ChartIndex, CellIndex) = "LogicalAnd2Tags" Then
-            tempVar7 = If(IsNumeric(SourceOneString), CInt(SourceOneString), 0)
-            tempVar4 = If(IsNumeric(SourceTwoString), CInt(SourceTwoString), 0)
-            If tempVar7 = 1 And tempVar4 = 1 Then
+            intTagOne = If(IsNumeric(SourceOneString), CInt(SourceOneString), 0)
+            intTagTwo = If(IsNumeric(SourceTwoString), CInt(SourceTwoString), 0)
+            If intTagOne = 1 And intTagTwo = 1 Then
                 strLogicCell_If_Passed = True
             Else
                 strLogicCell_If_Passed = False
@@ -408,7 +408,7 @@ Partial Module modLogicFunctions
         If strLogicCell_If_Compare_Operator(ChartIndex, CellIndex) = "Contains" Then
             tempString = tempString & vbNewLine &
               "Found Location-" & temp_ContainsFoundLocation & vbNewLine &
-              "Found count-" & tempVar6
+              "Found count-" & strInstanceCount
         End If
         debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = tempString
 
