@@ -671,9 +671,9 @@ Public Class frmLiveMonitor
 
                 ' Only cells 1 to 30 are accepted, matching the 30 panels. IsNumeric also accepts
                 ' decimals, and CInt rounds them to even, so "2.5" selects 2 and "3.5" selects 4.
-                ' A value outside the Integer range passes IsNumeric. The CDbl test keeps it from
-                ' reaching CInt, and it is treated as out of range.
-                If Math.Abs(CDbl(txtCellNumberToWatch.Text)) < 31 AndAlso (CInt(txtCellNumberToWatch.Text) > 0 And CInt(txtCellNumberToWatch.Text) < 31) Then
+                ' A value outside the Integer range passes IsNumeric too; compared as a rounded
+                ' Double it is out of range, so it never reaches CInt.
+                If Math.Round(CDbl(txtCellNumberToWatch.Text)) > 0 And Math.Round(CDbl(txtCellNumberToWatch.Text)) < 31 Then
 
                     debugLiveMonitor_SelectedCell = CInt(txtCellNumberToWatch.Text)
 

@@ -187,7 +187,7 @@ Partial Module modReadInConfig
         ' After a flag line and the group count, each PLC group takes four lines: name,
         ' description, device name and refresh rate.
         fileReader = New System.IO.StreamReader("c:\plantwatchconfig\pwPLCGroups.txt")
-        strTempLine = fileReader.ReadLine()
+        fileReader.ReadLine()   ' the PLC flag, read from pwPLCDevices.txt
         strTempLine = fileReader.ReadLine()
         intTemp = CInt(strTempLine)
         intCurrentNumberOfPLCGroups = 0
