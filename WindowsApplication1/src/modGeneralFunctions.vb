@@ -458,8 +458,8 @@ Module modGeneralFunctions
             Call LogRecord("Device", "DeviceFunctions", "Socket Stopped By Command-IP " & strDevice_Socket_IPAddress(i) & "-Port " & strDevice_Socket_PortID(i))
             Call SetVarRunTimeValue(CInt(strDevice_Socket_StatusVariable(i)), "Stopped", 0, 0, "Device_Socket_Shutdown_Connection")
             bolDevice_Socket_Connected(i) = False
+            ' The thread's read loop ends by itself once the connected flag is cleared.
             strDevice_Socket_Thread_State(i) = "Aborting the Thread"
-            Device_Socket_Threads.Abort(i)
             strDevice_Socket_Thread_State(i) = "Aborted"
         Catch
             Call LogRecord("Error", "ModGeneralFunctions", "Device_Socket_Shutdown_Connection " & i.ToString)

@@ -10,22 +10,25 @@ Imports System.Net.Sockets
 <Collection("Runtime globals")>
 Public Class CellsDevicesTests
 
-    ''' <summary>A socket device on the port, framed by ";", with the command and status variables Sock*, and the chart OnScan it fires.</summary>
-    Private Shared Sub SocketConfig(ByVal port As Integer)
+    ''' <summary>A socket device on each port, framed by ";", with the command and status variables Sock*, and the chart OnScan it fires; the second device's names end in 2.</summary>
+    Private Shared Sub SocketConfig(ByVal ParamArray ports As Integer())
         If MainForm Is Nothing Then Begin()
         Dim cfg As String = SampleConfig.UseSampleConfig()
-        For Each name In {"Scanned", "SockStart", "SockStop", "SockStatus", "SockError"}
-            Lines(cfg, "pwVariable.txt", True, name, "", "Local", "0", "", "", "", "", "", "", "", "", "")
+        For k As Integer = 0 To ports.Length - 1
+            Dim n As String = If(k = 0, "", (k + 1).ToString)
+            For Each name In {"Scanned", "SockStart", "SockStop", "SockStatus", "SockError"}
+                Lines(cfg, "pwVariable.txt", True, name & n, "", "Local", "0", "", "", "", "", "", "", "", "", "")
+            Next
+            Lines(cfg, "pwDevice.txt", True, "Scanner" & n, "scanner on a socket", "Socket", "Station1", "No",
+                  ports(k).ToString, "127.0.0.1", "n", "0", "n", "", "y", ";", "yes", "SockStart" & n, "SockStop" & n, "SockStatus" & n, "SockError" & n)
+            Dim chart As New List(Of String) From {"OnScan" & n, "answers the scanner", "Station1", "Scanner" & n, "False", "", "",
+                "Cell1", "Keep", "", "Math", "Device", "", "", "", "Constant", "", "SetVariableToValue", "Scanned" & n, "Constant", "0", "", "",
+                "Cell2", "Answer", "", "ActionWriteToDevice", "Constant", "ack:", "Device", "", "Constant", "", "No", "Scanner" & n}
+            For i As Integer = 3 To 30
+                chart.AddRange({"Cell" & i.ToString, "", "", ""})
+            Next
+            Lines(cfg, "pwLogic.txt", True, chart.ToArray())
         Next
-        Lines(cfg, "pwDevice.txt", True, "Scanner", "scanner on a socket", "Socket", "Station1", "No",
-              port.ToString, "127.0.0.1", "n", "0", "n", "", "y", ";", "yes", "SockStart", "SockStop", "SockStatus", "SockError")
-        Dim chart As New List(Of String) From {"OnScan", "answers the scanner", "Station1", "Scanner", "False", "", "",
-            "Cell1", "Keep", "", "Math", "Device", "", "", "", "Constant", "", "SetVariableToValue", "Scanned", "Constant", "0", "", "",
-            "Cell2", "Answer", "", "ActionWriteToDevice", "Constant", "ack:", "Device", "", "Constant", "", "No", "Scanner"}
-        For i As Integer = 3 To 30
-            chart.AddRange({"Cell" & i.ToString, "", "", ""})
-        Next
-        Lines(cfg, "pwLogic.txt", True, chart.ToArray())
     End Sub
 
     <Fact>
@@ -49,6 +52,29 @@ Public Class CellsDevicesTests
         Finally
             StopRuntime()
             peer.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>The stop command of the first of two socket devices ends its own reading only: the second still fires its chart.</summary>
+    <Fact>
+    Public Sub StoppingOneSocketDeviceLeavesTheOtherReading()
+        Dim first As New TcpListener(IPAddress.Loopback, 0)
+        Dim second As New TcpListener(IPAddress.Loopback, 0)
+        first.Start()
+        second.Start()
+        SocketConfig(CType(first.LocalEndpoint, IPEndPoint).Port, CType(second.LocalEndpoint, IPEndPoint).Port)
+        StartRuntime()
+        Try
+            Using one As TcpClient = first.AcceptTcpClient(), two As TcpClient = second.AcceptTcpClient()
+                Ui(Sub() SetVarRunTimeValue(GetVariableIndex("SockStop"), "1", 0, 0))
+                Assert.True(WaitFor(Function() VarValue("SockStatus") = "Stopped", 5))
+                two.GetStream().Write(Text.Encoding.ASCII.GetBytes("LOT7;"), 0, 5)
+                Assert.True(WaitFor(Function() VarValue("Scanned2") = "LOT7;", 5))
+            End Using
+        Finally
+            StopRuntime()
+            first.Stop()
+            second.Stop()
         End Try
     End Sub
 
