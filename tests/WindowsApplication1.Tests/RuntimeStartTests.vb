@@ -150,12 +150,12 @@ Public Class RuntimeStartTests
         ' Mono may apply the X server's reply to an earlier resize after the click, so each
         ' state is read once the panel has it.
         Ui(Sub() ClickLabel(frm.lblExpandCollapseSySTab))
-        WaitFor(Function() Ui(Function() frm.CtrlPanel.Width) = expanded.Width - 140, 2)
+        WaitFor(Function() Ui(Function() frm.CtrlPanel.Width) = expanded.Width - 140)
         Dim collapsed As System.Drawing.Rectangle = Ui(Function() frm.CtrlPanel.Bounds)
         Assert.Equal(expanded.Right, collapsed.Right)
         Assert.Equal(expanded.Width - 140, collapsed.Width)
         Ui(Sub() ClickLabel(frm.lblExpandCollapseSySTab))
-        WaitFor(Function() Ui(Function() frm.CtrlPanel.Bounds) = expanded, 2)
+        WaitFor(Function() Ui(Function() frm.CtrlPanel.Bounds) = expanded)
         Assert.Equal(expanded, Ui(Function() frm.CtrlPanel.Bounds))
     End Sub
 
