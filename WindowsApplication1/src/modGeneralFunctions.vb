@@ -459,7 +459,6 @@ Module modGeneralFunctions
             Call SetVarRunTimeValue(CInt(strDevice_Socket_StatusVariable(i)), "Stopped", 0, 0, "Device_Socket_Shutdown_Connection")
             bolDevice_Socket_Connected(i) = False
             ' The thread's read loop ends by itself once the connected flag is cleared.
-            strDevice_Socket_Thread_State(i) = "Aborting the Thread"
             strDevice_Socket_Thread_State(i) = "Aborted"
         Catch
             Call LogRecord("Error", "ModGeneralFunctions", "Device_Socket_Shutdown_Connection " & i.ToString)
