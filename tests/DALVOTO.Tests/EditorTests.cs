@@ -130,6 +130,17 @@ namespace DALVOTO.Tests
         }
 
         [Fact]
+        public void AnOlderLayoutWithoutListSectionsLoadsEveryScreen()
+        {
+            cfg = SampleConfig.UseSampleConfig();
+            string screen = "\n\nGray\nButtons, count is next line\n0\nLabels, count is next line\n0\nInputs, count is next line\n0\nImages, count is next line\n0\n";
+            File.WriteAllText(Path.Combine(cfg, "pwGui.txt"), "Main\nScreens, count is next line\n2\nMain" + screen + "Second" + screen);
+            MainForm form = null;
+            Assert.Equal(0, ClosingReports(() => form = Open(false)));
+            using (form) Assert.Equal(new object[] { "Main", "Second" }, form.screens.Items.Cast<object>());
+        }
+
+        [Fact]
         public void DraggingASelectedControlMovesTheWholeSelection()
         {
             using (MainForm form = Open())

@@ -19,6 +19,8 @@ namespace DALVOTO.IO
         /// number of the line just read, for error messages.
         /// </summary>
         private TextReader _reader;
+        // A line that a failed marker check read and handed back, returned by the next read.
+        private string _unreadLine;
         public abstract void ReadConfig(string s, PWConfig currentConfig);
         protected int Line{get;set;}
 
@@ -77,7 +79,8 @@ namespace DALVOTO.IO
         protected string ReadText()
         {
             Line++;
-            string line = _reader.ReadLine();
+            string line = _unreadLine ?? _reader.ReadLine();
+            _unreadLine = null;
             if (PWConfig.trace) Console.WriteLine("Line:   {0} [{1}]", Line, line);
             return line;
         }
@@ -90,11 +93,16 @@ namespace DALVOTO.IO
         protected void CheckMarker(string s)
         {
             Line++;
-            string line = _reader.ReadLine();
-            // A marker must match the whole line exactly, with no surrounding whitespace.
+            string line = _unreadLine ?? _reader.ReadLine();
+            _unreadLine = null;
+            // A marker must match the whole line exactly, with no surrounding whitespace. A line
+            // that does not match is left unread, so an optional section that is missing takes
+            // no line from what follows.
             if (!s.Equals(line))
             {
-                throw new Exception(string.Format("Expected marker[{0}] at line {1} but found [{2}]", s, Line, line));
+                _unreadLine = line;
+                Line--;
+                throw new Exception(string.Format("Expected marker[{0}] at line {1} but found [{2}]", s, Line + 1, line));
             }
             if (PWConfig.debug) Console.WriteLine("Line:   {0} starts {1}", Line, s);
         }

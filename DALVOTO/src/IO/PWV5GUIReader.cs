@@ -34,9 +34,8 @@ namespace DALVOTO.IO
                 // throws here and the screen is still added with the controls read so far.
                 try
                 {
-                    // If a later section's marker is missing, the failed marker read may already
-                    // have consumed a line, so the next section's marker check can also fail; the
-                    // three blocks are tried in file order for that reason.
+                    // A missing marker leaves its line unread, so each block is tried in file order
+                    // on the same line.
                     ReadListBoxes(form);
                 }
                 catch (Exception)
