@@ -115,6 +115,15 @@ Public Class CoreLoadSaveTests
     End Sub
 
     <Fact>
+    Public Sub LoadAllConfig_KeepsTheSelectedEntityLocationPlantLineAndStation()
+        UseSampleConfig()
+        LoadAllConfig()
+        intCurrentEntityIndex = 1 : intCurrentLocationIndex = 1 : intCurrentPlantIndex = 1 : intCurrentLineIndex = 1 : intCurrentStationIndex = 1
+        LoadAllConfig()
+        Assert.Equal({1, 1, 1, 1, 1}, {intCurrentEntityIndex, intCurrentLocationIndex, intCurrentPlantIndex, intCurrentLineIndex, intCurrentStationIndex})
+    End Sub
+
+    <Fact>
     Public Sub LoadAllConfig_WithoutTheEntityFile_ReportsTheError()
         Dim cfg As String = UseSampleConfig()
         File.Delete(Path.Combine(cfg, "pwEntity.txt"))
