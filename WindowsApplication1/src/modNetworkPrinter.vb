@@ -10,12 +10,12 @@ Module modNetworkPrinter
 
     Public Sub PrintPostScriptFileDirectlyToPrinter(PrinterName, FileName)
         Call LogRecord("Trace", "modNetworkPrinter- PrintPostScriptFileDirectlyToPrinter, ", PrinterName + ", " + FileName)
-        RawPrinterHelper.SendStringToPrinter(PrinterName, IO.File.ReadAllText(FileName))
+        RawPrinterHelper.SendFileToPrinter(PrinterName, FileName)
     End Sub
 
     Public Sub PrintPDFFileDirectlyToPrinter(PrinterName, FileName)
         ' This logs after the send, so the entry is not written if the send throws.
-        RawPrinterHelper.SendStringToPrinter(PrinterName, IO.File.ReadAllText(FileName))
+        RawPrinterHelper.SendFileToPrinter(PrinterName, FileName)
         Call LogRecord("Trace", "modNetworkPrinter- PrintPDFFileDirectlyToPrinter, ", PrinterName + ", " + FileName)
     End Sub
 

@@ -52,4 +52,14 @@ Public Class ScreensPrintingTests
         End Try
     End Sub
 
+    ''' <summary>A PDF file (binary after its header line, as PDF files are) reaches the printer byte for byte.</summary>
+    <Fact>
+    Public Sub PdfFileReachesThePrinterByteForByte()
+        If MainForm Is Nothing Then Begin()
+        Dim pdf As Byte() = {&H25, &H50, &H44, &H46, &H2D, &H31, &H2E, &H34, &HA, &H25, &HE2, &HE3, &HCF, &HD3, &HA}   ' %PDF-1.4, then a comment of bytes above 127
+        File.WriteAllBytes("sheet.pdf", pdf)
+        Ui(Sub() PrintPDFFileDirectlyToPrinter("PdfPrinter", "sheet.pdf"))
+        Assert.Equal(pdf, File.ReadAllBytes(Directory.GetFiles(Path.Combine("PrinterSpool", "PdfPrinter")).Single()))
+    End Sub
+
 End Class
