@@ -20,7 +20,7 @@ Module DeviceFuntions
 				End If
 			End If
 			If bolDataFound = True Then
-				bolDataFound = True
+				bolDataFound = False
 				bolDevice_COMPort_DataPresent(intCounter) = True
 				frmMain.tmrComPortReceiveDelay.Enabled = True
 			End If
