@@ -117,7 +117,7 @@ Module DeviceFuntions
 			Try
 				LogRecord("Device", "DeviceFunctions", "First Ping OK-IP " & strDevice_Socket_IPAddress(intCounter) & "-Port " & strDevice_Socket_PortID(intCounter))
 				bolTestPingOK = False
-				If My.Computer.Network.Ping(strDevice_Socket_IPAddress(intCounter), CInt(strDevice_Socket_PortID(intCounter))) Then
+				If My.Computer.Network.Ping(strDevice_Socket_IPAddress(intCounter)) Then
 					' The timer starts only after a successful first ping, so the check inside the
 					' loop waits more than 4 seconds before pinging again.
 					dtmPingStartTime = Now
@@ -172,7 +172,7 @@ Module DeviceFuntions
 				If ts.TotalSeconds > 4 Then
 					Try
 						bolTestPingOK = False
-						If My.Computer.Network.Ping(strDevice_Socket_IPAddress(intCounter), CInt(strDevice_Socket_PortID(intCounter))) Then
+						If My.Computer.Network.Ping(strDevice_Socket_IPAddress(intCounter)) Then
 							dtmPingStartTime = Now
 							bolTestPingOK = True
 						Else
