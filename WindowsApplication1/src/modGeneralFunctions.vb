@@ -2650,7 +2650,7 @@ Module modGeneralFunctions
         Next i
 
         If bolClientFound Then
-            For i = 1 To Client_CurrentNumberOfClients
+            For i = 1 To Client_CurrentNumberOfClients - 1
                 If i >= intClientFoundIndex Then
                     Client_ConnectedClientIPs(i) = Client_ConnectedClientIPs(i + 1)
                 End If

@@ -82,4 +82,18 @@ Public Class RuntimeStartConnectionsTests
             End Try
         End Using
     End Sub
+
+    ''' <summary>One of the ten remote clients that the runtime holds disconnects; the test leaves the clients as it found them.</summary>
+    <Fact>
+    Public Sub RemoteClient_OneOfTenDisconnects()
+        Dim before As Integer = Ui(Function() Client_CurrentNumberOfClients)   ' 127.0.0.1 or none, from the test above
+        Ui(Sub()
+               For n As Integer = 1 To 10 : Client_Connections_Add("127.0.0." & n.ToString) : Next
+               Client_Connections_Remove("127.0.0.10")
+           End Sub)
+        Assert.Equal(9, Ui(Function() Client_CurrentNumberOfClients))
+        Ui(Sub()
+               For n As Integer = If(before = 0, 1, 2) To 9 : Client_Connections_Remove("127.0.0." & n.ToString) : Next
+           End Sub)
+    End Sub
 End Class
