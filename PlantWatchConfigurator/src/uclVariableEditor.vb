@@ -92,7 +92,6 @@ Public Class uclVariableEditor
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
         Dim ErrCode As String
         Dim ErrCodeNewArray As String
-        Dim intMatch As Integer
 
         If cboType.Text = "Array" Then
             If IsNumeric(txtArrayLength.Text) Then
@@ -123,8 +122,7 @@ Public Class uclVariableEditor
         End If
 
         'perform PLC Tag checks
-        intMatch = ReturnVariableIndex(txtName.Text)
-        If strVarType(intMatch) = "PLC Tag" Then
+        If cboType.Text = "PLC Tag" Then
             If cboPLCGroup.Text = "" Then
                 ErrCode = "Group must be selected!"
             ElseIf txtPLCItem.Text = "" Then

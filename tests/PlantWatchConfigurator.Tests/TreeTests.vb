@@ -117,6 +117,16 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub Variables_NewPLCTagWithoutGroupAddressOrTypeIsRefused()
+        Main.NewVariableToolStripMenuItem.PerformClick()
+        With Main.UclVariableEditor
+            .txtName.Text = "Speed" : .cboType.Text = "PLC Tag"
+            Assert.True(ShowsMessageBox(Sub() Click(.cmdOK)))
+        End With
+        Assert.Equal(1, intCurrentNumberOfVars)
+    End Sub
+
+    <Fact>
     Public Sub ImportVariables_AppendFromAChosenFile()
         Dim file As String = Path.GetFullPath("import.txt")
         IO.File.WriteAllLines(file, {"ImportFileFormat", "Speed", "Line speed", "Local", "Greeting", "", "Local", "Feed", "Feed rate", "Local"})
