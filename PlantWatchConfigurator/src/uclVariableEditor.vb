@@ -148,7 +148,7 @@ Public Class uclVariableEditor
             End If
 
             'Manage array members if necessary
-            If strVarType(intCurrentVarIndex) = "Array" Then
+            If strVarType(intCurrentVarIndex) = "Array" And TreeEditOrNewMode = "Edit" Then
                 If cboType.Text <> "Array" Then
                     'an array is changed to a non-array type so we have to delete the array members
                     ArrayVar_ArrayMembers_Delete(strVarName(intCurrentVarIndex), 1, CShort(strVarArrayLength(intCurrentVarIndex)))

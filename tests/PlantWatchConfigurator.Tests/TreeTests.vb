@@ -127,6 +127,18 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub Variables_NewArrayOnASlotLeftWithABlankLength()
+        ' An import that replaced the list leaves the next slot with the blank length of a Local variable.
+        strVarArrayLength(intCurrentNumberOfVars + 1) = ""
+        Main.NewVariableToolStripMenuItem.PerformClick()
+        With Main.UclVariableEditor
+            .txtName.Text = "Counts" : .cboType.Text = "Array" : .txtArrayLength.Text = "2"
+            Click(.cmdOK)
+        End With
+        Assert.Equal({"Greeting", "Counts", "Counts_1", "Counts_2"}, Enumerable.Range(1, intCurrentNumberOfVars).Select(Function(i) strVarName(i)))
+    End Sub
+
+    <Fact>
     Public Sub ImportVariables_AppendFromAChosenFile()
         Dim file As String = Path.GetFullPath("import.txt")
         IO.File.WriteAllLines(file, {"ImportFileFormat", "Speed", "Line speed", "Local", "Greeting", "", "Local", "Feed", "Feed rate", "Local"})
