@@ -128,9 +128,9 @@ Public Class uclOPCGroupVarEditor
         Next i
         If blnVarFound = False Then Exit Sub
 
-        ' Only a variable already typed OPC is saved; any other type shows a note and nothing
-        ' changes.
-        If strVarType(intCurrentVarIndex) <> "OPC" Then
+        ' Only an OPC or a Local variable is saved, the Local one becoming OPC; any other type
+        ' shows a note and nothing changes.
+        If strVarType(intCurrentVarIndex) <> "OPC" And strVarType(intCurrentVarIndex) <> "Local" Then
             MsgBox("Note that variable " & strVarName(intCurrentVarIndex) & " is not declared as an OPC variable: ")
         Else
 

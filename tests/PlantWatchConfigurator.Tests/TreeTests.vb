@@ -243,6 +243,17 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub OPCGroupVariable_NewLinkAttachesALocalVariable()
+        intCurrentNumberOf_OPC_Groups = 1 : strOPC_Group_Name(1) = "G1" : intCurrentOPCGroupIndex = 1
+        With Main.UclOPCGroupVarEditor
+            .InitData()
+            .cboVar.Text = "Greeting" : .txtOPCItemAddress.Text = "Item.A"
+            Assert.False(ShowsMessageBox(Sub() Click(.cmdOK)))
+        End With
+        Assert.Equal({"OPC", "G1", "Item.A"}, {strVarType(1), strVarOPCGroupName(1), strVarOPCAddress(1)})
+    End Sub
+
+    <Fact>
     Public Sub LogicCharts_CopyRenameReorderMoveDelete()
         intCurrentNumberOfStations = 1 : strStationName(1) = "Station1" : intCurrentStationIndex = 1
         intCurrentNumberOfDevices = 2 : strDeviceName(2) = "Tick2s" : strDeviceType(2) = "Interval"
