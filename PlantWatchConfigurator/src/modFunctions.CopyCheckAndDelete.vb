@@ -212,6 +212,13 @@ Partial Module modFunctions
                 strVarArrayLength(myOffset + x) = ""
                 strVarOPCGroupName(myOffset + x) = ""
                 strVarOPCAddress(myOffset + x) = ""
+                strVarPLCGroupName(myOffset + x) = ""
+                strVarPLCAddress(myOffset + x) = ""
+                strVarPLCItemAddress(myOffset + x) = ""
+                strVarPLCDataType(myOffset + x) = ""
+                strVarIORack(myOffset + x) = ""
+                strVarIOSlot(myOffset + x) = ""
+                strVarIOInput(myOffset + x) = ""
             Next
 
             intCurrentNumberOfVars = intCurrentNumberOfVars + aCounter

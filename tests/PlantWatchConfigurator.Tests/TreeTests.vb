@@ -139,6 +139,20 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub Variables_GrowingAnArrayGivesItsNewMemberNoIO()
+        Main.NewVariableToolStripMenuItem.PerformClick()
+        With Main.UclVariableEditor
+            .txtName.Text = "Counts" : .cboType.Text = "Array" : .txtArrayLength.Text = "1" : Click(.cmdOK)
+            .txtName.Text = "Sensor" : .cboType.Text = "Local" : Click(.cmdOK)
+        End With
+        strVarIORack(4) = "1" : strVarIOSlot(4) = "2" : strVarIOInput(4) = "3"     ' as pwVariable.txt gives an IO input
+        Main.RefreshTreeData()
+        ClickNode(Node("Variables", "Counts"))
+        Main.UclVariableEditor.txtArrayLength.Text = "2" : Click(Main.UclVariableEditor.cmdOK)
+        Assert.Equal({"Counts_2", "", "Sensor", "1"}, {strVarName(4), strVarIORack(4), strVarName(5), strVarIORack(5)})
+    End Sub
+
+    <Fact>
     Public Sub ImportVariables_AppendFromAChosenFile()
         Dim file As String = Path.GetFullPath("import.txt")
         IO.File.WriteAllLines(file, {"ImportFileFormat", "Speed", "Line speed", "Local", "Greeting", "", "Local", "Feed", "Feed rate", "Local"})
