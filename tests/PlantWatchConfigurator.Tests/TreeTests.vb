@@ -153,6 +153,19 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub Variables_DeletingOneMovesTheNextWithItsPLCTag()
+        Main.NewVariableToolStripMenuItem.PerformClick()
+        With Main.UclVariableEditor
+            .txtName.Text = "A" : .cboType.Text = "Local" : Click(.cmdOK)
+            .txtName.Text = "P" : .cboType.Text = "PLC Tag" : .cboPLCGroup.Text = "Fast" : .txtPLCItem.Text = "N7:0" : .cboPLCDataType.Text = "INT" : Click(.cmdOK)
+        End With
+        Main.RefreshTreeData()
+        ClickNode(Node("Variables", "A"))
+        Click(Main.UclVariableEditor.cmdDelete)
+        Assert.Equal({"P", "Fast", "N7:0", "INT"}, {strVarName(2), strVarPLCGroupName(2), strVarPLCItemAddress(2), strVarPLCDataType(2)})
+    End Sub
+
+    <Fact>
     Public Sub ImportVariables_AppendFromAChosenFile()
         Dim file As String = Path.GetFullPath("import.txt")
         IO.File.WriteAllLines(file, {"ImportFileFormat", "Speed", "Line speed", "Local", "Greeting", "", "Local", "Feed", "Feed rate", "Local"})
