@@ -133,9 +133,8 @@ Partial Module modLogicFunctions
             Else
                 LogRecord("error", "ExecuteIfThen", "Bad variable reference chart " & Str(ChartIndex) & "Cell = " & Str(CellIndex))
             End If
-            ' Only numeric values shorter than five characters are used: "99.5" gives 99.5, while
-            ' "100.25" gives -1, so adding 3 to "100.25" stores 2.
-            If IsNumeric(Result1) And Len(Result1) < 5 Then
+            ' A value that is not numeric gives -1, so adding 3 to it stores 2.
+            If IsNumeric(Result1) Then
                 Result1Number = CDbl(Result1)
             Else
                 Result1Number = -1
@@ -222,7 +221,7 @@ Partial Module modLogicFunctions
         Dim intValue2 As Double
         Dim result As String
         Dim result1 As String
-        Dim ColonPos1, ColonPos2, tempLength, tempCount, result1int As Integer
+        Dim ColonPos1, ColonPos2, tempLength, tempCount As Integer, result1int As Double
         Dim result2 As String
         Dim resultnumber As Double
         Dim strResultType As String = ""
@@ -264,10 +263,9 @@ Partial Module modLogicFunctions
         Else
             LogRecord("error", "ExecuteMath", "Bad variable reference chart " & Str(ChartIndex) & "Cell = " & Str(CellIndex))
         End If
-        ' Only numeric values shorter than five characters are used, and anything else gives -1.
-        ' An increment takes "9999" to 10000, but the next increment from "10000" stores 0.
-        If IsNumeric(result1) And Len(result1) < 5 Then
-            result1int = CInt(result1)
+        ' A value that is not numeric gives -1, so an increment from it stores 0.
+        If IsNumeric(result1) Then
+            result1int = CDbl(result1)
         Else
             result1int = -1
         End If

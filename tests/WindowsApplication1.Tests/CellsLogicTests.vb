@@ -56,6 +56,22 @@ Public Class CellsLogicTests
         Assert.Equal("above", VarValue("Above"))   ' compared as numbers, not rounded to whole ones
     End Sub
 
+    ''' <summary>Math and IfThen cells take an output value of five or more characters as the number it is.</summary>
+    <Fact>
+    Public Sub MathAndIfThenCellsCountOnFromFiveDigits()
+        ReadChart({"Counter", "Total"}, "Big",
+            {"1", "Count", "", "Math", "Constant", "1", "", "", "Constant", "", "IncrementAsNumber", "Counter", "Constant", "0", "", ""},
+            {"2", "Add", "", "IfThen", "Constant", "1", "=", "Constant", "1", "Constant", "5", "AddAsNumbers", "Total"})
+        Ui(Sub()
+               SetVarRunTimeValue(GetVariableIndex("Counter"), "10000", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Total"), "100.25", 0, 0)
+           End Sub)
+
+        Run("Big", "")
+
+        Assert.Equal({"10001", "105.25"}, {VarValue("Counter"), VarValue("Total").Trim()})
+    End Sub
+
     ''' <summary>Mid counts from 1: a start of 0 is refused (the destination keeps its value) and the chart goes on; a length past the end takes the rest.</summary>
     <Fact>
     Public Sub SubStringRefusesAStartBeforeTheFirstCharacter()
