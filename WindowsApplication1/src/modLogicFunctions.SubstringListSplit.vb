@@ -333,8 +333,8 @@ Partial Module modLogicFunctions
             End If
 
             ' The output is the 1-based index where the match was found, not the stored value.
-            ' Later members move up one slot, and the last slot gets the default value. This
-            ' branch leaves intVarListItemCount as it is.
+            ' Later members move up one slot, the last slot gets the default value, and the count
+            ' drops by one.
             If strOperation = "ExtractFromFoundPosition" Then
                 blnOperationSuccess = False
                 strDetailedLoggingMessage = "Source=" & strSource & ",DefaultValue=" & strDefaultValue_Output & ", Operation=" & strOperation & ", List Array Variable=" & strArrayName & ",Length" &
@@ -357,6 +357,7 @@ Partial Module modLogicFunctions
                         SetArrayVarRunTimeValue(CInt(strOutputVariable), strOutputValue, i - 1, ChartIndex, CellIndex)
                     Next
                     SetArrayVarRunTimeValue(CInt(strOutputVariable), strDefaultValue_Output, intPosition, ChartIndex, CellIndex)
+                    intVarListItemCount(CInt(strOutputVariable)) = intVarListItemCount(CInt(strOutputVariable)) - 1
                 Else
                     strOutputValue = "-1"
                     SetVarRunTimeValue(intOutputVariable, strOutputValue, ChartIndex, CellIndex, "")

@@ -72,6 +72,24 @@ Public Class CellsLogicTests
         Assert.Equal({"10001", "105.25"}, {VarValue("Counter"), VarValue("Total").Trim()})
     End Sub
 
+    ''' <summary>A member taken out where it is found leaves one member fewer: the end extract then takes the member that moved up.</summary>
+    <Fact>
+    Public Sub ListExtractFromFoundPositionCountsTheMemberOut()
+        ReadChart({"Queue", "Queue_1", "Queue_2", "Queue_3", "Found", "Last"}, "Take",
+            {"1", "TakeFound", "", "List", "Device", "", "Constant", "-", "ExtractFromFoundPosition", "Queue", "3", "Found"},
+            {"2", "TakeLast", "", "List", "Device", "", "Constant", "-", "ExtractFromEndPosition", "Queue", "3", "Last"})
+        Ui(Sub()
+               SetVarRunTimeValue(GetVariableIndex("Queue_1"), "A", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Queue_2"), "B", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Queue_3"), "-", 0, 0)
+               intVarListItemCount(GetVariableIndex("Queue")) = 2
+           End Sub)
+
+        Run("Take", "A")
+
+        Assert.Equal({"1", "B"}, {VarValue("Found"), VarValue("Last")})
+    End Sub
+
     ''' <summary>Mid counts from 1: a start of 0 is refused (the destination keeps its value) and the chart goes on; a length past the end takes the rest.</summary>
     <Fact>
     Public Sub SubStringRefusesAStartBeforeTheFirstCharacter()
