@@ -33,7 +33,7 @@ Partial Module modLogicFunctions
         Dim arraylengthtempindex As Integer, arraylengthvalue As Integer
         Dim strSchema As String
 
-        strSchema = DBBrowser_Rtn_SchemaName(1, strLogicCell_DBBrowser_Table(ChartIndex, CellIndex))
+        strSchema = DBBrowser_Rtn_SchemaName(xy, strLogicCell_DBBrowser_Table(ChartIndex, CellIndex))
 
         intWhereRowIndex = CInt(strLogicCell_DBBrowser_ChildIndex(ChartIndex, CellIndex))
 

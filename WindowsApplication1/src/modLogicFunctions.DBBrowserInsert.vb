@@ -32,7 +32,7 @@ Partial Module modLogicFunctions
     Public Function DBBrowser_Insert(ByVal ChartIndex As Integer, ByVal Cellindex As Integer) As Integer
         Dim DBInstance As String = CStr(intLogicCell_DBBrowser_DatabaseIndex(ChartIndex, Cellindex))
         Dim ChildArrayIndex As Integer = CInt(strLogicCell_DBBrowser_ChildIndex(ChartIndex, Cellindex))
-        Dim SchemaName As String = DBBrowser_Rtn_SchemaName(1, strLogicCell_DBBrowser_Table(ChartIndex, Cellindex))
+        Dim SchemaName As String = DBBrowser_Rtn_SchemaName(DBInstance, strLogicCell_DBBrowser_Table(ChartIndex, Cellindex))
 
 
         Dim i As Integer

@@ -25,7 +25,7 @@ Partial Module modLogicFunctions
         Dim intTempVarIndex As Integer
         Dim intArrayLengthVarIndex As Integer
         '***************************************************************************
-        TempDBName = DBBrowser_Rtn_SchemaName(1, strLogicCell_DBBrowser_Table(ChartIndex, CellIndex))
+        TempDBName = DBBrowser_Rtn_SchemaName(intLogicCell_DBBrowser_DatabaseIndex(ChartIndex, CellIndex), strLogicCell_DBBrowser_Table(ChartIndex, CellIndex))
 
         ConvArrayLength = CStr(intLogicCell_DBBrowser_DatabaseIndex(ChartIndex, CellIndex))
 

@@ -44,6 +44,7 @@ Public Module OutsideConfig
                MbusNeedToWrite = False
                For i As Integer = 1 To intCurrentNumberOfDBBrowserDatabases
                    If myDBBrowserODBCConnection(i) IsNot Nothing Then myDBBrowserODBCConnection(i).Close()
+                   DBBrowseDatabase_ConnectionState(i) = ""   ' as at a fresh start: the next start's connection test skips it until it is reached
                Next
            End Sub)
     End Sub

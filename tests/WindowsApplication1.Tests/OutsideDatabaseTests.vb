@@ -91,6 +91,18 @@ Public Class OutsideDatabaseTests
         Assert.True(WaitFor(Function() VarValue("DBStatus") = "Connected", 5))
     End Sub
 
+    ''' <summary>A Delete cell on the second database of the file (the first one not reachable) takes the table's schema from the second.</summary>
+    <Fact>
+    Public Sub ADeleteOnTheSecondDatabaseTakesTheSchemaFromIt()
+        Sql("INSERT INTO parts VALUES ('P-2', 5)")
+        Dim deletePart As String() = Cell("Delete", {"False", "", "", "", "", "False", ""}, {"", "partno", "String", "20", "", "= '%PartNo%'"})
+        deletePart(1) = "PWDB2"
+        OutsideConfig.Chart(cfg, "Gone", deletePart)
+        Start(Odbc.Replace("Port=5432", "Port=1"), "PWDB2", "plant database", Odbc, "30", "ODBC", "select 1", "60", "No", "no", "", "", "", "")
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("PartNo"), "P-2", 0, 0))
+        Assert.True(WaitFor(Function() CLng(Sql("SELECT count(*) FROM parts WHERE partno = 'P-2'")) = 0, 5), "deleted")
+    End Sub
+
     <Fact>
     Public Sub RefusedConnection_FailsToConnectAndTheCellsDoNotRun()
         Start(Odbc.Replace("Port=5432", "Port=1"))
