@@ -96,10 +96,10 @@ Partial Module modLogicFunctions
         End If
 
         If strLogicCell_IfThen_Compare_Operator(ChartIndex, CellIndex) = "LogicalOr2Tags" Then
-            ' Implicit String-to-Integer conversion outside any Try, so a non-numeric value throws
-            ' out of ExecuteIfThen. Only a value equal to 1 counts as true, and "2" is false.
-            intValue = theData
-            intValue2 = strResultValue
+            ' A value that is not numeric, such as an empty tag, counts as 0. Only a value equal
+            ' to 1 counts as true, and "2" is false.
+            intValue = If(IsNumeric(theData), CInt(theData), 0)
+            intValue2 = If(IsNumeric(strResultValue), CInt(strResultValue), 0)
             If intValue = 1 Or intValue2 = 1 Then
                 strLogicCell_IfThen_Passed = True
             Else
@@ -108,8 +108,8 @@ Partial Module modLogicFunctions
         End If
 
         If strLogicCell_IfThen_Compare_Operator(ChartIndex, CellIndex) = "LogicalAnd2Tags" Then
-            intValue = theData
-            intValue2 = strResultValue
+            intValue = If(IsNumeric(theData), CInt(theData), 0)
+            intValue2 = If(IsNumeric(strResultValue), CInt(strResultValue), 0)
             If intValue = 1 And intValue2 = 1 Then
                 strLogicCell_IfThen_Passed = True
             Else

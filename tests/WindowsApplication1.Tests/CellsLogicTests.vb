@@ -165,6 +165,21 @@ Public Class CellsLogicTests
         Assert.Equal("raised", VarValue("Either"))
     End Sub
 
+    ''' <summary>The IfThen cell's LogicalOr2Tags takes an empty tag as not set too: the other tag's 1 passes it.</summary>
+    <Fact>
+    Public Sub IfThenLogicalOrTakesAnEmptyTagAsNotSet()
+        ReadChart({"Alarm1", "Alarm2", "Either"}, "OrThen",
+            {"1", "AnyAlarm", "", "IfThen", "Variable", "Alarm1", "LogicalOr2Tags", "Variable", "Alarm2", "Constant", "raised", "SetToValue", "Either"})
+        Ui(Sub()
+               SetVarRunTimeValue(GetVariableIndex("Alarm1"), "", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Alarm2"), "1", 0, 0)
+           End Sub)
+
+        Run("OrThen", "")
+
+        Assert.Equal("raised", VarValue("Either"))
+    End Sub
+
     ''' <summary>A Dir with one result variable writes its status: Pass when a file matches, Fail when none does.</summary>
     <Fact>
     Public Sub FileManagerDirWritesItsStatus()
