@@ -220,13 +220,13 @@ Partial Module modLogicFunctions
                 SetVarRunTimeValue(intOutputVariable, strOutputValue, ChartIndex, CellIndex, "")
                 ' Shift from the highest slot down so each slot is read before it is overwritten.
                 ' With capacity 3 and list A,B,C, inserting X puts C in the output variable and
-                ' leaves X,A,B. The count goes up by one on every insert.
+                ' leaves X,A,B. The count goes up by one on every insert until it reaches the length.
                 For i = intPosition To 2 Step -1
                     strOutputValue = GetArrayVarRunTimeValue(CInt(strOutputVariable), (i - 1), ChartIndex, CellIndex)
                     SetArrayVarRunTimeValue(CInt(strOutputVariable), strOutputValue, i, ChartIndex, CellIndex)
                 Next
                 SetArrayVarRunTimeValue(CInt(strOutputVariable), strSource, 1, ChartIndex, CellIndex)
-                intVarListItemCount(CInt(strOutputVariable)) = intVarListItemCount(CInt(strOutputVariable)) + 1
+                If intVarListItemCount(CInt(strOutputVariable)) < intPosition Then intVarListItemCount(CInt(strOutputVariable)) = intVarListItemCount(CInt(strOutputVariable)) + 1
             End If
 
             If strOperation = "InsertIntoEndPosition" Then
