@@ -239,8 +239,10 @@ Partial Module modLogicFunctions
                 strOutputValue = GetArrayVarRunTimeValue(CInt(strOutputVariable), intPosition, ChartIndex, CellIndex)
                 SetVarRunTimeValue(intOutputVariable, strOutputValue, ChartIndex, CellIndex, "")
                 ' The count is raised first, so the new value lands one slot past the old last
-                ' member. With a count of 2 it is written to slot 3.
-                intVarListItemCount(CInt(strOutputVariable)) = intVarListItemCount(CInt(strOutputVariable)) + 1
+                ' member. With a count of 2 it is written to slot 3. On a full list the count stays
+                ' at the length, and the new value replaces the last member, which the output
+                ' variable received.
+                If intVarListItemCount(CInt(strOutputVariable)) < intPosition Then intVarListItemCount(CInt(strOutputVariable)) = intVarListItemCount(CInt(strOutputVariable)) + 1
                 SetArrayVarRunTimeValue(CInt(strOutputVariable), strSource, intVarListItemCount(CInt(strOutputVariable)), ChartIndex, CellIndex)
             End If
 

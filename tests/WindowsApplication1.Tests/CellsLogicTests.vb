@@ -90,12 +90,13 @@ Public Class CellsLogicTests
         Assert.Equal({"1", "B"}, {VarValue("Found"), VarValue("Last")})
     End Sub
 
-    ''' <summary>A full list keeps its length: an insert at the start pushes the last member out, and the count stays at the length.</summary>
+    ''' <summary>A full list keeps its length: an insert at the start pushes the last member out, an insert at the end replaces it, and the count stays at the length.</summary>
     <Fact>
     Public Sub ListInsertsIntoAFullListKeepItsLength()
-        ReadChart({"Queue", "Queue_1", "Queue_2", "Queue_3", "Pushed", "Count"}, "Full",
+        ReadChart({"Queue", "Queue_1", "Queue_2", "Queue_3", "Pushed", "Replaced", "Count"}, "Full",
             {"1", "PushStart", "", "List", "Device", "", "Constant", "-", "InsertIntoStartPosition", "Queue", "2", "Pushed"},
-            {"2", "Count", "", "List", "Device", "", "Constant", "-", "GetCurrentCount", "Queue", "2", "Count"})
+            {"2", "PushEnd", "", "List", "Constant", "Y", "Constant", "-", "InsertIntoEndPosition", "Queue", "2", "Replaced"},
+            {"3", "Count", "", "List", "Device", "", "Constant", "-", "GetCurrentCount", "Queue", "2", "Count"})
         Ui(Sub()
                SetVarRunTimeValue(GetVariableIndex("Queue_1"), "A", 0, 0)
                SetVarRunTimeValue(GetVariableIndex("Queue_2"), "B", 0, 0)
@@ -105,8 +106,8 @@ Public Class CellsLogicTests
 
         Run("Full", "X")
 
-        Assert.Equal({"X", "A", "-"}, {VarValue("Queue_1"), VarValue("Queue_2"), VarValue("Queue_3")})
-        Assert.Equal({"B", "2"}, {VarValue("Pushed"), VarValue("Count")})
+        Assert.Equal({"X", "Y", "-"}, {VarValue("Queue_1"), VarValue("Queue_2"), VarValue("Queue_3")})
+        Assert.Equal({"B", "A", "2"}, {VarValue("Pushed"), VarValue("Replaced"), VarValue("Count")})
     End Sub
 
     ''' <summary>Mid counts from 1: a start of 0 is refused (the destination keeps its value) and the chart goes on; a length past the end takes the rest.</summary>
