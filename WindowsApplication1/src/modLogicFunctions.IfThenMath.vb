@@ -419,7 +419,7 @@ Partial Module modLogicFunctions
                         myStartIndex = 0
                         myLength = 0
                         If IsNumeric(strLogicCell_Math_ClearStartIndex(ChartIndex, CellIndex)) Then
-                            ' The start index is 1-based in the cell settings and is made 0-based
+                            ' The start index is 1-based in the cell settings and is kept one lower
                             ' here. A non-numeric start or length sets -1, which skips clearing.
                             myStartIndex = CInt(strLogicCell_Math_ClearStartIndex(ChartIndex, CellIndex)) - 1
                         Else
@@ -431,7 +431,9 @@ Partial Module modLogicFunctions
                             myStartIndex = -1
                         End If
                         If myStartIndex > -1 Then
-                            For k As Integer = myStartIndex To myStartIndex + myLength
+                            ' The slots from the start for the length: start 3 and length 4 clear
+                            ' slots 3 through 6, as the configurator checks them.
+                            For k As Integer = myStartIndex + 1 To myStartIndex + myLength
                                 ' Each slot receives the first source value, so an empty source
                                 ' blanks them.
                                 SetArrayVarRunTimeValue(strLogicCell_Math_Variable(ChartIndex, CellIndex), theData, k, ChartIndex, CellIndex)

@@ -110,6 +110,22 @@ Public Class CellsLogicTests
         Assert.Equal({"B", "A", "2"}, {VarValue("Pushed"), VarValue("Replaced"), VarValue("Count")})
     End Sub
 
+    ''' <summary>ClearArrayVariable clears the slots from the start for the length: start 2, length 1 clears slot 2 only.</summary>
+    <Fact>
+    Public Sub MathClearsItsSlots()
+        ReadChart({"Arr", "Arr_1", "Arr_2", "Arr_3"}, "ClearArr",
+            {"1", "Clear", "", "Math", "Constant", "", "", "", "Constant", "", "ClearArrayVariable", "Arr", "Constant", "0", "2", "1"})
+        Ui(Sub()
+               SetVarRunTimeValue(GetVariableIndex("Arr_1"), "a", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Arr_2"), "b", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Arr_3"), "c", 0, 0)
+           End Sub)
+
+        Run("ClearArr", "")
+
+        Assert.Equal({"a", "", "c"}, {VarValue("Arr_1"), VarValue("Arr_2"), VarValue("Arr_3")})
+    End Sub
+
     ''' <summary>Mid counts from 1: a start of 0 is refused (the destination keeps its value) and the chart goes on; a length past the end takes the rest.</summary>
     <Fact>
     Public Sub SubStringRefusesAStartBeforeTheFirstCharacter()
