@@ -182,10 +182,10 @@ Partial Module modLogicFunctions
                     SetVarRunTimeValue(strLogicCell_IfThen_ResultOutputVariable(ChartIndex, CellIndex), resultstring, ChartIndex, CellIndex, "")
                 End If
                 If strResultVarType = "Number" Then
-                    ' Str puts a leading space before non-negative numbers, so 5 is stored as "
-                    ' 5"; ExecuteMath stores the same number as "5".
-                    SetVarRunTimeValue(strLogicCell_IfThen_ResultOutputVariable(ChartIndex, CellIndex), Str(S1), ChartIndex, CellIndex, "")
-                    resultstring = Str(S1)
+                    ' CStr puts no leading space before the number, so 5 is stored as "5", as
+                    ' ExecuteMath stores it.
+                    SetVarRunTimeValue(strLogicCell_IfThen_ResultOutputVariable(ChartIndex, CellIndex), CStr(S1), ChartIndex, CellIndex, "")
+                    resultstring = CStr(S1)
                 End If
 
             Catch
@@ -400,7 +400,7 @@ Partial Module modLogicFunctions
 
             If strResultType = "Number" Then
                 ' Implicit Double-to-String conversion, so 5 is stored as "5" with no leading
-                ' space, unlike ExecuteIfThen.
+                ' space, as in ExecuteIfThen.
                 result2 = resultnumber
             End If
             ' An empty strResultType means no operator matched or the divisor was zero, and

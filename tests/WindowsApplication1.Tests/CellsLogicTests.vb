@@ -126,6 +126,22 @@ Public Class CellsLogicTests
         Assert.Equal({"a", "", "c"}, {VarValue("Arr_1"), VarValue("Arr_2"), VarValue("Arr_3")})
     End Sub
 
+    ''' <summary>An IfThen sum is stored as the plain number, so a later text compare with that number passes.</summary>
+    <Fact>
+    Public Sub IfThenStoresThePlainNumber()
+        ReadChart({"Total", "Matched"}, "Plain",
+            {"1", "Add", "", "IfThen", "Constant", "1", "=", "Constant", "1", "Constant", "3", "AddAsNumbers", "Total"},
+            {"2", "Is5", "", "IfThen", "Variable", "Total", "=", "Constant", "5", "Constant", "yes", "SetToValue", "Matched"})
+        Ui(Sub()
+               SetVarRunTimeValue(GetVariableIndex("Total"), "2", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Matched"), "no", 0, 0)
+           End Sub)
+
+        Run("Plain", "")
+
+        Assert.Equal({"5", "yes"}, {VarValue("Total"), VarValue("Matched")})
+    End Sub
+
     ''' <summary>Mid counts from 1: a start of 0 is refused (the destination keeps its value) and the chart goes on; a length past the end takes the rest.</summary>
     <Fact>
     Public Sub SubStringRefusesAStartBeforeTheFirstCharacter()
