@@ -271,14 +271,17 @@ Partial Module modLogicFunctions
         End If
         ' The target index is read only after the source array value has been fetched with the
         ' source index, so arrayIndex can be reused only in this order. These conversions sit
-        ' outside the Try, so a non-numeric index throws out of ExecuteMath.
+        ' outside the Try, so a non-numeric constant index throws out of ExecuteMath. A variable
+        ' index that is not numeric, such as an empty one, gives 0, which names no slot: nothing
+        ' is written, the error is logged and the chart goes on.
         If strLogicCell_Math_Operator(ChartIndex, CellIndex) = "SetArrayVariableToValue" Then
             If strLogicCell_Math_Variable_ArrayIndex_Type(ChartIndex, CellIndex) = "Constant" Then
                 arrayIndex = strLogicCell_Math_Variable_ArrayIndex(ChartIndex, CellIndex)
             End If
             If strLogicCell_Math_Variable_ArrayIndex_Type(ChartIndex, CellIndex) = "Variable" Then
                 tempCount = strLogicCell_Math_Variable_ArrayIndex(ChartIndex, CellIndex)
-                arrayIndex = GetVarRunTimeValue(tempCount, ChartIndex, CellIndex, "")
+                myStr = GetVarRunTimeValue(tempCount, ChartIndex, CellIndex, "")
+                arrayIndex = If(IsNumeric(myStr), CInt(myStr), 0)
             End If
         End If
 

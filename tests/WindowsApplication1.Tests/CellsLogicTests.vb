@@ -142,6 +142,23 @@ Public Class CellsLogicTests
         Assert.Equal({"5", "yes"}, {VarValue("Total"), VarValue("Matched")})
     End Sub
 
+    ''' <summary>SetArrayVariableToValue with an empty index variable writes no slot and the chart goes on.</summary>
+    <Fact>
+    Public Sub MathSetArrayWithAnEmptyIndexGoesOn()
+        ReadChart({"Slot", "Slot_1", "Idx", "After"}, "EmptyIdx",
+            {"1", "Put", "", "Math", "Constant", "v", "", "", "Constant", "", "SetArrayVariableToValue", "Slot", "Variable", "Idx", "", ""},
+            {"2", "Next", "", "Math", "Constant", "went on", "", "", "Constant", "", "SetVariableToValue", "After", "Constant", "0", "", ""})
+        Ui(Sub()
+               SetVarRunTimeValue(GetVariableIndex("Slot_1"), "-", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("Idx"), "", 0, 0)
+               SetVarRunTimeValue(GetVariableIndex("After"), "-", 0, 0)
+           End Sub)
+
+        Run("EmptyIdx", "")
+
+        Assert.Equal({"-", "went on"}, {VarValue("Slot_1"), VarValue("After")})
+    End Sub
+
     ''' <summary>Mid counts from 1: a start of 0 is refused (the destination keeps its value) and the chart goes on; a length past the end takes the rest.</summary>
     <Fact>
     Public Sub SubStringRefusesAStartBeforeTheFirstCharacter()
