@@ -104,6 +104,13 @@ Partial Module modFunctions
                 strVarArrayLength(intCurrentNumberOfVars) = ""
                 strVarOPCGroupName(intCurrentNumberOfVars) = ""
                 strVarOPCAddress(intCurrentNumberOfVars) = ""
+                strVarPLCGroupName(intCurrentNumberOfVars) = ""
+                strVarPLCAddress(intCurrentNumberOfVars) = ""
+                strVarPLCItemAddress(intCurrentNumberOfVars) = ""
+                strVarPLCDataType(intCurrentNumberOfVars) = ""
+                strVarIORack(intCurrentNumberOfVars) = ""
+                strVarIOSlot(intCurrentNumberOfVars) = ""
+                strVarIOInput(intCurrentNumberOfVars) = ""
             End If
         Next
 

@@ -145,6 +145,10 @@ Public Class uclVariableEditor
                 strVarType(intCurrentVarIndex) = cboType.Text
                 strVarPLCGroupName(intCurrentVarIndex) = cboPLCGroup.Text
                 strVarPLCDataType(intCurrentVarIndex) = cboPLCDataType.Text
+                strVarPLCAddress(intCurrentVarIndex) = ""
+                strVarIORack(intCurrentVarIndex) = ""
+                strVarIOSlot(intCurrentVarIndex) = ""
+                strVarIOInput(intCurrentVarIndex) = ""
             End If
 
             'Manage array members if necessary

@@ -153,6 +153,19 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub Variables_NewArrayOnSlotsLeftWithIOGetsNoIO()
+        ' An import that replaced a list of IO variables leaves their rack, slot and input on the slots past the count.
+        For i = 2 To 3
+            strVarIORack(i) = "1" : strVarIOSlot(i) = "2" : strVarIOInput(i) = CStr(i)
+        Next
+        Main.NewVariableToolStripMenuItem.PerformClick()
+        With Main.UclVariableEditor
+            .txtName.Text = "Counts" : .cboType.Text = "Array" : .txtArrayLength.Text = "1" : Click(.cmdOK)
+        End With
+        Assert.Equal({"Counts", "", "", "", "Counts_1", "", "", ""}, {strVarName(2), strVarIORack(2), strVarIOSlot(2), strVarIOInput(2), strVarName(3), strVarIORack(3), strVarIOSlot(3), strVarIOInput(3)})
+    End Sub
+
+    <Fact>
     Public Sub Variables_DeletingOneMovesTheNextWithItsPLCTag()
         Main.NewVariableToolStripMenuItem.PerformClick()
         With Main.UclVariableEditor
