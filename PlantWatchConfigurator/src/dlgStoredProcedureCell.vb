@@ -34,6 +34,7 @@ Friend Class dlgStoredProcedureCell
 			SaveData()
 		Else
 			Call MsgBox(strMsgBoxResponse)
+			Exit Sub
 		End If
 		' There is no upper bound here. The offset can move past the last result, and the rows
 		' then load empty.
@@ -51,9 +52,10 @@ Friend Class dlgStoredProcedureCell
 		Else
 			blnVarOK = False
 			Call MsgBox(strMsgBoxResponse)
+			Exit Sub
 		End If
-		' The offset moves whether or not the page passed validation. LoadData then refills every
-		' row from the stored arrays, so edits that were not saved are replaced.
+		' The offset moves only once the page has passed validation and is saved, since LoadData
+		' then refills every row from the stored arrays.
 		Inputs_ScrollDown_Offset = Inputs_ScrollDown_Offset + 1
 		Call LoadData()
 	End Sub
@@ -68,6 +70,7 @@ Friend Class dlgStoredProcedureCell
 		Else
 			blnVarOK = False
 			Call MsgBox(strMsgBoxResponse)
+			Exit Sub
 		End If
 		' Keeps the offset at zero or above, so the first row never maps to an item below 1.
 		If Results_ScrollDown_Offset > 0 Then
@@ -86,6 +89,7 @@ Friend Class dlgStoredProcedureCell
 		Else
 			blnVarOK = False
 			Call MsgBox(strMsgBoxResponse)
+			Exit Sub
 		End If
 		If Inputs_ScrollDown_Offset > 0 Then
 			Inputs_ScrollDown_Offset = Inputs_ScrollDown_Offset - 1

@@ -149,6 +149,21 @@ Public Class CellDialogsTests
     End Sub
 
     <Fact>
+    Public Sub StoredProcedureCell_ScrollRefusedForARowLeftBlank_KeepsWhatWasTyped()
+        intCurrentNumberOfDBBDatabases = 1 : strDBB_Database_Name(1) = "Plant"
+        Dim dlg As dlgStoredProcedureCell = Open("StoredProcedure")
+        dlg.cboDatabaseConnection.Text = "Plant" : dlg.txtName.Text = "GetOrder" : dlg.cboNumberOfInputs.Text = "6" : dlg.cboStatus.Text = "Greeting"
+        For r As Short = 1 To 4
+            dlg.txtInputName(r).Text = "in" & r : dlg.cboInputDataSourceType(r).Text = "Constant" : dlg.txtInputConstantSource(r).Text = CStr(r) : dlg.cboInputDataType(r).Text = "Numeric"
+        Next
+        Assert.True(ShowsMessageBox(Sub() Click(dlg.cmdInputsSaveScrollDown)))      ' input 5 is still blank
+        Assert.Equal({"1", "GetOrder", "6", "in1", "1"}, {dlg.lblInputLineNumber(1).Text, dlg.txtName.Text, dlg.cboNumberOfInputs.Text, dlg.txtInputName(1).Text, dlg.txtInputConstantSource(1).Text})
+        dlg.txtInputName(5).Text = "in5" : dlg.cboInputDataSourceType(5).Text = "Constant" : dlg.txtInputConstantSource(5).Text = "5" : dlg.cboInputDataType(5).Text = "Numeric"
+        OkAndReload(dlg, dlg.cmdOK, {"GetOrder", "6"}, "StoredProcedure_Name", "StoredProcedure_NumberOfInputs")
+        Assert.Equal("in1", strLogicCell_StoredProcedureChild_Input_Name(CInt(strLogicCell_StoredProcedure_ChildIndex(1, 2)), 1))
+    End Sub
+
+    <Fact>
     Public Sub PrintBarcodeCell()
         intCurrentNumberOfBCPrinters = 1 : strBCPrinter_Name(1) = "Zebra"
         Dim dlg As dlgPrintBarCodeCell = Open("PrintBarcode")
