@@ -166,6 +166,9 @@ Public Class uclVariableEditor
                 If CShort(strVarArrayLength(intCurrentVarIndex)) > CShort(txtArrayLength.Text) Then
                     ArrayVar_ArrayMembers_AdjustCount_Delete(intCurrentVarIndex, CShort(strVarArrayLength(intCurrentVarIndex)), CShort(txtArrayLength.Text))
                 End If
+            ElseIf cboType.Text = "Array" And TreeEditOrNewMode = "Edit" AndAlso CShort(txtArrayLength.Text) > 0 Then
+                'a non-array type is changed to an array so we have to add the array members
+                Arrayvar_ArrayMembers_AdjustCount_Add(strVarName(intCurrentVarIndex), strVarDescription(intCurrentVarIndex), 0, CShort(txtArrayLength.Text))
             End If
             If TreeEditOrNewMode = "Edit" Then strVarDescription(intCurrentVarIndex) = txtDescription.Text : strVarType(intCurrentVarIndex) = cboType.Text
 

@@ -153,6 +153,20 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub Variables_EditingALocalIntoAnArrayAddsItsMembersAfterIt()
+        Main.NewVariableToolStripMenuItem.PerformClick()
+        With Main.UclVariableEditor
+            .txtName.Text = "Counts" : .cboType.Text = "Local" : Click(.cmdOK)
+            .txtName.Text = "Sensor" : .cboType.Text = "Local" : Click(.cmdOK)
+        End With
+        Main.RefreshTreeData()
+        ClickNode(Node("Variables", "Counts"))
+        Main.UclVariableEditor.cboType.Text = "Array" : Main.UclVariableEditor.txtArrayLength.Text = "2" : Click(Main.UclVariableEditor.cmdOK)
+        Assert.Equal({"Greeting", "Counts", "Counts_1", "Counts_2", "Sensor"}, Enumerable.Range(1, intCurrentNumberOfVars).Select(Function(i) strVarName(i)))
+        Assert.Equal({"Array", "2", "ArrayMember", "Local"}, {strVarType(2), strVarArrayLength(2), strVarType(3), strVarType(5)})
+    End Sub
+
+    <Fact>
     Public Sub Variables_NewArrayOnSlotsLeftWithIOGetsNoIO()
         ' An import that replaced a list of IO variables leaves their rack, slot and input on the slots past the count.
         For i = 2 To 3
