@@ -175,6 +175,16 @@ Public Class uclImportVariable
                                 strVarName(idxCount) = ""
                                 strVarDescription(idxCount) = ""
                                 strVarType(idxCount) = ""
+                                strVarArrayLength(idxCount) = ""
+                                strVarOPCGroupName(idxCount) = ""
+                                strVarOPCAddress(idxCount) = ""
+                                strVarPLCGroupName(idxCount) = ""
+                                strVarPLCAddress(idxCount) = ""
+                                strVarPLCItemAddress(idxCount) = ""
+                                strVarPLCDataType(idxCount) = ""
+                                strVarIORack(idxCount) = ""
+                                strVarIOSlot(idxCount) = ""
+                                strVarIOInput(idxCount) = ""
                             Next
 
                             intCurrentNumberOfVars = 0

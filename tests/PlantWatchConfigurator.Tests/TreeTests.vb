@@ -168,7 +168,7 @@ Public Class TreeTests
 
     <Fact>
     Public Sub Variables_NewArrayOnSlotsLeftWithIOGetsNoIO()
-        ' An import that replaced a list of IO variables leaves their rack, slot and input on the slots past the count.
+        ' Slots past the count that still hold the rack, slot and input of variables that stood there.
         For i = 2 To 3
             strVarIORack(i) = "1" : strVarIOSlot(i) = "2" : strVarIOInput(i) = CStr(i)
         Next
@@ -217,6 +217,22 @@ Public Class TreeTests
         Assert.Equal({"Greeting", "Speed", "Feed"}, ChildTexts(Node("Variables")).Take(3))
         Assert.Equal({"Feed rate", "Local"}, {strVarDescription(3), strVarType(3)})
         Assert.False(Main.UclImportVariable.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ImportVariables_ReplaceGivesTheImportedNoIOOfTheVariablesReplaced()
+        strVarIORack(1) = "1" : strVarIOSlot(1) = "2" : strVarIOInput(1) = "3"     ' as pwVariable.txt gives Greeting an IO input
+        Dim file As String = Path.GetFullPath("import.txt")
+        IO.File.WriteAllLines(file, {"ImportFileFormat", "Speed", "Line speed", "Local"})
+        ClickNode(Node("Variables"), rightButton:=True)
+        Main.ImportVariablesToolStripMenuItem.PerformClick()
+        Main.UclImportVariable.Insert_Option.Checked = True
+        WithModal(Sub() Click(Main.UclImportVariable.btnOkay),
+                  Sub(f)
+                      Descendants(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                      Descendants(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                  End Sub)
+        Assert.Equal({"Speed", "Local", "", "", ""}, {strVarName(1), strVarType(1), strVarIORack(1), strVarIOSlot(1), strVarIOInput(1)})
     End Sub
 
     <Fact>
