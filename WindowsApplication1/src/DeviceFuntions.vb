@@ -354,6 +354,8 @@ Module DeviceFuntions
 			End If
 			If SearchMethodPrefix_Used = True And SearchMethodSuffix_Used = False Then
 				LogRecord("Error", "SocketorComPortProcessInput", "Cannot require prefix without suffix")
+				Remainder = ""
+				Exit Do
 			End If
 			' Suffix-only framing starts each message at the first character and includes the
 			' suffix. For "AB;CD" with ";", "AB;" is queued and "CD" is returned as the remainder.

@@ -10,8 +10,8 @@ Imports System.Net.Sockets
 <Collection("Runtime globals")>
 Public Class CellsDevicesTests
 
-    ''' <summary>A socket device on each port, framed by ";", with the command and status variables Sock*, and the chart OnScan it fires; the second device's names end in 2.</summary>
-    Private Shared Sub SocketConfig(ByVal ParamArray ports As Integer())
+    ''' <summary>A socket device on each port, framed by ";", with the command and status variables Sock*, and the chart OnScan it fires; the second device's names end in 2. Returns the configuration folder.</summary>
+    Private Shared Function SocketConfig(ByVal ParamArray ports As Integer()) As String
         If MainForm Is Nothing Then Begin()
         Dim cfg As String = SampleConfig.UseSampleConfig()
         For k As Integer = 0 To ports.Length - 1
@@ -29,7 +29,8 @@ Public Class CellsDevicesTests
             Next
             Lines(cfg, "pwLogic.txt", True, chart.ToArray())
         Next
-    End Sub
+        Return cfg
+    End Function
 
     <Fact>
     Public Sub SocketDeviceFiresItsChartAndTheChartAnswersThePeer()
@@ -51,6 +52,33 @@ Public Class CellsDevicesTests
             End Using
         Finally
             StopRuntime()
+            peer.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A socket device framed by the prefix "&lt;" and no suffix, which the runtime cannot frame: what the
+    ''' peer sends is dropped, the chart is not fired and the main loop runs on (the stop command acts).
+    ''' </summary>
+    <Fact>
+    Public Sub PrefixWithoutSuffixDropsTheInputAndTheMainLoopRunsOn()
+        Dim peer As New TcpListener(IPAddress.Loopback, 0)
+        peer.Start()
+        Dim devices As String = Path.Combine(SocketConfig(CType(peer.LocalEndpoint, IPEndPoint).Port), "pwDevice.txt")
+        File.WriteAllText(devices, File.ReadAllText(devices).Replace("n" & vbLf & vbLf & "y" & vbLf & ";" & vbLf, "y" & vbLf & "<" & vbLf & "n" & vbLf & vbLf))
+        StartRuntime()
+        Dim answered As IAsyncResult = Nothing
+        Try
+            Using scanner As TcpClient = peer.AcceptTcpClient()
+                scanner.GetStream().Write(Text.Encoding.ASCII.GetBytes("<LOT42;"), 0, 7)
+                Threading.Thread.Sleep(1000)   ' the socket thread reads it and the main loop takes it
+                answered = MainForm.BeginInvoke(New Action(Sub() SetVarRunTimeValue(GetVariableIndex("SockStop"), "1", 0, 0)))
+                Assert.True(answered.AsyncWaitHandle.WaitOne(5000), "main loop runs on")
+                Assert.True(WaitFor(Function() VarValue("SockStatus") = "Stopped", 5))
+                Assert.Equal("0", VarValue("Scanned"))
+            End Using
+        Finally
+            If answered IsNot Nothing AndAlso answered.IsCompleted Then StopRuntime()
             peer.Stop()
         End Try
     End Sub
