@@ -235,9 +235,8 @@ Module DeviceFuntions
 				If bolDevice_Socket_NewDataPresent(intCounter) = True Then
 					strNewDataToProcess = Socket_RemainingDataToProcess(intCounter) & strDevice_Socket_NewDataFromPort(intCounter).ToString
 					Socket_RemainingDataToProcess(intCounter) = SocketOrComportProcessInput(strNewDataToProcess, intCounter, AssociatedDeviceIndexSocket(intCounter), bolDevice_Socket_SearchMethodNumberOfChars_Used(intCounter), CStr(intDevice_Socket_SearchMethodNumberOfChars_NumberOfChars(intCounter)), bolDevice_Socket_SearchMethodPrefix_Used(intCounter), strDevice_Socket_SearchMethodPrefix_Prefix(intCounter), bolDevice_Socket_SearchMethodSuffix_Used(intCounter), strDevice_Socket_SearchMethodSuffix_Suffix(intCounter))
-					bolDevice_Socket_NewDataPresent(intCounter) = False
-				Else
 					strDevice_Socket_NewDataFromPort(intCounter) = ""
+					bolDevice_Socket_NewDataPresent(intCounter) = False
 				End If
 			Next
 		End If
