@@ -1278,8 +1278,9 @@ Module modGeneralFunctions
     Public Sub Modbus_ResetAllOutputs()
 
         Dim i As Integer
+        Dim j As Integer
 
-        If intCurrentNumberOfRacks <= 1 Then Exit Sub
+        If intCurrentNumberOfRacks = 0 Then Exit Sub
 
 
         For i = 1 To intCurrentNumberOfSlots
@@ -1296,6 +1297,7 @@ Module modGeneralFunctions
             '------------------------------------------------------------------
             If strIO_SlotType(1, i) = "8 Dig Ins followed by 8 Dig Outs" Then
 
+                For j = 9 To 16 : strIO_IOLastValue(1, i, j) = "0" : Next j
                 tcpModbusClient_WriteBuffer(1) = 0
                 tcpModbusClient_WriteSlot(1) = i
                 tcpModbusClient_WriteBufferCurrentCount = 1

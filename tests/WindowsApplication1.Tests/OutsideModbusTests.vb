@@ -44,6 +44,17 @@ Public Class OutsideModbusTests
         Assert.True(WaitFor(Function() VarValue("Input3") = "0", 5), "input polled again")
     End Sub
 
+    ''' <summary>Modbus_ResetAllOutputs, which the shutdown (ShutDownPW) and the start run, turns off the output that SetLamp turned on.</summary>
+    <Fact>
+    Public Sub ResetAllOutputs_TurnsTheOutputsOff()
+        Assert.True(WaitFor(Function() rack.Register(OutputWordOfSlot1) = 2, 5), "output written")
+        Ui(Sub()
+               frm.tmrMainLoop.Enabled = False   ' SetLamp would turn it on again
+               Modbus_ResetAllOutputs()
+           End Sub)
+        Assert.True(WaitFor(Function() rack.Register(OutputWordOfSlot1) = 0, 5), "outputs off")
+    End Sub
+
     <Fact>
     Public Sub SilentRack_TimesOutAndIsPolledAgain()
         Assert.True(WaitFor(Function() rack.Requests > 2, 5), "rack polled")
