@@ -2014,7 +2014,7 @@ Module modGeneralFunctions
 
         strTempLineKey = ""
 
-        For i = 1 To intCurrentNumberOfLines
+        For i = 1 To intCurrentNumberOfStations
 
             strSQL2 = "Select Line_Key from Line where Line = @Line"
             myCommand = New SqlCommand(strSQL2, myConnection)
