@@ -523,9 +523,11 @@ Partial Public Class frmDebug
         Next
 
         cboIncommingMsgQue.Items.Clear()
-        For Each item In Client_Debug_ReceivedMessages_Que
-            cboIncommingMsgQue.Items.Add(item)
-        Next
+        SyncLock Client_Debug_ReceivedMessages_Que
+            For Each item In Client_Debug_ReceivedMessages_Que
+                cboIncommingMsgQue.Items.Add(item)
+            Next
+        End SyncLock
 
         cboClientMissedMsgs.Items.Clear()
         For Each dmsg In Client_Debug_ReceivedMissedMessageAlerts_Que

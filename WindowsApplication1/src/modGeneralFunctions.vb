@@ -2413,8 +2413,10 @@ Module modGeneralFunctions
         If Not Client_IncommingData = "Empty" And Not Client_IncommingData = Nothing Then
             Call LogRecord("Client", "UDPProcessIncommingData", Client_IncommingData)
             strLoopCheck = Client_IncommingData
-            Client_Debug_ReceivedMessages_Que.Enqueue(System.DateTime.Now.ToString("MM:dd-hh:mm:ss") & "_" & strLoopCheck)
-            If Client_Debug_ReceivedMessages_Que.Count > 999 Then Client_Debug_ReceivedMessages_Que.Dequeue()
+            SyncLock Client_Debug_ReceivedMessages_Que
+                Client_Debug_ReceivedMessages_Que.Enqueue(System.DateTime.Now.ToString("MM:dd-hh:mm:ss") & "_" & strLoopCheck)
+                If Client_Debug_ReceivedMessages_Que.Count > 999 Then Client_Debug_ReceivedMessages_Que.Dequeue()
+            End SyncLock
 
             'Execute Logic Command
             '-----------------------------------------------------------------------------------------------------------------------------------
@@ -2634,6 +2636,9 @@ Module modGeneralFunctions
             Client_IncommingData = "Empty"
 
         End If
+
+        'A message that no command took is done with too: UDPListen stores the next one only once this is "Empty"
+        If strLoopCheck IsNot Nothing AndAlso Client_IncommingData Is strLoopCheck Then Client_IncommingData = "Empty"
 
     End Sub
 
@@ -2952,13 +2957,17 @@ Module modGeneralFunctions
 
             bytes = udpClient.Receive(groupEP)
             msg = System.Text.Encoding.ASCII.GetString(bytes)
+            'Wait until the main loop has taken the last message (UDPProcessIncommingData sets "Empty")
+            Do Until Client_IncommingData = "Empty" Or Client_IncommingData = Nothing Or ShutDownAll : System.Threading.Thread.Sleep(1) : Loop
             Client_IncommingData = msg
 
 
             Client_TimestampOfLastDataReceived = Now.ToString("HH:mm:ss.fff")
             Client_LastDataReceived = msg
-            Client_Debug_ReceivedMessages_Que.Enqueue(System.DateTime.Now.ToString("MM:dd-hh:mm:ss") & "_" & Client_LastDataReceived)
-            If Client_Debug_ReceivedMessages_Que.Count > 999 Then Client_Debug_ReceivedMessages_Que.Dequeue()
+            SyncLock Client_Debug_ReceivedMessages_Que
+                Client_Debug_ReceivedMessages_Que.Enqueue(System.DateTime.Now.ToString("MM:dd-hh:mm:ss") & "_" & Client_LastDataReceived)
+                If Client_Debug_ReceivedMessages_Que.Count > 999 Then Client_Debug_ReceivedMessages_Que.Dequeue()
+            End SyncLock
 
         End While
 

@@ -83,6 +83,29 @@ Public Class RuntimeStartConnectionsTests
         End Using
     End Sub
 
+    ''' <summary>Two commands that arrive together both act: the second waits for the main loop to take the first.</summary>
+    <Fact>
+    Public Sub RemoteClient_CommandsSentTogetherBothAct()
+        Ui(Sub() strDeviceDisabled(1) = "Yes")   ' Tick1s would set Greeting again
+        Try
+            Threading.Thread.Sleep(1100)   ' a run of SetGreeting queued before Tick1s went off ends first
+            Ui(Sub()
+                   SetVarRunTimeValue(GetVariableIndex("Setpoint"), "0", 0, 0)
+                   SetVarRunTimeValue(GetVariableIndex("Greeting"), "0", 0, 0)
+               End Sub)
+            Using client As New UdpClient()
+                For Each message As String In {"@Input-127.0.0.1-1-1-77-End", "@SetVariable-127.0.0.1-1-1-End"}
+                    client.Send(Text.Encoding.ASCII.GetBytes(message), message.Length, New IPEndPoint(IPAddress.Loopback, ListenPort))
+                Next
+            End Using
+            Assert.True(WaitFor(Function() VarValue("Greeting") = "Pressed", 5), "second command")
+            Assert.True(WaitFor(Function() VarValue("Setpoint") = "77", 5), "first command")
+        Finally
+            Ui(Sub() strDeviceDisabled(1) = "No")
+            WaitFor(Function() VarValue("Greeting") = "Hello PlantWatch", 5)
+        End Try
+    End Sub
+
     ''' <summary>One of the ten remote clients that the runtime holds disconnects; the test leaves the clients as it found them.</summary>
     <Fact>
     Public Sub RemoteClient_OneOfTenDisconnects()
