@@ -381,6 +381,9 @@ Module DeviceFuntions
 				start2 = InStr(DataFromSocket, SearchMethodPrefix_Prefix)
 				EndingChar1 = start2 + Len(SearchMethodPrefix_Prefix) - 1
 				EndingChar2 = InStr(DataFromSocket, SearchMethodSuffix_Suffix)
+				' A suffix found within the prefix itself (the same marker, as "#A1#" with "#" and "#") is
+				' looked for again after the prefix.
+				If EndingChar2 >= start2 And EndingChar2 <= EndingChar1 Then EndingChar2 = InStr(EndingChar1 + 1, DataFromSocket, SearchMethodSuffix_Suffix)
 				LastCharLoc = EndingChar2 + Len(SearchMethodSuffix_Suffix) - 1
 				If start2 > 0 And EndingChar2 > 0 And EndingChar1 < EndingChar2 Then
 					Start3 = start2

@@ -83,6 +83,25 @@ Public Class CellsDevicesTests
         End Try
     End Sub
 
+    ''' <summary>A socket device whose prefix and suffix are the same marker "#" fires its chart with each framed message.</summary>
+    <Fact>
+    Public Sub SamePrefixAndSuffixFrameTheMessage()
+        Dim peer As New TcpListener(IPAddress.Loopback, 0)
+        peer.Start()
+        Dim devices As String = Path.Combine(SocketConfig(CType(peer.LocalEndpoint, IPEndPoint).Port), "pwDevice.txt")
+        File.WriteAllText(devices, File.ReadAllText(devices).Replace("n" & vbLf & vbLf & "y" & vbLf & ";" & vbLf, "y" & vbLf & "#" & vbLf & "y" & vbLf & "#" & vbLf))
+        StartRuntime()
+        Try
+            Using scanner As TcpClient = peer.AcceptTcpClient()
+                scanner.GetStream().Write(Text.Encoding.ASCII.GetBytes("#LOT5#"), 0, 6)
+                Assert.True(WaitFor(Function() VarValue("Scanned") = "#LOT5#", 5))
+            End Using
+        Finally
+            StopRuntime()
+            peer.Stop()
+        End Try
+    End Sub
+
     ''' <summary>The stop command of the first of two socket devices ends its own reading only: the second still fires its chart.</summary>
     <Fact>
     Public Sub StoppingOneSocketDeviceLeavesTheOtherReading()
