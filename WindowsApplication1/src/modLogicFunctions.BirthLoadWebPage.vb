@@ -280,14 +280,14 @@ Partial Module modLogicFunctions
 				localURIArgument = ""
 			End If
 
-			' The configured URL and the argument are joined with a single space. The same string
-			' is used to build the Uri below, so this trace shows exactly what is loaded.
-			CommentString = " Configured URL " & strLogicCell_LoadWebPage_Name(ChartIndex, CellIndex) & " " & localURIArgument
+			' The argument follows the configured URL directly. The same string is used to build
+			' the Uri below, so this trace shows exactly what is loaded.
+			CommentString = " Configured URL " & strLogicCell_LoadWebPage_Name(ChartIndex, CellIndex) & localURIArgument
 			LogRecord("Trace", "ExecuteLoadWebPage", CommentString)
 
 			'========================================================================================================================================
 
-			localURI = New Uri(strLogicCell_LoadWebPage_Name(ChartIndex, CellIndex) & " " & localURIArgument)
+			localURI = New Uri(strLogicCell_LoadWebPage_Name(ChartIndex, CellIndex) & localURIArgument)
 
 
 			'========================================================================================================================================

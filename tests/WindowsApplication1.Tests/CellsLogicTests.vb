@@ -298,6 +298,18 @@ Public Class CellsLogicTests
         Assert.Equal({"a.csv", ""}, {Path.GetFileName(VarValue("Files_1")), VarValue("Files_2")})
     End Sub
 
+    ''' <summary>The LoadWebPage cell adds its argument right after the address.</summary>
+    <Fact>
+    Public Sub LoadWebPageAddsTheArgumentToTheAddress()
+        ReadChart({}, "Web", {"1", "ByConstant", "", "LoadWebPage", "http://localhost/plantwatch/page", "Constant", "?id=7", "", ""})
+        Dim visited As New List(Of String)
+        Ui(Sub() AddHandler MainForm.WebView21.NavigationStarting, Sub(s, e) visited.Add(e.Uri))
+
+        Run("Web", "42")
+
+        Assert.Equal({"http://localhost/plantwatch/page?id=7"}, visited)
+    End Sub
+
     ''' <summary>ChangeScreen to a name that no screen has keeps the current screen.</summary>
     <Fact>
     Public Sub ChangeScreenToAnUnknownNameKeepsTheScreen()
