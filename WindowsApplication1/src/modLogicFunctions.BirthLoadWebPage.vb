@@ -271,12 +271,16 @@ Partial Module modLogicFunctions
 			End If
 			'
 			If strLogicCell_LoadWebPage_Argument_Type(ChartIndex, CellIndex) = "Variable" Then
-				localURIArgument = GetVarRunTimeValue(strLogicCell_LoadWebPage_Argument(ChartIndex, CellIndex), ChartIndex, CellIndex, "")
+				localURIArgument = GetVarRunTimeValue(GetVariableIndex(strLogicCell_LoadWebPage_Argument(ChartIndex, CellIndex)), ChartIndex, CellIndex, "")
+			End If
+			'
+			If strLogicCell_LoadWebPage_Argument_Type(ChartIndex, CellIndex) = "Device" Then
+				localURIArgument = DeviceValue
 			End If
 			'
 			If strLogicCell_LoadWebPage_Argument_Type(ChartIndex, CellIndex) = "None" Then
-				' Any argument type other than Constant or Variable also leaves the argument
-				' empty.
+				' Any argument type other than Constant, Variable or Device also leaves the
+				' argument empty.
 				localURIArgument = ""
 			End If
 

@@ -298,16 +298,20 @@ Public Class CellsLogicTests
         Assert.Equal({"a.csv", ""}, {Path.GetFileName(VarValue("Files_1")), VarValue("Files_2")})
     End Sub
 
-    ''' <summary>The LoadWebPage cell adds its argument right after the address.</summary>
+    ''' <summary>The LoadWebPage cell adds its argument, a constant, a variable's value or the device value, right after the address.</summary>
     <Fact>
     Public Sub LoadWebPageAddsTheArgumentToTheAddress()
-        ReadChart({}, "Web", {"1", "ByConstant", "", "LoadWebPage", "http://localhost/plantwatch/page", "Constant", "?id=7", "", ""})
+        ReadChart({"Query"}, "Web",
+            {"1", "ByConstant", "", "LoadWebPage", "http://localhost/plantwatch/page", "Constant", "?id=7", "", ""},
+            {"2", "ByVariable", "", "LoadWebPage", "http://localhost/plantwatch/page?id=", "Variable", "Query", "", ""},
+            {"3", "ByDevice", "", "LoadWebPage", "http://localhost/plantwatch/lot/", "Device", "", "", ""})
         Dim visited As New List(Of String)
+        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("Query"), "8", 0, 0))
         Ui(Sub() AddHandler MainForm.WebView21.NavigationStarting, Sub(s, e) visited.Add(e.Uri))
 
         Run("Web", "42")
 
-        Assert.Equal({"http://localhost/plantwatch/page?id=7"}, visited)
+        Assert.Equal({"http://localhost/plantwatch/page?id=7", "http://localhost/plantwatch/page?id=8", "http://localhost/plantwatch/lot/42"}, visited)
     End Sub
 
     ''' <summary>ChangeScreen to a name that no screen has keeps the current screen.</summary>
