@@ -128,6 +128,7 @@ Partial Module modLogicFunctions
 
             arrayendindex = arraystartvalue + arraylengthvalue - 1
 
+            For j = arraystartvalue To arrayendindex
             UseWhere = False
             UseSelect = False
             UseOnce = False
@@ -206,6 +207,7 @@ Partial Module modLogicFunctions
                     End If
                 End Try
             End If
+            Next j
 
 
         End If

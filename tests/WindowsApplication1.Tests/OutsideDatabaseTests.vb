@@ -138,6 +138,26 @@ Public Class OutsideDatabaseTests
         Assert.Equal("9", VarValue("QtyRead"))
     End Sub
 
+    ''' <summary>An array delete from index 2 for 2 deletes the parts that Gone_2 and Gone_3 name.</summary>
+    <Fact>
+    Public Sub ArrayDeleteRunsForEachElementOfItsRange()
+        Sql("INSERT INTO parts VALUES ('G-1', 1), ('G-2', 2), ('G-3', 3)")
+        For Each v In {"Gone_1", "Gone_2", "Gone_3"}
+            OutsideConfig.Lines(cfg, "pwVariable.txt", True, v, "", "Local", "0", "", "", "", "", "", "", "", "", "")
+        Next
+        Dim fromTwo As String() = {"True", "Constant", "2", "Constant", "2", "False", ""}
+        OutsideConfig.Chart(cfg, "Gone", Cell("Delete", fromTwo, {"", "partno", "String", "20", "", "= '%Gone%'"}))
+        Start(Odbc)
+        Ui(Sub()
+               For i As Integer = 1 To 3
+                   SetVarRunTimeValue(GetVariableIndex("Gone_" & i), "G-" & i, 0, 0)
+               Next
+           End Sub)
+
+        Assert.True(WaitFor(Function() CLng(Sql("SELECT count(*) FROM parts WHERE partno LIKE 'G-%'")) = 1, 5), "deleted")
+        Assert.Equal("G-1", Sql("SELECT partno FROM parts WHERE partno LIKE 'G-%'"))
+    End Sub
+
     ''' <summary>An array select from index 3 for 2 of 3 rows (a table of its own) fills Arr_3 and Arr_4 with the first two, and no element outside them.</summary>
     <Fact>
     Public Sub ArraySelectFromAStartAboveOneFillsItsElements()
