@@ -143,7 +143,6 @@ Partial Module modLogicFunctions
                 If UseWhere = False Then
                     strWhereValue = strLogicCell_DBBrowserChild_Condition(intWhereRowIndex, i)
                     UseSelect = True
-                    UseOnce = True
                 End If
 
                 If UseWhere = True Then
