@@ -202,7 +202,7 @@ Partial Module modLogicFunctions
                     LogLogicDetail(strLogicName(ChartIndex), ChartIndex, CellIndex.ToString(), "DBBrowser Delete", "Failed-" & Trace)
                     debugLogicChartTracking_DetailedLoggingData(ChartIndex, CellIndex) = "Failed" & vbCrLf & Trace & vbCrLf & "Exception-" & ex.ToString
                     If strDBBrowseDatabase_UseCommandAndStatusVariables(xy).ToLower() = "yes" Then
-                        SetVarRunTimeValue(CInt(strDBBrowseDatabase_Variable_LastErrorMsg(xy)), strWhereCond, 0, 0, "")
+                        SetVarRunTimeValue(CInt(strDBBrowseDatabase_Variable_LastErrorMsg(xy)), "Logic Execute DBBrowser Delete Error-" & Trace & "-" & ex.ToString, 0, 0, "")
                     End If
                 End Try
             End If

@@ -138,7 +138,7 @@ Public Class OutsideDatabaseTests
         Assert.Equal("9", VarValue("QtyRead"))
     End Sub
 
-    ''' <summary>An array delete from index 2 for 2 deletes the parts that Gone_2 and Gone_3 name, and one whose first row has no column deletes as the delete without arrays does: every row of its table.</summary>
+    ''' <summary>An array delete from index 2 for 2 deletes the parts that Gone_2 and Gone_3 name, and one whose first row has no column deletes as the delete without arrays does: every row of its table. One that fails (a part name against the numeric qty) reports its error in DBError.</summary>
     <Fact>
     Public Sub ArrayDeleteRunsForEachElementOfItsRange()
         Sql("INSERT INTO parts VALUES ('G-1', 1), ('G-2', 2), ('G-3', 3)", "CREATE TABLE IF NOT EXISTS lots (lot integer)", "DELETE FROM lots", "INSERT INTO lots VALUES (1), (2)")
@@ -148,7 +148,7 @@ Public Class OutsideDatabaseTests
         Dim fromTwo As String() = {"True", "Constant", "2", "Constant", "2", "False", ""}
         Dim deleteLots As String() = Cell("Delete", fromTwo, {"", "", "", "", "", ""})
         deleteLots(3) = "lots"
-        OutsideConfig.Chart(cfg, "Gone", Cell("Delete", fromTwo, {"", "partno", "String", "20", "", "= '%Gone%'"}), deleteLots)
+        OutsideConfig.Chart(cfg, "Gone", Cell("Delete", fromTwo, {"", "partno", "String", "20", "", "= '%Gone%'"}), deleteLots, Cell("Delete", fromTwo, {"", "qty", "Numeric", "", "", "= %Gone%"}))
         Start(Odbc)
         Ui(Sub()
                For i As Integer = 1 To 3
@@ -159,6 +159,7 @@ Public Class OutsideDatabaseTests
         Assert.True(WaitFor(Function() CLng(Sql("SELECT count(*) FROM parts WHERE partno LIKE 'G-%'")) = 1, 5), "deleted")
         Assert.Equal("G-1", Sql("SELECT partno FROM parts WHERE partno LIKE 'G-%'"))
         Assert.True(WaitFor(Function() CLng(Sql("SELECT count(*) FROM lots")) = 0, 5), "lots deleted")
+        Assert.True(WaitFor(Function() VarValue("DBError").StartsWith("Logic Execute DBBrowser Delete Error-"), 5), "error reported")
     End Sub
 
     ''' <summary>An array select from index 3 for 2 of 3 rows (a table of its own) fills Arr_3 and Arr_4 with the first two, and no element outside them.</summary>
