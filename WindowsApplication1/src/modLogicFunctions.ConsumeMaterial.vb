@@ -371,11 +371,13 @@ Partial Module modLogicFunctions
                         myCommand.ExecuteNonQuery()
                         result = CInt(myCommand.Parameters("@SP_Result").Value)
                         ' Codes are joined with no separator. For example, three elements where
-                        ' the second insert returns 2 give "020". Elements stopped by the BOM
-                        ' check, and inserts that throw, add nothing, so the text can be shorter
-                        ' than the number of elements.
+                        ' the second insert returns 2 give "020". An insert that throws adds -1.
+                        ' Elements stopped by the BOM check add nothing, so the text can be
+                        ' shorter than the number of elements.
                         allResults = allResults & result.ToString
                     Catch ex As Exception
+                        result = -1
+                        allResults = allResults & result.ToString
                         logMessage = "Consume Material Failed-Code Exception" & vbCrLf &
                             "Consumed material part number-" & ConsumedPN & vbCrLf &
                             "Consumed material serial number-" & ConsumedSN & vbCrLf &

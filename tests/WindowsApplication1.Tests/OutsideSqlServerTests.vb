@@ -17,7 +17,7 @@ Public Class OutsideSqlServerTests
         Begin()
         RuntimeStartApp.End()
         Dim cfg As String = SampleConfig.UseSampleConfig()
-        For Each v In {"PartNo", "Count", "SPStart", "SPStop", "SPStatus", "SPError"}
+        For Each v In {"PartNo", "Count", "SPStart", "SPStop", "SPStatus", "SPError", "Lot", "Lot_1", "Lot_2", "Consumed"}
             OutsideConfig.Lines(cfg, "pwVariable.txt", True, v, "", "Local", "0", "", "", "", "", "", "", "", "", "")
         Next
         OutsideConfig.Lines(cfg, "pwTraceDatabase.txt", False, "yes", NoServer, "no", "", "", "", "")
@@ -25,6 +25,7 @@ Public Class OutsideSqlServerTests
         OutsideConfig.Chart(cfg, "Trace", {"StoredProcedure", "PWSQL", "Item_Count", "1", "1", "",
                                            "@Part", "Variable", "PartNo", "String", "20",
                                            "@Count", "IntegerNumber", "Count"})
+        OutsideConfig.Chart(cfg, "Consume", {"ActionConsumeMaterial", "Constant", "PN-C", "Array", "Lot", "Constant", "1", "Constant", "2", "False", "Constant", "PN-P", "Device", "", "Consumed"})
         OutsideConfig.StartRuntime()
     End Sub
 
@@ -39,5 +40,19 @@ Public Class OutsideSqlServerTests
         WaitFor(Function() VarValue("SPStatus") = "FailedToConnect", 5)
         Assert.Equal("FailedToConnect", VarValue("SPStatus"))
         Assert.True(WaitFor(Function() VarValue("SPError") = "Failed to Execute Stored ProcedureItem_Count", 5))
+    End Sub
+
+    ''' <summary>A Consume cell over an array (Lot_1, Lot_2) once the trace database is lost (its command set as a good start sets it, on the connection now closed): each insert throws and the status holds -1 for each.</summary>
+    <Fact>
+    Public Sub AConsumeOverAnArrayReportsEachInsertThatThrows()
+        Ui(Sub()
+               myCommand.Connection = myConnection
+               DBGenealogy_IsConnected = True
+           End Sub)
+        Try
+            Assert.True(WaitFor(Function() VarValue("Consumed") = "-1-1", 5))
+        Finally
+            Ui(Sub() DBGenealogy_IsConnected = False)
+        End Try
     End Sub
 End Class
