@@ -241,7 +241,7 @@ Partial Module modLogicFunctions
                     cmd.CommandText = strQuery
                     Using dr As System.Data.Common.DbDataReader = cmd.ExecuteReader()
                         While dr.Read()
-                            DBBrowser_Rtn_SchemaName = dr("SchemaName").ToString()
+                            If String.Compare(dr("TableName").ToString(), strTableName, True) = 0 Then DBBrowser_Rtn_SchemaName = dr("SchemaName").ToString()
                         End While
                     End Using
                 End Using

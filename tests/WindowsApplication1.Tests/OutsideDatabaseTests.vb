@@ -138,6 +138,22 @@ Public Class OutsideDatabaseTests
         Assert.Equal("9", VarValue("QtyRead"))
     End Sub
 
+    ''' <summary>A table in a schema of its own (archive.history) besides public.parts: the cells still work on parts in public, the schema that holds the table they name.</summary>
+    <Fact>
+    Public Sub ATableInAnotherSchemaLeavesTheCellsOnTheirOwn()
+        Sql("CREATE SCHEMA IF NOT EXISTS archive", "CREATE TABLE IF NOT EXISTS archive.history (partno varchar(20))")
+        Try
+            Start(Odbc)
+            Ui(Sub()
+                   SetVarRunTimeValue(GetVariableIndex("PartNo"), "P-3", 0, 0)
+                   SetVarRunTimeValue(GetVariableIndex("NewQty"), "4", 0, 0)
+               End Sub)
+            Assert.True(WaitFor(Function() VarValue("QtyRead") = "4", 5))
+        Finally
+            Sql("DROP SCHEMA archive CASCADE")
+        End Try
+    End Sub
+
     ''' <summary>An array delete from index 2 for 2 deletes the parts that Gone_2 and Gone_3 name, and one whose first row has no column deletes as the delete without arrays does: every row of its table. One that fails (a part name against the numeric qty) reports its error in DBError.</summary>
     <Fact>
     Public Sub ArrayDeleteRunsForEachElementOfItsRange()
