@@ -306,7 +306,10 @@ Public Class CellsLogicTests
             {"2", "ByVariable", "", "LoadWebPage", "http://localhost/plantwatch/page?id=", "Variable", "Query", "", ""},
             {"3", "ByDevice", "", "LoadWebPage", "http://localhost/plantwatch/lot/", "Device", "", "", ""})
         Dim visited As New List(Of String)
-        Ui(Sub() SetVarRunTimeValue(GetVariableIndex("Query"), "8", 0, 0))
+        Ui(Sub()
+               WebViewInitalized = True   ' as the start leaves it (the InitializeAll of an Outside* test finds the view made and is told nothing)
+               SetVarRunTimeValue(GetVariableIndex("Query"), "8", 0, 0)
+           End Sub)
         Ui(Sub() AddHandler MainForm.WebView21.NavigationStarting, Sub(s, e) visited.Add(e.Uri))
 
         Run("Web", "42")
