@@ -118,6 +118,8 @@ Module modGeneralFunctions
                     COMPortDotNet(intIndex).BaudRate = CInt(COMPort_baudRate)
                     COMPortDotNet(intIndex).DataBits = CInt(COMPort_dataBits)
                     COMPortDotNet(intIndex).Parity = System.IO.Ports.Parity.None
+                    If LCase(COMPort_parity) = "e" Then COMPortDotNet(intIndex).Parity = System.IO.Ports.Parity.Even
+                    If LCase(COMPort_parity) = "o" Then COMPortDotNet(intIndex).Parity = System.IO.Ports.Parity.Odd
 
                     If COMPort_stopBits = "1" Then COMPortDotNet(intIndex).StopBits = System.IO.Ports.StopBits.One
                     If COMPort_stopBits = "2" Then COMPortDotNet(intIndex).StopBits = System.IO.Ports.StopBits.Two

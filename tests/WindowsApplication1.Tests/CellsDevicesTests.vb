@@ -155,4 +155,14 @@ Public Class CellsDevicesTests
         StopRuntime()
     End Sub
 
+    ''' <summary>A COM port device set to even parity ("9600,e,7,1") is opened with even parity. No serial port is here, so the open fails after the settings are made.</summary>
+    <Fact>
+    Public Sub ComPortDeviceTakesTheParityOfItsSettings()
+        If MainForm Is Nothing Then Begin()
+        Lines(SampleConfig.UseSampleConfig(), "pwDevice.txt", True, "Scale", "scale on a COM port", "COMPort", "Station1", "No", "1", "9600,e,7,1", "n", "0", "n", "", "n", "")
+        StartRuntime()
+        Assert.Equal(System.IO.Ports.Parity.Even, COMPortDotNet(1).Parity)
+        StopRuntime()
+    End Sub
+
 End Class
